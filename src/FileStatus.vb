@@ -1,0 +1,2 @@
+Public Class FileStatus
+End Class

@@ -1,0 +1,2 @@
+Public Class cls_CommStatus
+End Class

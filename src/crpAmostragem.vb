@@ -1,0 +1,3 @@
+Public Class crpAmostragem
+    Inherits CrystalDecisions.CrystalReports.Engine.ReportClass
+End Class

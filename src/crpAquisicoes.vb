@@ -1,0 +1,3 @@
+Public Class crpAquisicoes
+    Inherits CrystalDecisions.CrystalReports.Engine.ReportClass
+End Class

@@ -1,0 +1,3 @@
+Public Class crpExportAmostras
+    Inherits CrystalDecisions.CrystalReports.Engine.ReportClass
+End Class

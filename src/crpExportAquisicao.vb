@@ -1,0 +1,3 @@
+Public Class crpExportAquisicao
+    Inherits CrystalDecisions.CrystalReports.Engine.ReportClass
+End Class
