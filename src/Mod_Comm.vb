@@ -632,7 +632,7 @@ Sub_MCO_FunBool_AbrirConexao_Err:
     Public Sub sub_ConnectEneth()
         Dim objTimer As New Cls_Timer
 
-        With frmMain.WskDLG
+        With frmMain.WskLANNETOR
             .Close()
 
             ' Inicia o Timer

@@ -50,8 +50,8 @@ Public Class frmChangeCoord
 
             ' The decimal degrees preference also uses the DMS panel.
             Select Case gStructPreferencia.TipoCoordenadas
-                Case frmConfigPreference.TipoCoordenada.DMS, _
-                     frmConfigPreference.TipoCoordenada.DecimalDegrees
+                Case frmPreference.TipoCoordenada.DMS, _
+                     frmPreference.TipoCoordenada.DecimalDegrees
                     Dim loc As Point
                     loc.X = 2
                     loc.Y = 3
@@ -70,7 +70,7 @@ Public Class frmChangeCoord
                     Me.nUDM1LongSegundo.Value = ponto.Longitude.Seconds
                     Me.cmbLon1Dir.SelectedItem = Mid(ponto.Longitude.Direction.ToString, 1, 1)
 
-                Case frmConfigPreference.TipoCoordenada.UTM
+                Case frmPreference.TipoCoordenada.UTM
                     Dim loc As Point
                     loc.X = 2
                     loc.Y = 3
@@ -115,8 +115,8 @@ Public Class frmChangeCoord
             rsAmostra.Edit()
 
             Select Case gStructPreferencia.TipoCoordenadas
-                Case frmConfigPreference.TipoCoordenada.DMS, _
-                     frmConfigPreference.TipoCoordenada.DecimalDegrees
+                Case frmPreference.TipoCoordenada.DMS, _
+                     frmPreference.TipoCoordenada.DecimalDegrees
 
                     Try
                         pos.SetLatitudeDMS(CDbl(nUDM1LatGrau.Value), CDbl(nUDM1LatMinuto.Value), CDbl(nUDM1LatSegundo.Value), CStr(cmbLat1Dir.SelectedItem))
@@ -149,7 +149,7 @@ Public Class frmChangeCoord
 
 
                     End Try
-                Case frmConfigPreference.TipoCoordenada.UTM
+                Case frmPreference.TipoCoordenada.UTM
 
                     Try
                         Dim utm As New GPS.UTM(CDbl(nUDNorthing.Value), CDbl(nUDEasting.Value), CType(nUDZone.Value, Integer))

@@ -81,11 +81,11 @@ Partial Public Class frmMain
                         If Len(Trim(Mid(strINILine, iINITemp + 1))) <> 0 Then
                             gstrENIP = Mid(strINILine, iINITemp + 1)
                             gstrENIP = Trim(gstrENIP)
-                            WskDLG.RemoteHost = gstrENIP
+                            WskLANNETOR.RemoteHost = gstrENIP
                             ' The port is not read from the file. It is always 502 whenever a host
                             ' is set.
                             gintENPort = 502
-                            WskDLG.RemotePort = gintENPort
+                            WskLANNETOR.RemotePort = gintENPort
                         End If
 
                     Case "RTS CTS TimeOut"

@@ -44,7 +44,7 @@ Partial Public Class frmMain
     Friend WithEvents _tbToolBar_Web As System.Windows.Forms.ToolStripButton
     Friend WithEvents _tbToolBar_Help As System.Windows.Forms.ToolStripButton
     Friend WithEvents _tbToolBar_Grafico As System.Windows.Forms.ToolStripButton
-    Friend WithEvents stBarLblDLG As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents stBarLblLANNETOR As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents stBarTitle As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents stBarLblEquip As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents stBarLblOnOff As System.Windows.Forms.ToolStripStatusLabel
@@ -58,7 +58,7 @@ Partial Public Class frmMain
     ''' form runs on an STA thread.
     ''' </summary>
     Friend WithEvents MSComm1 As AxMSCommLib.AxMSComm
-    Friend WithEvents WskDLG As AxMSWinsockLib.AxWinsock
+    Friend WithEvents WskLANNETOR As AxMSWinsockLib.AxWinsock
     Friend WithEvents _tbToolBar_Exportar As System.Windows.Forms.ToolStripButton
     Friend WithEvents _tbToolBar_Isolinhas As System.Windows.Forms.ToolStripButton
     Friend WithEvents OdbcSelectCommand1 As System.Data.Odbc.OdbcCommand

@@ -158,6 +158,38 @@ Public Class frmMontaPoligono
 
 #Region "Procedimento Desenho Linha Poligono"
     ''' <summary>
+    ''' Redesenha os vértices de gStrDefPolingono e suas arestas e, com o polígono fechado, a
+    ''' aresta que volta ao primeiro vértice. Sem polígono não desenha nada.
+    ''' </summary>
+    Private Sub ShowPoligono()
+        If gStrDefPolingono Is Nothing Then Exit Sub
+
+        Dim g As Graphics = VbChartWin1.CreateGraphics()
+        Dim pen As Pen = New Pen(Color.Navy, 1)
+        Dim ponto As SolidBrush = New SolidBrush(Color.Navy)
+        Dim c As Font = New Font("Arial", 9, Drawing.FontStyle.Regular)
+        Dim sinItem As Integer
+        Dim sinUltimo As Integer = gStrDefPolingono.GetUpperBound(0)
+
+        For sinItem = 0 To sinUltimo
+            With gStrDefPolingono(sinItem)
+                g.DrawString("X", c, ponto, CSng(.XAbsoluto - 9), CSng(.YAbsoluto - 9))
+                If sinItem > 0 Then
+                    g.DrawLine(pen, CSng(gStrDefPolingono(sinItem - 1).XAbsoluto), CSng(gStrDefPolingono(sinItem - 1).YAbsoluto), CSng(.XAbsoluto), CSng(.YAbsoluto))
+                End If
+            End With
+        Next
+        If fblnPoliFechado And sinUltimo > 0 Then
+            g.DrawLine(pen, CSng(gStrDefPolingono(sinUltimo).XAbsoluto), CSng(gStrDefPolingono(sinUltimo).YAbsoluto), _
+                       CSng(gStrDefPolingono(0).XAbsoluto), CSng(gStrDefPolingono(0).YAbsoluto))
+        End If
+
+        c.Dispose()
+        ponto.Dispose()
+        pen.Dispose()
+        g.Dispose()
+    End Sub
+    ''' <summary>
     ''' Redraws the distance overlay. Everything here is painted with CreateGraphics, which does not
     ''' persist, so this runs again after every event that can repaint the chart.
     ''' </summary>

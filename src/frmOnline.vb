@@ -1218,7 +1218,7 @@ Erro_local:
 
             Dim ldblStart As Double
 
-            gdblStartSec = Timer
+            gdblStartSec = DateAndTime.Timer
 
             ' Faz a leitura de todos os registros armazenados
             For lintId = 1 To CInt(gArrayScan(7))
@@ -1280,10 +1280,10 @@ Erro_local:
                                 End If
 
                                 ' Envia comando para equipamento, via serial, e aguarda resposta
-                                ldblStart = Timer
+                                ldblStart = DateAndTime.Timer
                                 If Not MCO_FunboolEnvRecDado(CByte(lintTemp4Tst), lstrCmnd, lstrResp, lintTempByte1, False, 500) Then
                                 End If
-                                Debug.Print(CStr(Timer - ldblStart))
+                                Debug.Print(CStr(DateAndTime.Timer - ldblStart))
 
                                 If gbytTipoConexao < 2 Then
                                     Windows.Forms.Application.DoEvents()

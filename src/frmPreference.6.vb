@@ -564,4 +564,60 @@ Partial Public Class frmPreference
         UpdatePrmPreferences()
         FrmVerDadosStatistic.Show()
     End Sub
+    ''' <summary>
+    ''' True quando a tabela Marcador já tem a linha do marcador pIndex.
+    ''' </summary>
+    Private Function ExisteMarcadorDB(ByVal pIndex As Integer) As Boolean
+        Dim cn As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0; Data Source = " & gstrAppPath & "EvdaVia_Trab.mdb")
+        Dim cmdMarc As New OleDb.OleDbCommand("SELECT COUNT(*) FROM Marcador WHERE Marcador = ?;", cn)
+
+        cmdMarc.Parameters.AddWithValue("?", pIndex)
+        cn.Open()
+        ExisteMarcadorDB = CInt(cmdMarc.ExecuteScalar()) > 0
+        cn.Close()
+    End Function
+
+    ''' <summary>
+    ''' Cria a linha do marcador pIndex e grava nela os valores da tela, como FunblnEditaMarcador.
+    ''' </summary>
+    Private Function FunblnNovoMarcador(ByVal pIndex As Integer) As Boolean
+        Dim cn As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0; Data Source = " & gstrAppPath & "EvdaVia_Trab.mdb")
+        Dim cmdMarc As New OleDb.OleDbCommand("INSERT INTO Marcador (Marcador, Habilitado) VALUES (?, True);", cn)
+
+        cmdMarc.Parameters.AddWithValue("?", pIndex)
+        cn.Open()
+        cmdMarc.ExecuteNonQuery()
+        cn.Close()
+        FunblnNovoMarcador = FunblnEditaMarcador(pIndex)
+    End Function
+
+    ''' <summary>
+    ''' Lê de Plot_MaxMin os limites da grade (1ª linha o mínimo, 2ª o máximo) e guarda os máximos
+    ''' em fsngMaxX e fsngMaxY. False quando a grade ainda não foi calculada.
+    ''' </summary>
+    Private Function FunBlnCalMaxXeMaxY(ByRef pdblMaxX As Double, ByRef pdblMinX As Double, ByRef pdblMaxY As Double, ByRef pdblMinY As Double) As Boolean
+        Dim rs As DAO.Recordset
+
+        rs = gdbTrab.OpenRecordset("Plot_MaxMin", DAO.RecordsetTypeEnum.dbOpenDynaset)
+        If Not rs.EOF Then
+            pdblMinX = rs.Fields("Xm").Value
+            pdblMinY = rs.Fields("Ym").Value
+            rs.MoveNext()
+            If Not rs.EOF Then
+                pdblMaxX = rs.Fields("Xm").Value
+                pdblMaxY = rs.Fields("Ym").Value
+                FunBlnCalMaxXeMaxY = True
+            End If
+        End If
+        rs.Close()
+        fsngMaxX = CSng(pdblMaxX)
+        fsngMaxY = CSng(pdblMaxY)
+    End Function
+
+    ''' <summary>
+    ''' Atualiza os textos da janela que dependem do idioma.
+    ''' </summary>
+    Public Sub Sub_UpdateLanguage_frmPreference()
+        Me.gbMarc1.Text = GetStrings(252 + gintLanguage) & " " & lblIndex.Text
+    End Sub
 End Class

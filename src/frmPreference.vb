@@ -55,6 +55,15 @@ Partial Public Class frmPreference
 	Private fsngMaxX As Single
 	Private fsngMaxY As Single
 	''' <summary>
+	''' Tipo de coordenada da preferência (gStructPreferencia.TipoCoordenadas): 1 graus, minutos e
+	''' segundos, 2 graus decimais, 3 UTM.
+	''' </summary>
+	Public Enum TipoCoordenada
+		DMS = 1
+		DecimalDegrees = 2
+		UTM = 3
+	End Enum
+	''' <summary>
 	''' Fill and Update open a closed connection themselves and close it again afterwards, but leave
 	''' an already open one open. Direct command execution needs the connection opened first.
 	''' </summary>
