@@ -8,7 +8,7 @@ Partial Public Class frmMain
     ''' e.Result is 1 when cancelled and 2 when an update matched no row, and 3 is set after the
     ''' final settings row is written.
     ''' </summary>
-    Private Sub bgwThreadFillGraficoIso_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs)
+    Private Sub bgwThreadFillGraficoIso_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bgwThreadFillGraficoIso.DoWork
         bgwThreadFillGraficoIso.ReportProgress(0)
         Dim deltar_x, Xm_Aux, deltar_y, Ym_Aux As Double
         Dim num1, num2 As Integer

@@ -576,7 +576,7 @@ Partial Public Class frmMain
     ''' Progress 0 marks the start: it sets the bar maximum and disables the chart and export
     ''' controls. Any other value only moves the bar.
     ''' </summary>
-    Private Sub bgwThreadFillGraficoIso_ProgressChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs)
+    Private Sub bgwThreadFillGraficoIso_ProgressChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs) Handles bgwThreadFillGraficoIso.ProgressChanged
 
         Dim intConta As Integer
         Dim lngMaximum As Long

@@ -24,7 +24,7 @@ Partial Public Class frmMain
     ''' Runs on the UI thread after chart preparation. It closes the process window, reopens the
     ''' working database and either opens the chart or restores the buttons.
     ''' </summary>
-    Private Sub bgwThreadFillGraficoIso_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs)
+    Private Sub bgwThreadFillGraficoIso_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgwThreadFillGraficoIso.RunWorkerCompleted
 
         'desailita menu e coloca cursor de programa ocupado
         If Me.fbytTipoGraficoIC = 2 Then
@@ -212,7 +212,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub ToolStripButton1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
 
 
         frmExportReport.Show()
@@ -225,7 +225,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub _tbToolBar_IC_3D_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub _tbToolBar_IC_3D_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _tbToolBar_IC_3D.Click
 
         ' RP calculation and chart preparation share the working database, so the chart waits
         ' for RP to finish.
@@ -291,7 +291,7 @@ Partial Public Class frmMain
     ''' Computes each sample's RP over the chosen depth window and writes it to
     ''' Amostragens.RP_Calc. Mode 0 uses the mean, 1 the maximum and 2 the minimum.
     ''' </summary>
-    Private Sub bgwThread_CalcRP_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs)
+    Private Sub bgwThread_CalcRP_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bgwThread_CalcRP.DoWork
 
         Dim TotalAmostragens As Integer
         Dim rs As DAO.Recordset
@@ -516,7 +516,7 @@ Partial Public Class frmMain
     End Sub
 
 
-    Private Sub bgwThread_CalcRP_ProgressChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs)
+    Private Sub bgwThread_CalcRP_ProgressChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs) Handles bgwThread_CalcRP.ProgressChanged
 
         ' Static keeps the sample count from the start call for the later progress text.
         Static intCalcToDo As Integer
@@ -554,7 +554,7 @@ Partial Public Class frmMain
     ''' Runs after the RP pass whether it succeeded or failed. The message is shown to the user
     ''' only on error.
     ''' </summary>
-    Private Sub bgwThread_CalcRP_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs)
+    Private Sub bgwThread_CalcRP_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgwThread_CalcRP.RunWorkerCompleted
 
         Dim strResult As String = ""
         If e.Error Is Nothing Then
@@ -590,7 +590,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub ToolStripButton1_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton1_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _tbToolBar_RecortePoligono.Click
 
 
         Me.sub_AjustaMenuToolBar(, , False, , Me._tbToolBar_RecortePoligono, , False)
@@ -617,7 +617,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub ToolStripButton1_Click_3(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton1_Click_3(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _tbToolBar_Stat.Click
 
         Me.sub_AjustaMenuToolBar(, , False, , Me._tbToolBar_Stat, , False)
         frmStatistic.Show()

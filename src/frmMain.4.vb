@@ -13,7 +13,7 @@ Partial Public Class frmMain
     ''' Saving closes and reopens gdbTrab, so it is refused while bgwThreadFillGraficoIso is still
     ''' running.
     ''' </summary>
-    Public Sub mnuFileSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuFileSave.Click
+    Public Sub mnuFileSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuFileSave.Click, _tbToolBar_Save.Click
         Dim strFileNameUserFriendly As String
         Dim strFilePath As String
         Dim strResp As String
@@ -431,7 +431,7 @@ Tratarro:
         End Try
     End Sub
 
-    Private Sub _tbToolBar_Grafico_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuGrafico.Click
+    Private Sub _tbToolBar_Grafico_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuGrafico.Click, _tbToolBar_Grafico.Click
         ' Menu item and button are disabled so the chart windows are not opened a second time
         ' while they are open.
         sub_AjustaMenuToolBar(mnuGrafico, pvarmnuEnabled:=False, pvarToolBar:=_tbToolBar_Grafico, pvarcmdEnabled:=False)
@@ -445,7 +445,7 @@ Tratarro:
         sub_AjustaMenuToolBar(mnuTestComm, pvarmnuEnabled:=False)
     End Sub
 
-    Private Sub mnuSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSearch.Click
+    Private Sub mnuSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSearch.Click, _tbToolBar_Search.Click
         sub_AjustaMenuToolBar(mnuSearch, pvarmnuChecked:=True, pvarToolBar:=_tbToolBar_Search, pvarcmdChecked:=True)
         ' Closing the default instance first lets ShowDialog work on a fresh form. ShowDialog
         ' fails on a form that is already shown.
@@ -455,7 +455,7 @@ Tratarro:
     Private Sub MnuGoOnline_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
     End Sub
 
-    Private Sub _tbToolBar_Web_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub _tbToolBar_Web_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _tbToolBar_Web.Click
         frmWebBrowser.Show()
         frmWebBrowser.WebBrowser1.Navigate("http://www.automation.example")
         frmWebBrowser.Strip_txtURL.Text = "http://www.automation.example"

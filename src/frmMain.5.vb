@@ -463,7 +463,7 @@ Err_mnuHistoryFilePath3_Click:
 
     End Sub
 
-    Private Sub _tbToolBar_Help_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ContentsToolStripMenuItem.Click
+    Private Sub _tbToolBar_Help_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ContentsToolStripMenuItem.Click, _tbToolBar_Help.Click
 
         Const clng_NullWinHidden = 0&
         Const MAX_PATH = 260&
@@ -506,7 +506,7 @@ Err_mnuHistoryFilePath3_Click:
 
 
 
-    Private Sub mnuFileOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFileOpen.Click
+    Private Sub mnuFileOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFileOpen.Click, _tbToolBar_Open.Click
 
         ' No file is opened while the background worker is running.
         If bgwThreadFillGraficoIso.IsBusy Then

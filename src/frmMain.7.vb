@@ -9,7 +9,7 @@ Partial Public Class frmMain
 #End Region
 
 #Region "Excel"
-    Private Sub mnuExportData_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuExportData.Click
+    Private Sub mnuExportData_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuExportData.Click, _tbToolBar_Exportar.Click
         Dim strSql As String
         Dim strFilePath As String
         Dim strTempFilePath As String
@@ -539,7 +539,7 @@ Partial Public Class frmMain
 #End Region
 
 #Region "ToolBar"
-    Private Sub _tbToolBar_Print_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub _tbToolBar_Print_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _tbToolBar_Print.Click, mnuFilePrint.Click
         frmRelatorio.Show()
     End Sub
 #End Region
@@ -635,8 +635,32 @@ Partial Public Class frmMain
 
     End Sub
 
+    ''' <summary>
+    ''' Ao sair do programa: recusa enquanto um cálculo está em andamento, fecha o arquivo como
+    ''' mnuFileClose (perguntando se salva), grava o INI e fecha os bancos e a porta. Cancelar na
+    ''' pergunta mantém o programa aberto.
+    ''' </summary>
+    Private Sub frmMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        If bgwThreadFillGraficoIso.IsBusy Or bgwThread_CalcRP.IsBusy Then
+            MsgBox(GetStrings(432 + gintLanguage), MsgBoxStyle.Exclamation)
+            e.Cancel = True
+            Exit Sub
+        End If
+
+        mnuFileClose_Click(mnuFileClose, New System.EventArgs)
+        If gobjFileStatus.FileOpened Then
+            e.Cancel = True
+            Exit Sub
+        End If
+
+        Sub_INISave(False)
+        gdbTrab.Close()
+        gdbConst.Close()
+        MCO_FunBool_AbrirConexao(False)
+    End Sub
+
 #Region "Teste"
-    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _tbToolBar_Isolinhas.Click
 
         Dim number1 As Single
         Dim nfi As System.Globalization.NumberFormatInfo
