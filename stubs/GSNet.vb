@@ -203,6 +203,9 @@ Namespace Global.GraphicsServer.GSNet.Charting
                 If a.Name = nome Then Return a
             Next
             Dim novo As New Annotation With {.Name = nome}
+            novo.Background.Transparency = 100
+            novo.TextFormat.HorizontalAlignment = System.Drawing.StringAlignment.Center
+            novo.TextFormat.VerticalAlignment = System.Drawing.StringAlignment.Center
             If nome = "GridLeftTitle" Then novo.TextFormat.RotateAngle = 270
             AnnotationList.Add(novo)
             Return novo

@@ -74,8 +74,7 @@ Namespace Global.GraphicsServer.GSNet.Charting
         SimpleInterior
     End Enum
     Public Enum EdgeEffectType
-        None = 0
-        Raised
+        Raised = 0
     End Enum
     Public Enum GSAnchorStyles
         [Default] = 0
@@ -94,23 +93,20 @@ Namespace Global.GraphicsServer.GSNet.Charting
         Reserved_3
     End Enum
     Public Enum CoupleToEdge
-        Bottom = 0
-        Top
+        Top = 0
         TopEdge
         Left
         LeftEdge
         Middle
     End Enum
     Public Enum CoupleToObject
-        None = 0
-        Grid
+        Grid = 0
         GridMargin
         GridRectangle
         Legend
     End Enum
     Public Enum GradientType
-        None = 0
-        CENTER
+        CENTER = 0
         FromCenter
         GradientFromBottomLeftCornerToTopRightCorner
         RectCenter

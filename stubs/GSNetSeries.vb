@@ -80,7 +80,7 @@ Namespace Global.GraphicsServer.GSNet.SeriesData
     Public Class DataSetDataProvider
         Protected fTabela As DataTable
 
-        Public Sub New()
+        Protected Sub New()
         End Sub
 
         Public Sub New(ByVal dados As DataSet, ByVal nomeTabela As String)
