@@ -226,8 +226,10 @@ Namespace Global.GraphicsServer.GSNet.Charting
 
         ' The same points in the control's pixels, as {index, x, y}.
         Friend Iterator Function Pontos(ByVal desenho As SeriesDrawing) As IEnumerable(Of Single())
+            Dim x0 As Double = Grid.AxisX.Minimo, x1 As Double = Grid.AxisX.Maximo
+            Dim y0 As Double = Grid.AxisY.Minimo, y1 As Double = Grid.AxisY.Maximo
             For Each d As Double() In PontosDados(desenho)
-                Yield {CSng(d(0)), Grid.Location.X + Grid.AxisX.TransformPoint(d(1)), Grid.Location.Y + Grid.AxisY.TransformPoint(d(2))}
+                Yield {CSng(d(0)), Grid.Location.X + Grid.AxisX.Pixel(d(1), x0, x1), Grid.Location.Y + Grid.AxisY.Pixel(d(2), y0, y1)}
             Next
         End Function
 
@@ -253,12 +255,12 @@ Namespace Global.GraphicsServer.GSNet.Charting
             End If
             Dim area As System.Drawing.Rectangle = Grid.AreaDados
             If area.Width <= 0 OrElse area.Height <= 0 Then Return
-            Grid.AxisX.Desenhar(g, area, If(ChartType = ChartType.Histogram, CType(Grid.AxisX.LabelSeries, GraphicsServer.GSNet.SeriesData.Series), Nothing))
+            Grid.AxisX.Desenhar(g, area, If(ChartType = ChartType.Histogram, Grid.AxisX.LabelSeries, Nothing))
             Grid.AxisY.Desenhar(g, area, Nothing)
             g.DrawRectangle(System.Drawing.Pens.Gray, area)
 
             g.SetClip(area)
-            Dim larguraBarra As Single = CSng(area.Width / Math.Max(1, Grid.AxisX.Maximo - Grid.AxisX.Minimo) * (100 - Grid.AxisX.BarGap) / 100)
+            Dim larguraBarra As Single = CSng(area.Width / (Grid.AxisX.Maximo - Grid.AxisX.Minimo) * (100 - Grid.AxisX.BarGap) / 100)
             Dim base As Single = Grid.Location.Y + Grid.AxisY.TransformPoint(Math.Max(0, Grid.AxisY.Minimo))
             For Each desenho As SeriesDrawing In SeriesDrawingList
                 Dim cor As System.Drawing.Color = desenho.MarkerLine.Color
@@ -463,8 +465,13 @@ Namespace Global.GraphicsServer.GSNet.Charting
 
         ' Pixel of a value, from the grid's top-left corner.
         Public Function TransformPoint(ByVal valor As Double) As Single
+            Return Pixel(valor, Minimo, Maximo)
+        End Function
+
+        ' TransformPoint for a range already known.
+        Friend Function Pixel(ByVal valor As Double, ByVal minimo As Double, ByVal maximo As Double) As Single
             Dim area As System.Drawing.Rectangle = Grafico.Grid.AreaDados
-            Dim fracao As Double = (valor - Minimo) / Intervalo()
+            Dim fracao As Double = (valor - minimo) / If(maximo = minimo, 1, maximo - minimo)
             If Vertical Then Return CSng(area.Bottom - Grafico.Grid.Location.Y - fracao * area.Height)
             Return CSng(area.Left - Grafico.Grid.Location.X + fracao * area.Width)
         End Function
@@ -472,13 +479,10 @@ Namespace Global.GraphicsServer.GSNet.Charting
         ' Value at a pixel of the control (its X for a horizontal axis, its Y for a vertical one).
         Friend Function ValorDoPixel(ByVal pixel As Integer) As Double
             Dim area As System.Drawing.Rectangle = Grafico.Grid.AreaDados
-            If Vertical Then Return Minimo + (area.Bottom - pixel) / area.Height * Intervalo()
-            Return Minimo + (pixel - area.Left) / area.Width * Intervalo()
-        End Function
-
-        Private Function Intervalo() As Double
-            Dim d As Double = Maximo - Minimo
-            Return If(d = 0, 1, d)
+            Dim minimo As Double = Me.Minimo, maximo As Double = Me.Maximo
+            Dim intervalo As Double = If(maximo = minimo, 1, maximo - minimo)
+            If Vertical Then Return minimo + (area.Bottom - pixel) / area.Height * intervalo
+            Return minimo + (pixel - area.Left) / area.Width * intervalo
         End Function
 
         ' Smallest and largest value of this axis's component over the chart's series (histogram bars: slots around 0..n-1, heights from 0).
@@ -517,7 +521,7 @@ Namespace Global.GraphicsServer.GSNet.Charting
                 Dim valores As New List(Of KeyValuePair(Of Double, String))
                 If rotulos IsNot Nothing Then
                     For i As Integer = 0 To rotulos.DataPointCount(GraphicsServer.GSNet.SeriesData.SeriesComponent.AxisLabel) - 1
-                        valores.Add(New KeyValuePair(Of Double, String)(i, CStr(rotulos.GetValue(GraphicsServer.GSNet.SeriesData.SeriesComponent.AxisLabel, i))))
+                        valores.Add(New KeyValuePair(Of Double, String)(i, Convert.ToString(rotulos.GetValue(GraphicsServer.GSNet.SeriesData.SeriesComponent.AxisLabel, i))))
                     Next
                 Else
                     Dim n As Integer = If(MajorTickCount > 0, MajorTickCount, 5)
