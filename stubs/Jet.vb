@@ -50,6 +50,7 @@ Namespace Global.DAO
             If Not IO.File.Exists(nome) Then Throw New IO.FileNotFoundException("Could not find file '" & arquivo & "'.", arquivo)
             Dim cn As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & nome)
             cn.Open()
+            Linhas(cn, "PRAGMA synchronous = OFF")
             Return cn
         End Function
 
@@ -216,7 +217,8 @@ Namespace Global.DAO
                 Try
                     Dim colunas As New List(Of String)
                     For Each coluna As DataColumn In dados.Columns
-                        colunas.Add("[" & coluna.ColumnName & "] " & CStr(coluna.ExtendedProperties("Jet")))
+                        Dim decl As String = CStr(coluna.ExtendedProperties("Jet"))
+                        colunas.Add("[" & coluna.ColumnName & "] " & If(TipoDao(decl) = DataTypeEnum.dbBoolean, DeclJet(DataTypeEnum.dbBoolean, 0), decl))
                     Next
                     Comando(cn, "CREATE TABLE " & esquema & ".[" & Nome(alvo) & "] (" & String.Join(", ", colunas) & ")", Nothing).ExecuteNonQuery()
                     Return Comando(cn, "INSERT INTO " & esquema & ".[" & Nome(alvo) & "] " & Traduz(selecao), valores).ExecuteNonQuery()
@@ -272,10 +274,10 @@ Namespace Global.DAO
             Return 0
         End Function
 
-        ' The declared type name that CreateField writes for a DAO type.
+        ' The column type CreateField writes for a DAO type. A Jet Yes/No is never Null: No until set.
         Friend Shared Function DeclJet(ByVal tipo As Integer, ByVal tamanho As Integer) As String
             Select Case tipo
-                Case DataTypeEnum.dbBoolean : Return "BIT"
+                Case DataTypeEnum.dbBoolean : Return "BIT DEFAULT 0"
                 Case DataTypeEnum.dbByte : Return "BYTE"
                 Case DataTypeEnum.dbInteger : Return "SMALLINT"
                 Case DataTypeEnum.dbLong : Return "INTEGER"
