@@ -50,6 +50,7 @@ Namespace Global.DAO
             If Not IO.File.Exists(nome) Then Throw New IO.FileNotFoundException("Could not find file '" & arquivo & "'.", arquivo)
             Dim cn As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & nome)
             cn.Open()
+            ' Like Jet, no flush to disk after every single record written.
             Linhas(cn, "PRAGMA synchronous = OFF")
             Return cn
         End Function
@@ -349,11 +350,9 @@ Namespace Global.DAO
 
     Public Class Database
 
-        Private mNome As String
         Private mCn As Mono.Data.Sqlite.SqliteConnection
 
         Friend Sub New(ByVal arquivo As String)
-            mNome = arquivo
             mCn = JetSqlite.Abre(arquivo)
         End Sub
 
@@ -361,12 +360,6 @@ Namespace Global.DAO
             Get
                 If mCn Is Nothing Then Throw New InvalidOperationException("Object invalid or no longer set.")
                 Return mCn
-            End Get
-        End Property
-
-        Public ReadOnly Property Name As String
-            Get
-                Return mNome
             End Get
         End Property
 
@@ -677,7 +670,7 @@ Namespace Global.DAO
             End Get
         End Property
 
-        Public ReadOnly Property BOF As Boolean
+        Private ReadOnly Property BOF As Boolean
             Get
                 Return mDados.Rows.Count = 0 OrElse mPos < 0
             End Get
