@@ -16,7 +16,8 @@ Public Class FrmVerDadosStatistic
         frmMain.PegarDadosTabelaEscolha_IC(intProfTotal, intTipoIC, intProfIni, intProfFim, intIntervalo)
         cmd.Parameters.AddWithValue("?", -1 * intIntervalo * intProfIni)
         cmd.Parameters.AddWithValue("?", -1 * intIntervalo * intProfFim)
-        Dim da As New OleDb.OleDbDataAdapter(cmd)
+        Dim da As New OleDb.OleDbDataAdapter
+        da.SelectCommand = cmd
         da.Fill(tab)
         dgDados.DataSource = tab
         Me.Text = Me.Text & " " & intProfIni & " - " & intProfFim

@@ -10,7 +10,8 @@ Namespace dsRangesTableAdapters
         Protected Adapter As OleDb.OleDbDataAdapter
 
         Protected Sub New(ByVal pstrSelect As String)
-            Adapter = New OleDb.OleDbDataAdapter(pstrSelect, Connection)
+            Adapter = New OleDb.OleDbDataAdapter
+            Adapter.SelectCommand = New OleDb.OleDbCommand(pstrSelect, Connection)
         End Sub
 
         ''' <summary>
