@@ -1,4 +1,4 @@
-' Stand-in for Nevron Chart (NChartControl, mesh surface, palette, labels, hit test, view-to-scale transform), a renderer that can't be had here: it keeps what the code sets and paints the mesh as a grid of cells coloured by the palette, seen from the top whatever the projection.
+' Stand-in for Nevron Chart (NChartControl, mesh surface, palette, labels, hit test, view-to-scale transform), a renderer that can't be had here: it keeps what the code sets and paints the mesh as cells coloured by the palette, from the top (top projection) or lifted by their values in an isometric box.
 Namespace Global.Nevron
     Public Class NLicense
         Public ReadOnly Key As String
@@ -351,6 +351,21 @@ Namespace Global.Nevron.Chart
         Friend Function FaixaDosValores() As NRange1DD
             Return Faixa(Data.Y)
         End Function
+        ' Range of the values drawn in colour (those below the first stop are left blank)
+        Friend Function FaixaPintada() As NRange1DD
+            If Palette.Valores.Count = 0 OrElse FillMode <> SurfaceFillMode.Zone Then Return FaixaDosValores()
+            Dim faixaDados As New NRange1DD(Double.MaxValue, Double.MinValue)
+            For a As Integer = 0 To Data.nx - 1
+                For b As Integer = 0 To Data.nz - 1
+                    If Data.Definido(a, b) AndAlso Data.Y(a, b) >= Palette.Valores(0) Then
+                        faixaDados.Begin = Math.Min(faixaDados.Begin, Data.Y(a, b))
+                        faixaDados.End = Math.Max(faixaDados.End, Data.Y(a, b))
+                    End If
+                Next
+            Next
+            If faixaDados.Begin > faixaDados.End Then Return FaixaDosValores()
+            Return faixaDados
+        End Function
         Friend Function Faixa(ByVal dados As Double(,)) As NRange1DD
             Dim faixaDados As New NRange1DD(Double.MaxValue, Double.MinValue)
             For a As Integer = 0 To Data.nx - 1
@@ -489,15 +504,18 @@ Namespace Global.Nevron.Chart.WinForm
         Public ReadOnly Settings As New NSettings
         Public ReadOnly View As NChartView
 
-        ' Drawing of the grid: data origin (with half a cell around), size, pixels per unit and
-        ' the pixel of the origin
+        ' Drawing. Top view: each grid point is a cell (data origin with half a cell around, size,
+        ' pixels per unit, pixel of the origin). Isometric view: each four neighbouring points make a
+        ' cell lifted by its values, in a box of the chart's Width and Depth (floor) and Height.
         Private gX0, gZ0, gLargX, gLargZ, gMeioX, gMeioZ, gK As Double
         Private gEsq, gBase As Double
+        Private gIso As Boolean
+        Private gW, gD, gH, gV0, gLargV, gSxMin, gSxMax As Double
+        Private Shared ReadOnly Cos30 As Double = Math.Cos(Math.PI / 6)
 
         Public Sub New()
             Charts.Add(New NChart)
             View = New NChartView(Me)
-            Me.DoubleBuffered = True
             Me.ResizeRedraw = True
         End Sub
 
@@ -517,10 +535,29 @@ Namespace Global.Nevron.Chart.WinForm
             Return resultado
         End Function
 
-        ' Pixel to X and Z coordinates and the nearest grid point; False off the grid
+        ' Pixel to X and Z coordinates and the nearest grid point; False off the grid. In the
+        ' isometric view the pixel is taken on the front-most cell under it, at that cell's height.
         Friend Function ParaEscala(ByVal px As Single, ByVal py As Single, ByRef cx As Double, ByRef cz As Double, ByRef i As Integer, ByRef j As Integer) As Boolean
             Dim malha As NMeshSurfaceSeries = Calcula()
             If malha Is Nothing Then Return False
+            If gIso Then
+                Dim ni, nj As Integer
+                Celulas(malha.Data, ni, nj)
+                For soma As Integer = 0 To ni + nj - 2
+                    For a As Integer = Math.Max(0, soma - nj + 1) To Math.Min(soma, ni - 1)
+                        Dim cantos() As System.Drawing.PointF = Nothing
+                        Dim valor As Double
+                        If Celula(malha, a, soma - a, cantos, valor) AndAlso Dentro(cantos, px, py) Then
+                            Dim uw As Double = ((px - gEsq) / gK + gSxMin) / Cos30
+                            Dim vd As Double = 2 * ((gBase - py) / gK - Altura(malha, valor) * gH)
+                            cx = gX0 + (uw + vd) / (2 * gW) * gLargX
+                            cz = gZ0 + (vd - uw) / (2 * gD) * gLargZ
+                            Return malha.Data.MaisProximo(cx, cz, i, j)
+                        End If
+                    Next
+                Next
+                Return False
+            End If
             cx = gX0 + (px - gEsq) / gK
             cz = gZ0 + (gBase - py) / gK
             If cx < gX0 OrElse cx > gX0 + gLargX OrElse cz < gZ0 OrElse cz > gZ0 + gLargZ Then Return False
@@ -531,12 +568,54 @@ Namespace Global.Nevron.Chart.WinForm
             Return New System.Drawing.PointF(CSng(gEsq + (cx - gX0) * gK), CSng(gBase - (cz - gZ0) * gK))
         End Function
 
-        ' Fits the data (same scale on both axes) in the control, leaving room for titles and legend
+        ' A point of the isometric box: u along Width, v along Depth, h up the Height (each 0 to 1)
+        Private Function Projeta(ByVal u As Double, ByVal v As Double, ByVal h As Double) As System.Drawing.PointF
+            Dim sx As Double = (u * gW - v * gD) * Cos30
+            Dim sy As Double = (u * gW + v * gD) / 2 + h * gH
+            Return New System.Drawing.PointF(CSng(gEsq + (sx - gSxMin) * gK), CSng(gBase - sy * gK))
+        End Function
+
+        ' Height of a value in the box: the coloured values span it; a flat surface lies at the
+        ' axis begin, the axis end or the custom value
+        Private Function Altura(ByVal malha As NMeshSurfaceSeries, ByVal valor As Double) As Double
+            If malha.DrawFlat Then
+                If malha.PositionMode = SurfacePositionMode.AxisBegin Then Return 0
+                If malha.PositionMode = SurfacePositionMode.AxisEnd Then Return 1
+                valor = malha.PositionValue
+            End If
+            If gLargV <= 0 Then Return 0
+            Return Math.Min(Math.Max((valor - gV0) / gLargV, 0), 1)
+        End Function
+
+        ' Fits the data in the control, leaving room for titles and legend (top view: same scale on
+        ' both axes)
         Private Function Calcula() As NMeshSurfaceSeries
             Dim malha As NMeshSurfaceSeries = Charts(0).Malha()
             If malha Is Nothing Then Return Nothing
             Dim fx As NRange1DD = Charts(0).Faixa(StandardAxis.PrimaryX)
             Dim fz As NRange1DD = Charts(0).Faixa(StandardAxis.Depth)
+            Dim area As New System.Drawing.Rectangle(90, 50, Me.ClientSize.Width - 90 - 190, Me.ClientSize.Height - 50 - 60)
+            If area.Width < 10 OrElse area.Height < 10 Then Return Nothing
+            gIso = Charts(0).Projection.Tipo <> PredefinedProjection.Top
+            If gIso Then
+                gX0 = fx.Begin
+                gZ0 = fz.Begin
+                gLargX = Math.Max(fx.End - fx.Begin, 0.000001)
+                gLargZ = Math.Max(fz.End - fz.Begin, 0.000001)
+                Dim fv As NRange1DD = malha.FaixaPintada()
+                gV0 = fv.Begin
+                gLargV = fv.End - fv.Begin
+                gW = If(Charts(0).Width > 0, Charts(0).Width, 50)
+                gD = If(Charts(0).Depth > 0, Charts(0).Depth, 50)
+                gH = If(Charts(0).Height > 0, Charts(0).Height, 25)
+                gSxMin = -gD * Cos30
+                gSxMax = gW * Cos30
+                Dim altura As Double = (gW + gD) / 2 + gH
+                gK = Math.Min(area.Width / (gSxMax - gSxMin), area.Height / altura)
+                gEsq = area.X + (area.Width - (gSxMax - gSxMin) * gK) / 2
+                gBase = area.Bottom - (area.Height - altura * gK) / 2
+                Return malha
+            End If
             gMeioX = 0.5
             gMeioZ = 0.5
             If malha.Data.nx > 1 AndAlso fx.End > fx.Begin Then gMeioX = (fx.End - fx.Begin) / (malha.Data.nx - 1) / 2
@@ -545,12 +624,60 @@ Namespace Global.Nevron.Chart.WinForm
             gZ0 = fz.Begin - gMeioZ
             gLargX = fx.End - fx.Begin + 2 * gMeioX
             gLargZ = fz.End - fz.Begin + 2 * gMeioZ
-            Dim area As New System.Drawing.Rectangle(90, 50, Me.ClientSize.Width - 90 - 190, Me.ClientSize.Height - 50 - 60)
-            If area.Width < 10 OrElse area.Height < 10 Then Return Nothing
             gK = Math.Min(area.Width / gLargX, area.Height / gLargZ)
             gEsq = area.X + (area.Width - gLargX * gK) / 2
             gBase = area.Bottom - (area.Height - gLargZ * gK) / 2
             Return malha
+        End Function
+
+        ' Cells along X and Z: one per point from the top, one per four points in the box
+        Private Sub Celulas(ByVal d As NMeshSurfaceData, ByRef ni As Integer, ByRef nj As Integer)
+            ni = d.nx
+            nj = d.nz
+            If gIso Then
+                ni -= 1
+                nj -= 1
+            End If
+        End Sub
+
+        ' Corners of cell (i, j) on screen, from its lower X and Z corner round by +X, and its value
+        ' (in the box the mean of its points, or a point's value left blank); False where a point is
+        ' missing
+        Private Function Celula(ByVal malha As NMeshSurfaceSeries, ByVal i As Integer, ByVal j As Integer, ByRef cantos() As System.Drawing.PointF, ByRef valor As Double) As Boolean
+            Dim d As NMeshSurfaceData = malha.Data
+            If Not gIso Then
+                If Not d.Definido(i, j) Then Return False
+                valor = d.Y(i, j)
+                cantos = New System.Drawing.PointF() {ParaTela(d.X(i, j) - gMeioX, d.Z(i, j) - gMeioZ), ParaTela(d.X(i, j) + gMeioX, d.Z(i, j) - gMeioZ), _
+                    ParaTela(d.X(i, j) + gMeioX, d.Z(i, j) + gMeioZ), ParaTela(d.X(i, j) - gMeioX, d.Z(i, j) + gMeioZ)}
+                Return True
+            End If
+            Dim ii() As Integer = {i, i + 1, i + 1, i}
+            Dim jj() As Integer = {j, j, j + 1, j + 1}
+            Dim branco As Boolean = False
+            Dim cor As System.Drawing.Color
+            ReDim cantos(3)
+            valor = 0
+            For k As Integer = 0 To 3
+                If Not d.Definido(ii(k), jj(k)) Then Return False
+                cantos(k) = Projeta((d.X(ii(k), jj(k)) - gX0) / gLargX, (d.Z(ii(k), jj(k)) - gZ0) / gLargZ, Altura(malha, d.Y(ii(k), jj(k))))
+                If Not branco Then valor += d.Y(ii(k), jj(k)) / 4
+                If Not branco AndAlso Not malha.CorDoValor(d.Y(ii(k), jj(k)), cor) Then
+                    branco = True
+                    valor = d.Y(ii(k), jj(k))
+                End If
+            Next
+            Return True
+        End Function
+
+        Private Shared Function Dentro(ByVal p() As System.Drawing.PointF, ByVal x As Single, ByVal y As Single) As Boolean
+            Dim dentroDe As Boolean = False
+            Dim anterior As Integer = p.Length - 1
+            For k As Integer = 0 To p.Length - 1
+                If (p(k).Y > y) <> (p(anterior).Y > y) AndAlso x < (p(anterior).X - p(k).X) * (y - p(k).Y) / (p(anterior).Y - p(k).Y) + p(k).X Then dentroDe = Not dentroDe
+                anterior = k
+            Next
+            Return dentroDe
         End Function
 
         Protected Overrides Sub OnPaint(ByVal e As System.Windows.Forms.PaintEventArgs)
@@ -558,55 +685,102 @@ Namespace Global.Nevron.Chart.WinForm
             Dim g As System.Drawing.Graphics = e.Graphics
             Dim malha As NMeshSurfaceSeries = Calcula()
             If malha IsNot Nothing Then
-                Dim d As NMeshSurfaceData = malha.Data
-                For i As Integer = 0 To d.nx - 1
-                    For j As Integer = 0 To d.nz - 1
-                        If d.Definido(i, j) Then
-                            Dim p As System.Drawing.PointF = ParaTela(d.X(i, j) - gMeioX, d.Z(i, j) + gMeioZ)
-                            Dim celula As New System.Drawing.RectangleF(p.X, p.Y, CSng(2 * gMeioX * gK), CSng(2 * gMeioZ * gK))
-                            Dim cor As System.Drawing.Color = System.Drawing.Color.Black
-                            Dim pintada As Boolean = malha.CorDoValor(d.Y(i, j), cor)
-                            If pintada Then
-                                Using pincel As New System.Drawing.SolidBrush(cor)
-                                    g.FillRectangle(pincel, celula)
-                                End Using
-                            End If
-                            If malha.FrameMode <> SurfaceFrameMode.None Then
-                                Dim corMoldura As System.Drawing.Color = System.Drawing.Color.Black
-                                If malha.FrameColorMode = SurfaceFrameColorMode.Zone AndAlso pintada Then corMoldura = System.Windows.Forms.ControlPaint.Dark(cor)
-                                Using caneta As New System.Drawing.Pen(corMoldura)
-                                    If malha.FrameMode = SurfaceFrameMode.Dots Then
-                                        g.DrawEllipse(caneta, celula.X + celula.Width / 2 - 1, celula.Y + celula.Height / 2 - 1, 2, 2)
-                                    Else
-                                        g.DrawRectangle(caneta, celula.X, celula.Y, celula.Width, celula.Height)
-                                    End If
-                                End Using
-                            End If
-                        End If
+                ' Cells, the far ones first; frame per cell (mesh, dots)
+                Dim ni, nj As Integer
+                Celulas(malha.Data, ni, nj)
+                Dim ordem As New List(Of System.Drawing.Point)
+                For i As Integer = 0 To ni - 1
+                    For j As Integer = 0 To nj - 1
+                        ordem.Add(New System.Drawing.Point(i, j))
                     Next
                 Next
+                ordem.Sort(Function(a, b) (b.X + b.Y).CompareTo(a.X + a.Y))
+                Dim poligonos As New Dictionary(Of System.Drawing.Point, System.Drawing.PointF())
+                Dim cores(Math.Max(ni, 1) - 1, Math.Max(nj, 1) - 1) As System.Drawing.Color
+                For Each c As System.Drawing.Point In ordem
+                    Dim cantos() As System.Drawing.PointF = Nothing
+                    Dim valor As Double
+                    If Celula(malha, c.X, c.Y, cantos, valor) Then
+                        poligonos(c) = cantos
+                        Dim cor As System.Drawing.Color = System.Drawing.Color.Black
+                        Dim pintada As Boolean = malha.CorDoValor(valor, cor)
+                        cores(c.X, c.Y) = If(pintada, cor, System.Drawing.Color.Empty)
+                        If pintada Then
+                            Using pincel As New System.Drawing.SolidBrush(cor)
+                                g.FillPolygon(pincel, cantos)
+                            End Using
+                        End If
+                        Dim corMoldura As System.Drawing.Color = System.Drawing.Color.Black
+                        If malha.FrameColorMode = SurfaceFrameColorMode.Zone AndAlso pintada Then corMoldura = System.Windows.Forms.ControlPaint.Dark(cor)
+                        Using caneta As New System.Drawing.Pen(corMoldura)
+                            If malha.FrameMode = SurfaceFrameMode.Mesh OrElse malha.FrameMode = SurfaceFrameMode.MeshContour Then
+                                g.DrawPolygon(caneta, cantos)
+                            ElseIf malha.FrameMode = SurfaceFrameMode.Dots Then
+                                Dim p As System.Drawing.PointF = cantos(0)
+                                If Not gIso Then p = New System.Drawing.PointF((cantos(0).X + cantos(2).X) / 2, (cantos(0).Y + cantos(2).Y) / 2)
+                                g.DrawEllipse(caneta, p.X - 1, p.Y - 1, 2, 2)
+                            End If
+                        End Using
+                    End If
+                Next
+                ' Contour: the sides between neighbouring cells of different colours
+                If malha.FrameMode = SurfaceFrameMode.Contour OrElse malha.FrameMode = SurfaceFrameMode.MeshContour Then
+                    Using caneta As New System.Drawing.Pen(System.Drawing.Color.Black, 2)
+                        For i As Integer = 0 To ni - 1
+                            For j As Integer = 0 To nj - 1
+                                Dim p() As System.Drawing.PointF = Nothing
+                                If Not poligonos.TryGetValue(New System.Drawing.Point(i, j), p) Then Continue For
+                                If poligonos.ContainsKey(New System.Drawing.Point(i + 1, j)) AndAlso cores(i, j) <> cores(i + 1, j) Then g.DrawLine(caneta, p(1), p(2))
+                                If poligonos.ContainsKey(New System.Drawing.Point(i, j + 1)) AndAlso cores(i, j) <> cores(i, j + 1) Then g.DrawLine(caneta, p(3), p(2))
+                            Next
+                        Next
+                    End Using
+                End If
 
-                ' Axes: frame, end values and titles
-                Dim canto As System.Drawing.PointF = ParaTela(gX0, gZ0 + gLargZ)
-                Dim largura As Single = CSng(gLargX * gK)
-                Dim altura As Single = CSng(gLargZ * gK)
-                g.DrawRectangle(System.Drawing.Pens.Gray, canto.X, canto.Y, largura, altura)
+                ' Axes: frame or box, end values and titles
                 Dim fx As NRange1DD = Charts(0).Faixa(StandardAxis.PrimaryX)
                 Dim fz As NRange1DD = Charts(0).Faixa(StandardAxis.Depth)
-                Escreve(g, fx.Begin.ToString("0.##"), Nothing, canto.X, canto.Y + altura + 2)
-                Escreve(g, fx.End.ToString("0.##"), Nothing, canto.X + largura - 60, canto.Y + altura + 2)
-                Escreve(g, fz.End.ToString("0.##"), Nothing, canto.X - 85, canto.Y)
-                Escreve(g, fz.Begin.ToString("0.##"), Nothing, canto.X - 85, canto.Y + altura - 14)
-                Escreve(g, Charts(0).Axis(StandardAxis.PrimaryX).ScaleConfigurator.Title, canto.X, canto.Y + altura + 20)
-                Dim estado As System.Drawing.Drawing2D.GraphicsState = g.Save()
-                g.TranslateTransform(canto.X - 85, canto.Y + altura - 20)
-                g.RotateTransform(-90)
-                Escreve(g, Charts(0).Axis(StandardAxis.Depth).ScaleConfigurator.Title, 0, 0)
-                g.Restore(estado)
+                Dim direita, topo As Single
+                If gIso Then
+                    Dim p00 As System.Drawing.PointF = Projeta(0, 0, 0)
+                    Dim p10 As System.Drawing.PointF = Projeta(1, 0, 0)
+                    Dim p01 As System.Drawing.PointF = Projeta(0, 1, 0)
+                    g.DrawPolygon(System.Drawing.Pens.Gray, New System.Drawing.PointF() {p00, p10, Projeta(1, 1, 0), p01})
+                    g.DrawLine(System.Drawing.Pens.Gray, p10, Projeta(1, 0, 1))
+                    g.DrawLine(System.Drawing.Pens.Gray, Projeta(1, 1, 0), Projeta(1, 1, 1))
+                    g.DrawLine(System.Drawing.Pens.Gray, p01, Projeta(0, 1, 1))
+                    Escreve(g, fx.Begin.ToString("0.##"), Nothing, p00.X + 8, p00.Y)
+                    Escreve(g, fx.End.ToString("0.##"), Nothing, p10.X + 8, p10.Y)
+                    Escreve(g, fz.Begin.ToString("0.##"), Nothing, p00.X - 75, p00.Y)
+                    Escreve(g, fz.End.ToString("0.##"), Nothing, p01.X - 75, p01.Y)
+                    Escreve(g, gV0.ToString("0.##"), Nothing, p01.X - 40, p01.Y - 16)
+                    Escreve(g, (gV0 + gLargV).ToString("0.##"), Nothing, p01.X - 40, Projeta(0, 1, 1).Y - 8)
+                    Escreve(g, Charts(0).Axis(StandardAxis.PrimaryX).ScaleConfigurator.Title, (p00.X + p10.X) / 2 + 10, (p00.Y + p10.Y) / 2 + 12)
+                    Escreve(g, Charts(0).Axis(StandardAxis.Depth).ScaleConfigurator.Title, (p00.X + p01.X) / 2 - 220, (p00.Y + p01.Y) / 2 + 12)
+                    direita = CSng(gEsq + (gSxMax - gSxMin) * gK)
+                    topo = Projeta(1, 1, 1).Y
+                Else
+                    Dim canto As System.Drawing.PointF = ParaTela(gX0, gZ0 + gLargZ)
+                    Dim largura As Single = CSng(gLargX * gK)
+                    Dim altura As Single = CSng(gLargZ * gK)
+                    g.DrawRectangle(System.Drawing.Pens.Gray, canto.X, canto.Y, largura, altura)
+                    Escreve(g, fx.Begin.ToString("0.##"), Nothing, canto.X, canto.Y + altura + 2)
+                    Escreve(g, fx.End.ToString("0.##"), Nothing, canto.X + largura - 60, canto.Y + altura + 2)
+                    Escreve(g, fz.End.ToString("0.##"), Nothing, canto.X - 85, canto.Y)
+                    Escreve(g, fz.Begin.ToString("0.##"), Nothing, canto.X - 85, canto.Y + altura - 14)
+                    Escreve(g, Charts(0).Axis(StandardAxis.PrimaryX).ScaleConfigurator.Title, canto.X, canto.Y + altura + 20)
+                    Dim estado As System.Drawing.Drawing2D.GraphicsState = g.Save()
+                    g.TranslateTransform(canto.X - 85, canto.Y + altura - 20)
+                    g.RotateTransform(-90)
+                    Escreve(g, Charts(0).Axis(StandardAxis.Depth).ScaleConfigurator.Title, 0, 0)
+                    g.Restore(estado)
+                    direita = canto.X + largura
+                    topo = canto.Y
+                End If
 
                 ' Legend: the value axis title and one item per palette zone
-                Dim lx As Single = canto.X + largura + 20
-                Dim ly As Single = canto.Y
+                Dim lx As Single = direita + 20
+                Dim ly As Single = topo
                 Escreve(g, Charts(0).Axis(StandardAxis.PrimaryY).ScaleConfigurator.Title, lx, ly)
                 For Each item As KeyValuePair(Of String, System.Drawing.Color) In malha.ItensDaLegenda()
                     ly += 20
