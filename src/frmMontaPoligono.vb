@@ -67,6 +67,9 @@ Public Class frmMontaPoligono
     Private Sub frmAmostra_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         VbChartWin1.MouseHoverReFire = True
         lblComp.Text = ""
+        ' Under Mono the emptied label has no size and is unmapped, which leaves the labels before it
+        ' under the chart; putting it on top restacks them.
+        lblComp.BringToFront()
         If gStrDefPolingono Is Nothing = False Then
             ' Setting Checked here raises CheckedChanged, which enables cmdFecharPoli. The Enabled
             ' = False below must stay after it so that a polygon that already exists opens as
@@ -81,6 +84,9 @@ Public Class frmMontaPoligono
             fblnPoliFechado = False
             cmdFecharPoli.Enabled = False
         End If
+        Call Sub_InicializaFormAmostra()
+        Call FindMinMaxSeriesValues()
+        Call FormatChart()
         ' The layout is recalculated first so that Grid.Rectangle and the margins are current
         ' before anything is mapped to pixels.
         VbChartWin1.Chart.RecalcLayout()

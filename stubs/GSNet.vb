@@ -20,7 +20,6 @@ Namespace Global.GraphicsServer.GSNet.Charting
 
         Public Sub New()
             Chart = New Chart(Me)
-            DoubleBuffered = True
             ResizeRedraw = True
         End Sub
 
@@ -35,9 +34,11 @@ Namespace Global.GraphicsServer.GSNet.Charting
             MyBase.OnResize(e)
         End Sub
 
+        ' The Paint event comes after the chart is drawn, on the screen itself (no double buffer), so
+        ' what its handlers draw with CreateGraphics stays on top.
         Protected Overrides Sub OnPaint(ByVal e As System.Windows.Forms.PaintEventArgs)
-            MyBase.OnPaint(e)
             Chart.Desenhar(e.Graphics)
+            MyBase.OnPaint(e)
         End Sub
 
         Protected Overrides Sub OnMouseDown(ByVal e As System.Windows.Forms.MouseEventArgs)
