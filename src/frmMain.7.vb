@@ -165,7 +165,7 @@ Partial Public Class frmMain
                         ' do próprio arquivo sendo a extenção html
                         ' No caso a seguir com um outro nome só, o caso contrário a criação no 
                         ' Excel não ocorre pois o arquivo html está em uso, ou seja, preso
-                        strFileNameOnly = strStrNomePonto & ".html"
+                        strFileNameOnly = strStrNomePonto & strFileExtension
 
                         ' With the HTML Export target, Database is a directory and the table name
                         ' becomes the file name. This writes strFileNameOnly inside
@@ -255,7 +255,7 @@ Partial Public Class frmMain
                         ' readings, then cone index.
                         strTextContent = My.Computer.FileSystem.ReadAllText(gstrAppPath & "TEMP0001\" & strFileNameOnly)
                         My.Computer.FileSystem.WriteAllText(strTempFilePath, strTextContent, True)
-                        My.Computer.FileSystem.DeleteFile(gstrAppPath & "TEMP0001\" & strFileNameOnly, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
+                        My.Computer.FileSystem.DeleteFile(gstrAppPath & "TEMP0001\" & strFileNameOnly)
                         My.Computer.FileSystem.DeleteDirectory(gstrAppPath & "TEMP0001", Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
 
                         My.Computer.FileSystem.CreateDirectory(gstrAppPath & "TEMP0001")
@@ -284,7 +284,7 @@ Partial Public Class frmMain
                                         "</HTML>"
                         strTextContent = strTextContent & strHTML_Footer
                         My.Computer.FileSystem.WriteAllText(strTempFilePath, strTextContent, True)
-                        My.Computer.FileSystem.DeleteFile(gstrAppPath & "\TEMP0001\" & strFileNameOnly, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
+                        My.Computer.FileSystem.DeleteFile(gstrAppPath & "\TEMP0001\" & strFileNameOnly)
 
 
                         My.Computer.FileSystem.DeleteDirectory(gstrAppPath & "TEMP0001", Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
