@@ -104,15 +104,8 @@ End Class
 ''' </summary>
 Friend Module AmostrasTeste
 
-    Private ReadOnly mSemente As String = _
-        "DELETE FROM Amostragens; DELETE FROM Aquisicoes; DELETE FROM Equipamento; DELETE FROM Poligono; DELETE FROM Coord_Final;" & _
-        "INSERT INTO Equipamento (EqIndex, EqId, Nome, Descricao, Versao) VALUES (1, 7, 'PD-7', 'Datalogger de penetrômetro PD-7', 1);" & _
-        "INSERT INTO Amostragens VALUES (1, 3, 'Ponto 1', 1, '2024-03-05 10:20:00', 2230.5, 'S', '2230.5000', -22.508333, '22° 30'' 30.00"" S', 4710.25, 'W', '04710.2500', -47.170833, '47° 10'' 15.00"" W', 10, 150, 1162790.7, 11.86, 20, '0', 1.1, 205000.5, 7509000.5, '23K');" & _
-        "INSERT INTO Amostragens VALUES (2, 2, 'Ponto 2', 2, '2024-03-05 10:25:00', 2230.6, 'S', '2230.6000', -22.51, '22° 30'' 36.00"" S', 4710.3, 'W', '04710.3000', -47.171667, '47° 10'' 18.00"" W', 15, 200, 619195.0, 6.31, 15, '1', 0.9, 204990.1, 7508981.2, '23K');" & _
-        "INSERT INTO Aquisicoes VALUES (1, 1, 0, 50, 387596.9, 3.95), (1, 2, 10, 120, 930232.6, 9.49), (1, 3, 20, 150, 1162790.7, 11.86);" & _
-        "INSERT INTO Aquisicoes VALUES (2, 1, 0, 80, 247678.0, 2.53), (2, 2, 15, 200, 619195.0, 6.31);" & _
-        "INSERT INTO Poligono (Indice, CoordX, CoordY) VALUES (1, 204980.0, 7508970.0), (2, 205010.0, 7508970.0), (3, 205010.0, 7509010.0);" & _
-        "INSERT INTO Coord_Final VALUES (1, -47.17, -22.508, 0, 0, 204985.0, 7508975.0, 1.0, 0, 0, 0), (2, -47.171, -22.509, 10, 0, 204995.0, 7508975.0, 1.05, 0, 1, 0);"
+    ' The seed tests/Data/amostras.sql holds the rows the program's own upload writes.
+    Private ReadOnly mSemente As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../Data/amostras.sql")
 
     Private Function Banco() As String
         Return Mod_Geral.gstrAppPath.Replace("\", "/") & "EvdaVia_Trab.mdb"
@@ -125,7 +118,7 @@ Friend Module AmostrasTeste
         Executa(Sub()
                     Using cn As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & Banco()), cmd As Mono.Data.Sqlite.SqliteCommand = cn.CreateCommand()
                         cn.Open()
-                        cmd.CommandText = mSemente
+                        cmd.CommandText = "DELETE FROM Amostragens; DELETE FROM Aquisicoes; DELETE FROM Equipamento; DELETE FROM Poligono; DELETE FROM Coord_Final;" & IO.File.ReadAllText(mSemente)
                         cmd.ExecuteNonQuery()
                     End Using
                     gobjFileStatus.FileOpened = True

@@ -26,7 +26,7 @@ Public Class RelatorioTests
                     EvdaVia.My.MyProject.Forms.frmMain._tbToolBar_Print.PerformClick()
                     Dim frm = EvdaVia.My.MyProject.Forms.frmRelatorio
                     Try
-                        Assert.Equal({"Amostragens", "Ponto 1", "Ponto 2"}, frm.cmbSelect.Items.Cast(Of Object).Select(Function(o) CStr(o)).ToArray())
+                        Assert.Equal({"Amostragens", "Aquis: 1", "Aquis: 2", "Aquis: 3"}, frm.cmbSelect.Items.Cast(Of Object).Select(Function(o) CStr(o)).ToArray())
                         Dim rel = frm.crpViewer.ReportSource
                         Assert.IsType(Of crpAmostragem)(rel)
                         Assert.Equal("campo.pnt", Texto(rel, "txtArquivo"))
@@ -34,27 +34,27 @@ Public Class RelatorioTests
                         Assert.Equal("1", Texto(rel, "txtVersao"))
                         Assert.Contains("Equipamento: PD-7 Versão: 1", Cabecalho(frm.crpViewer))
                         Dim amostras As DataGridView = Grades(frm.crpViewer).Single()
-                        Assert.Equal(2, amostras.Rows.Count)
-                        Assert.Equal("Ponto 2", amostras.Rows(1).Cells("NomePonto").Value)
+                        Assert.Equal(3, amostras.Rows.Count)
+                        Assert.Equal("Aquis: 2", amostras.Rows(1).Cells("NomePonto").Value)
 
                         frm.cmbSelect.SelectedIndex = 2
                         rel = frm.crpViewer.ReportSource
                         Assert.IsType(Of crpAquisicoes)(rel)
-                        Assert.Equal("Ponto 2", Texto(rel, "txtNomeAmostra"))
+                        Assert.Equal("Aquis: 2", Texto(rel, "txtNomeAmostra"))
                         Assert.Equal("2", Texto(rel, "txtNumAmostra"))
-                        Assert.Equal(CStr(New DateTime(2024, 3, 5, 10, 25, 0)), Texto(rel, "txtDataHora"))
+                        Assert.Equal(CStr(New DateTime(2024, 3, 14)), Texto(rel, "txtDataHora"))
                         Assert.Equal("Automática", Texto(rel, "txtTipoAmostragem"))
-                        Assert.Equal("22° 30' 36.00"" S", Texto(rel, "txtLatitude"))
-                        Assert.Equal("47° 10' 18.00"" W", Texto(rel, "txtLongitude"))
-                        Assert.Equal("2", Texto(rel, "txtTipoCone"))
-                        Assert.Equal("15[mm]", Texto(rel, "txtProfMax"))
-                        Assert.Equal("15[mm]", Texto(rel, "txtIntervaloAqui"))
-                        Assert.Equal("15[mm]", Texto(rel, "txtProfRPMax"))
-                        Assert.Equal("619195[MPa]", Texto(rel, "txtRPMax"))
-                        Assert.Contains("Amostra: 2 Ponto 2", Cabecalho(frm.crpViewer))
+                        Assert.Equal("22°42'32.19""S", Texto(rel, "txtLatitude"))
+                        Assert.Equal("47°38'06.31""W", Texto(rel, "txtLongitude"))
+                        Assert.Equal("1", Texto(rel, "txtTipoCone"))
+                        Assert.Equal("425[mm]", Texto(rel, "txtProfMax"))
+                        Assert.Equal("25[mm]", Texto(rel, "txtIntervaloAqui"))
+                        Assert.Equal("175[mm]", Texto(rel, "txtProfRPMax"))
+                        Assert.Equal("3.411[MPa]", Texto(rel, "txtRPMax"))
+                        Assert.Contains("Amostra: 2 Aquis: 2", Cabecalho(frm.crpViewer))
                         Dim leituras As DataGridView = Grades(frm.crpViewer).Single()
-                        Assert.Equal({15, 0}, leituras.Rows.Cast(Of DataGridViewRow).Select(Function(r) CInt(r.Cells("Profundidade").Value)).ToArray())
-                        Assert.Equal(6.31, CDbl(leituras.Rows(0).Cells("RP_Kg").Value), 6)
+                        Assert.Equal(Enumerable.Range(0, 18).Select(Function(i) -25 * i).ToArray(), leituras.Rows.Cast(Of DataGridViewRow).Select(Function(r) CInt(r.Cells("Profundidade").Value)).ToArray())
+                        Assert.Equal(5.5386, CDbl(leituras.Rows(0).Cells("RP_Kg").Value), 6)
                     Finally
                         frm.Close()
                     End Try
@@ -73,9 +73,9 @@ Public Class RelatorioTests
                         Assert.IsType(Of crpExportAmostras)(frm.CrystalReportViewer1.ReportSource)
                         Dim tabelas As List(Of DataGridView) = Grades(frm.CrystalReportViewer1)
                         Assert.Equal(2, tabelas.Count)
-                        Assert.Equal({"Ponto 1", "Ponto 2"}, tabelas(0).Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("NomePonto").Value)).ToArray())
+                        Assert.Equal({"Aquis: 1", "Aquis: 2", "Aquis: 3"}, tabelas(0).Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("NomePonto").Value)).ToArray())
                         Assert.Equal(AmostrasTeste.Coluna("SELECT RP_Pa FROM Aquisicoes").Count, tabelas(1).Rows.Count)
-                        Assert.Equal({1, 1, 1, 2, 2}, tabelas(1).Rows.Cast(Of DataGridViewRow).Select(Function(r) CInt(r.Cells("Index_Amostra").Value)).ToArray())
+                        Assert.Equal({16, 18, 20}, tabelas(1).Rows.Cast(Of DataGridViewRow).GroupBy(Function(r) CInt(r.Cells("Index_Amostra").Value)).Select(Function(g) g.Count()).ToArray())
                     Finally
                         frm.Close()
                     End Try
