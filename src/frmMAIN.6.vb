@@ -71,7 +71,7 @@ Partial Public Class frmMain
 
                 ' For "C:\Data\site.pnt", the last segment "site.pnt" becomes the file name, and
                 ' the loop below rebuilds "C:\Data\" as the folder.
-                pstrFileTestExt = strDirName.Split("\"c)
+                pstrFileTestExt = strDirName.Split("\"c, "/"c)
                 pintUpperBoundArray = pstrFileTestExt.GetUpperBound(0)
                 pstrFileName = pstrFileTestExt(pintUpperBoundArray)
 
@@ -417,7 +417,7 @@ Partial Public Class frmMain
         Dim pintLooplocal2 As Short = 0
         Dim pstrFileTestExt() As String
         Dim pstrFileName2 As String = ""
-        pstrFileTestExt = pstrFileName.Split("\"c)
+        pstrFileTestExt = pstrFileName.Split("\"c, "/"c)
         pintLooplocal2 = pstrFileTestExt.GetUpperBound(0)
         pstrFileName2 = pstrFileTestExt(pintLooplocal2)
         Dim pstrFilePath As String

@@ -53,7 +53,7 @@ Partial Public Class frmMain
         strLastFilePath = gobjFileStatus.FilePath
         ' The last part of the path is the name shown in the status bar, e.g. "C:\Data\run1.pnt"
         ' gives "run1.pnt".
-        arrFileName = strFileNameUserFriendly.Split("\")
+        arrFileName = strFileNameUserFriendly.Split("\"c, "/"c)
         i = arrFileName.GetUpperBound(0)
         strFileNameUserFriendly = arrFileName(i)
         ' The working database must be closed before it is copied, and reopened after, so that
@@ -216,7 +216,7 @@ Tratarro:
             strLastFilePath = gstrAppPath & "EvdaVia_Trab.mdb"
             strFilePath = gobjFileStatus.FilePath
             strFresp = Dir(strFilePath, vbNormal)
-            arrFileName = strFileNameUserFriendly.Split("\")
+            arrFileName = strFileNameUserFriendly.Split("\"c, "/"c)
             i = arrFileName.GetUpperBound(0)
             strAux = arrFileName(i)
             fExists = My.Computer.FileSystem.FileExists(strFileNameUserFriendly)

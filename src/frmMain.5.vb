@@ -135,7 +135,7 @@ Err_mnuHistoryFilePath0_Click:
 
                 ' For "C:\Data\site.pnt", lstrNome is "site.pnt" and lstrPath is "C:\Data\".
                 ' Splitting on "." keeps the text before the first dot, so "a.b.pnt" gives "a".
-                larrSplitPath = lstrFileName.Split("\")
+                larrSplitPath = lstrFileName.Split("\"c, "/"c)
                 lintLastPoint = larrSplitPath.GetUpperBound(0)
                 lstrNome = larrSplitPath(lintLastPoint)
                 stBarTitle.Text = lstrNome

@@ -64,3 +64,93 @@ Public Module Programa
     End Sub
 
 End Module
+
+''' <summary>
+''' Samples in the work file, as after an upload from the device.
+''' </summary>
+Friend Module AmostrasTeste
+
+    ' The seed tests/Data/amostras.sql holds the rows the program's own upload writes.
+    Private ReadOnly mSemente As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../Data/amostras.sql")
+
+    Private Function Banco() As String
+        Return Mod_Geral.gstrAppPath.Replace("\", "/") & "EvdaVia_Trab.mdb"
+    End Function
+
+    ''' <summary>
+    ''' Fills the work file with the samples and sets the file state an upload leaves.
+    ''' </summary>
+    Friend Sub Carrega()
+        Executa(Sub()
+                    Semeia(Banco())
+                    gobjFileStatus.FileOpened = True
+                    gobjFileStatus.FileSaved = False
+                    gobjFileStatus.Modified = False
+                    EvdaVia.My.MyProject.Forms.frmMain.Sub_EnableMenusStart(True)
+                    EvdaVia.My.MyProject.Forms.frmMain.Sub_IndicarMudanca(True)
+                End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Puts the seed's samples into the database file pBanco in place of its own.
+    ''' </summary>
+    Friend Sub Semeia(ByVal pBanco As String)
+        Using cn As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & pBanco), cmd As Mono.Data.Sqlite.SqliteCommand = cn.CreateCommand()
+            cn.Open()
+            cmd.CommandText = "DELETE FROM Amostragens; DELETE FROM Aquisicoes; DELETE FROM Equipamento; DELETE FROM Poligono; DELETE FROM Coord_Final;" & IO.File.ReadAllText(mSemente)
+            cmd.ExecuteNonQuery()
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' The values of the first column of a query on the work file.
+    ''' </summary>
+    Friend Function Coluna(ByVal sql As String, Optional ByVal pBanco As String = Nothing) As List(Of Object)
+        Dim valores As New List(Of Object)
+        Using cn As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & If(pBanco, Banco())), cmd As Mono.Data.Sqlite.SqliteCommand = cn.CreateCommand()
+            cn.Open()
+            cmd.CommandText = sql
+            Using r = cmd.ExecuteReader()
+                While r.Read()
+                    valores.Add(r.GetValue(0))
+                End While
+            End Using
+        End Using
+        Return valores
+    End Function
+
+    ''' <summary>
+    ''' An empty folder of its own for a test's files.
+    ''' </summary>
+    Friend Function Pasta(Optional ByVal pNome As String = "exportacao") As String
+        Dim nome As String = IO.Path.Combine(IO.Path.GetTempPath(), pNome) & "/"
+        If IO.Directory.Exists(nome) Then IO.Directory.Delete(nome, True)
+        IO.Directory.CreateDirectory(nome)
+        Return nome
+    End Function
+
+    ''' <summary>
+    ''' Answers the next file dialog the program shows (Mono's own dialog form): picks the file type
+    ''' at FilterIndex pTipo and the name pArquivo, then Save; with no name, Cancel. Call it on the
+    ''' UI thread just before the click that opens the dialog.
+    ''' </summary>
+    Friend Sub RespondeDialogo(ByVal pArquivo As String, ByVal pTipo As Integer)
+        Dim privado As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        Dim tmr As New Timer With {.Interval = 100}
+        AddHandler tmr.Tick, Sub()
+                                 Dim frm As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.GetType().Name = "DialogForm" AndAlso f.Visible)
+                                 If frm Is Nothing Then Exit Sub
+                                 tmr.Dispose()
+                                 If pArquivo Is Nothing Then
+                                     frm.DialogResult = DialogResult.Cancel
+                                     Exit Sub
+                                 End If
+                                 Dim dlg As Object = frm.GetType().GetField("owner", privado).GetValue(frm)
+                                 CType(GetType(FileDialog).GetField("fileTypeComboBox", privado).GetValue(dlg), ComboBox).SelectedIndex = pTipo - 1
+                                 CType(GetType(FileDialog).GetField("fileNameComboBox", privado).GetValue(dlg), ComboBox).Text = pArquivo
+                                 CType(GetType(FileDialog).GetField("openSaveButton", privado).GetValue(dlg), Button).PerformClick()
+                             End Sub
+        tmr.Start()
+    End Sub
+
+End Module
