@@ -467,13 +467,13 @@ Public Class frmOnline
                                         larrItemDtGrd = New String() {lintConta.ToString, lstrNomeEquip, "DLG", lstrVersaoFirm, lRsetSerialNum.ToString, lstrDescrConfig, lstrDataHora, lintTotEnsaio.ToString}
                                         larrConfiguration = larrItemDtGrd
 
-                                        ' Name lookup on the column collection ignores case, so
-                                        ' "Tot_ensaio" and "id" match the designer columns.
-                                        dgViewScan.Columns("Tot_ensaio").Visible = True
+                                        ' Columns are looked up by their designer names, spelled
+                                        ' as there (Mono's lookup is case-sensitive).
+                                        dgViewScan.Columns("Tot_Ensaio").Visible = True
                                         dgViewScan.Columns("Configuration").Visible = False
                                         dgViewScan.Columns("DataHora").Visible = False
 
-                                        dgViewScan.Columns("id").Width = 35
+                                        dgViewScan.Columns("ID").Width = 35
                                         dgViewScan.Columns("TipoEquip").Width = 100
                                         dgViewScan.Columns("Fabricante").Width = 90
                                         dgViewScan.Columns("FirmwareVersion").Width = 90
@@ -484,7 +484,7 @@ Public Class frmOnline
                                         ' gets no value.
                                         larrItemDtGrd = New String() {lintConta.ToString, lstrNomeEquip, "DLG", lstrVersaoFirm, lRsetSerialNum.ToString, lstrDescrConfig, lstrDataHora}
                                         larrConfiguration = larrItemDtGrd
-                                        dgViewScan.Columns("Tot_ensaio").Visible = False
+                                        dgViewScan.Columns("Tot_Ensaio").Visible = False
                                     End If
 
                                     ' The array order must match the column order, from ID to
@@ -492,9 +492,9 @@ Public Class frmOnline
                                     dgViewScan.Rows.Add(larrConfiguration)
 
                                     ' Focaliza o último item exibido na grid.
-                                    dgViewScan.FirstDisplayedScrollingRowIndex = dgViewScan.Rows.GetLastRow(DataGridViewElementStates.None)
-                                    dgViewScan.Rows(dgViewScan.Rows.GetLastRow(DataGridViewElementStates.None)).Selected = True
-                                    dgViewScan.Rows(dgViewScan.Rows.GetLastRow(DataGridViewElementStates.None)).Cells(1).Selected = True
+                                    dgViewScan.FirstDisplayedScrollingRowIndex = dgViewScan.Rows.GetLastRow(DataGridViewElementStates.Visible)
+                                    dgViewScan.Rows(dgViewScan.Rows.GetLastRow(DataGridViewElementStates.Visible)).Selected = True
+                                    dgViewScan.Rows(dgViewScan.Rows.GetLastRow(DataGridViewElementStates.Visible)).Cells(1).Selected = True
                                     If lIdEquipamento = 7 Or lIdEquipamento = 8 Then
                                         cmdEraseMemory.Enabled = True
                                     End If

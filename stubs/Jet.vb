@@ -315,6 +315,14 @@ Namespace Global.DAO
             Return Convert.ChangeType(valor, tipo)
         End Function
 
+        ' A text written to a Date field, as Jet takes it: a date in the system's order, else day
+        ' first (as OLE reads an impossible month); text that is no date is Jet's conversion error.
+        Friend Shared Function ParaData(ByVal texto As String) As DateTime
+            Dim data As DateTime
+            If DateTime.TryParse(texto, data) OrElse DateTime.TryParse(texto, New Globalization.CultureInfo("pt-BR"), Globalization.DateTimeStyles.None, data) Then Return data
+            Throw New InvalidCastException("Data type conversion error.")
+        End Function
+
         ' A value as Jet stores it: Yes/No as -1/0, dates as text.
         Friend Shared Function ParaGravar(ByVal valor As Object) As Object
             If valor Is Nothing Then Return DBNull.Value
@@ -691,6 +699,9 @@ Namespace Global.DAO
             End Get
             Set(ByVal valor As Object)
                 If mModo = 0 Then Throw New InvalidOperationException("Update or CancelUpdate without AddNew or Edit.")
+                If TypeOf valor Is String AndAlso mDados.Columns(ordem).DataType Is GetType(DateTime) Then valor = JetSqlite.ParaData(CStr(valor))
+                ' A Currency field keeps four decimal places.
+                If mDados.Columns(ordem).DataType Is GetType(Decimal) AndAlso IsNumeric(valor) Then valor = Math.Round(CDec(valor), 4)
                 mBuffer(ordem) = valor
                 mMudou(ordem) = True
             End Set
