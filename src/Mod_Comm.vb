@@ -1033,7 +1033,8 @@ Sub_Err1:
             Try
                 intBytesRead = SerialPort.Read(ReadBuffer, 0, ReadBuffer.Length)
             Catch ex As Exception
-                intBytesRead = ReadBuffer.Length
+                ' Nothing arrived: no bytes, so the callers see no answer (not a bad CRC).
+                intBytesRead = 0
                 System.Diagnostics.Debug.Print("Host no response")
             End Try
 

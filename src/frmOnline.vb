@@ -809,7 +809,7 @@ Public Class frmOnline
 
         For lintId = 0 To CInt(dgViewScan.CurrentRow.Cells.Count - 1)
             Windows.Forms.Application.DoEvents()
-            If Len(dgViewScan.CurrentRow.Cells(lintId).Value.ToString) > 0 Then
+            If Len(CStr(dgViewScan.CurrentRow.Cells(lintId).Value)) > 0 Then
                 gArrayScan(lintId) = dgViewScan.CurrentRow.Cells(lintId).Value.ToString
             Else
                 gArrayScan(lintId) = ""
@@ -1012,7 +1012,7 @@ Erro_local:
 
         For lintId = 0 To CInt(dgViewScan.CurrentRow.Cells.Count - 1)
             Windows.Forms.Application.DoEvents()
-            If Len(dgViewScan.CurrentRow.Cells(lintId).Value.ToString) > 0 Then
+            If Len(CStr(dgViewScan.CurrentRow.Cells(lintId).Value)) > 0 Then
                 gArrayScan(lintId) = dgViewScan.CurrentRow.Cells(lintId).Value.ToString
             Else
                 gArrayScan(lintId) = ""

@@ -9,6 +9,7 @@ OUT=TestResults; mkdir -p "$OUT" scratch/tmp; rm -f "$OUT/xunit.xml"
 export TMPDIR="$PWD/scratch/tmp" MONO_IOMAP=all LC_CTYPE=pt_BR.ISO-8859-1
 export MONO_CRASH_NOFILE=1 MONO_DEBUG=no-gdb-backtrace
 
+dotnet build ../stubs/DeviceSim/DeviceSim.vbproj -nologo -v q > "$OUT/build-devicesim.log" 2>&1 || { tail -20 "$OUT/build-devicesim.log"; echo "0 passed, 1 failed"; exit 1; }
 dotnet build "$PROJ" -nologo -v q > "$OUT/build.log" 2>&1 || { grep -E "error" "$OUT/build.log" | sort -u | head -50; echo "0 passed, 1 failed"; exit 1; }
 RUNNER="$(dotnet msbuild "$PROJ" -nologo -getProperty:Pkgxunit_runner_console)/tools/net48"
 [ -f "$RUNNER/xunit.console.exe" ] || { echo "xunit.console.exe not found in $RUNNER"; echo "0 passed, 1 failed"; exit 1; }
