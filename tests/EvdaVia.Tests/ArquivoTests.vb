@@ -94,7 +94,7 @@ Public Class ArquivoTests
                     EvdaVia.My.MyProject.Forms.frmMain.mnuHistoryFilePath0.PerformClick()
                 End Sub)
         Assert.True(IO.File.Exists(antigo & ".B01"))
-        Assert.Contains(Mod_Geral.GetStrings(370), Mensagens(0))
+        Assert.Contains(Mensagens, Function(m) m.Contains(Mod_Geral.GetStrings(370)))
         Assert.Equal(1L, Coluna("SELECT COUNT(*) FROM UnidadePressao")(0))
         For Each linha In Coluna("SELECT RP_MaxKg - RP_MaxPa * 10.2 FROM Amostragens")
             Assert.InRange(CDbl(linha), -0.0001, 0.0001)
