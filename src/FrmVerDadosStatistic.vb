@@ -20,7 +20,7 @@ Public Class FrmVerDadosStatistic
         da.SelectCommand = cmd
         da.Fill(tab)
         dgDados.DataSource = tab
-        Me.Text = Me.Text & " " & intProfIni & " - " & intProfFim
+        Me.Text = Me.Text & " " & intIntervalo * intProfIni & " - " & intIntervalo * intProfFim & " mm"
     End Sub
 
 End Class

@@ -377,7 +377,7 @@ Partial Public Class frmPreference
         End If
     End Sub
 
-    Private Sub frmPreference_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub frmPreference_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         conn.Close()
     End Sub
 End Class

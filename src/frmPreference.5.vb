@@ -12,7 +12,7 @@ Partial Public Class frmPreference
     ''' Loads every preference tab from the working database. With no file open, the whole tab
     ''' control is disabled and nothing is read.
     ''' </summary>
-    Private Sub frmPreference_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmPreference_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
          'Verifica se o arquivo PBD tinha sido aberto no módulo de menu
         If gobjFileStatus.FileOpened = False Then
             Me.tabGeral.Enabled = False
@@ -495,7 +495,9 @@ Partial Public Class frmPreference
                 If Me.nUDMaxVizinhos.Maximum < gintNumVizihos Then
                     gintNumVizihos = Me.nUDMaxVizinhos.Maximum
                 Else
-                    Me.nUDMaxVizinhos.Value = gintNumVizihos
+                    ' A count left below the control's minimum by a file of one or two samples
+                    ' starts at the minimum.
+                    Me.nUDMaxVizinhos.Value = Math.Max(CDec(gintNumVizihos), Me.nUDMaxVizinhos.Minimum)
                 End If
             End If
             ' Whichever branch ran, the global is taken back from the control, so gintNumVizihos
@@ -550,7 +552,6 @@ Partial Public Class frmPreference
         dgVCoord.Columns(0).ReadOnly = True
         conn.Close()
         conn.Dispose()
-        daCoord.Dispose()
     End Sub
 
 

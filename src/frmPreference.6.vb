@@ -397,6 +397,100 @@ Partial Public Class frmPreference
     End Sub
 
     ''' <summary>
+    ''' Escolhe a cor de pPicture como cmdPAmostrados_Click e devolve a cor que ela mostra.
+    ''' </summary>
+    Private Function FunCorEscolhida(ByVal pPicture As PictureBox) As Color
+        Dim vobjFrmDialog As New ColorDialog
+        vobjFrmDialog.AllowFullOpen = True
+        vobjFrmDialog.Color = pPicture.BackColor
+
+        If vobjFrmDialog.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
+            pPicture.BackColor = Color.FromArgb(vobjFrmDialog.Color.A, vobjFrmDialog.Color.R, vobjFrmDialog.Color.G, vobjFrmDialog.Color.B)
+        End If
+        ' Released here: under Mono a dialog left to the finalizer fails when the program ends.
+        vobjFrmDialog.Dispose()
+        Me.Refresh()
+        Return pPicture.BackColor
+    End Function
+
+    ' As cores das faixas ficam em gStrucGraficoIsolinhas, de onde cmdOk_Click as grava.
+    Private Sub cmdCorRange1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdCorRange1.Click
+        gStrucGraficoIsolinhas.CorFundoRange1 = FunCorEscolhida(picColorRange1)
+    End Sub
+
+    Private Sub cmdCorRange2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdCorRange2.Click
+        gStrucGraficoIsolinhas.CorFundoRange2 = FunCorEscolhida(picColorRange2)
+    End Sub
+
+    Private Sub cmdCorRange3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdCorRange3.Click
+        gStrucGraficoIsolinhas.CorFundoRange3 = FunCorEscolhida(picColorRange3)
+    End Sub
+
+    Private Sub cmdCorRange4_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdCorRange4.Click
+        gStrucGraficoIsolinhas.CorFundoRange4 = FunCorEscolhida(picColorRange4)
+    End Sub
+
+    ' FunblnEditaMarcador lê a cor do marcador de picMar1Color.
+    Private Sub cmdCorMarc1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdCorMarc1.Click
+        FunCorEscolhida(picMar1Color)
+    End Sub
+
+    ''' <summary>
+    ''' Mostra a próxima faixa escondida (no máximo 4), com as regras de botões de frmPreference_Load.
+    ''' A cor da nova faixa é a que a tela mostra.
+    ''' </summary>
+    Private Sub cmdAdd_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdAdd.Click
+        If Not gbRange1.Visible Then
+            gbRange1.Visible = True
+            gStrucGraficoIsolinhas.CorFundoRange1 = picColorRange1.BackColor
+        ElseIf Not gbRange2.Visible Then
+            gbRange2.Visible = True
+            gStrucGraficoIsolinhas.CorFundoRange2 = picColorRange2.BackColor
+        ElseIf Not gbRange3.Visible Then
+            gbRange3.Visible = True
+            gStrucGraficoIsolinhas.CorFundoRange3 = picColorRange3.BackColor
+        Else
+            gbRange4.Visible = True
+            gStrucGraficoIsolinhas.CorFundoRange4 = picColorRange4.BackColor
+            cmdAdd.Enabled = False
+        End If
+        cmdRetirar.Enabled = True
+    End Sub
+
+    ''' <summary>
+    ''' Esconde a última faixa mostrada; com nenhuma, só resta adicionar.
+    ''' </summary>
+    Private Sub cmdRetirar_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdRetirar.Click
+        If gbRange4.Visible Then
+            gbRange4.Visible = False
+        ElseIf gbRange3.Visible Then
+            gbRange3.Visible = False
+        ElseIf gbRange2.Visible Then
+            gbRange2.Visible = False
+        Else
+            gbRange1.Visible = False
+            cmdRetirar.Enabled = False
+        End If
+        cmdAdd.Enabled = True
+    End Sub
+
+    Private Sub gbMarkLatitude_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles gbMarkLatitude.Enter
+
+    End Sub
+
+    Private Sub gbRange3_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles gbRange3.Enter
+
+    End Sub
+
+    Private Sub lblRange1Min_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblRange1Min.Click
+
+    End Sub
+
+    Private Sub nUDRange3Max_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles nUDRange3Max.ValueChanged
+
+    End Sub
+
+    ''' <summary>
     ''' Only -1 reports a failure. Any other result is accepted without a message.
     ''' </summary>
     Private Sub cls_CalcRP_Concluido(ByVal Resultado As Short) Handles cls_CalcRP.Concluido

@@ -342,7 +342,6 @@ Partial Class frmPreference
         Me.cmdRetirar.TabIndex = 5
         Me.cmdRetirar.Text = "Retirar"
         Me.cmdRetirar.UseVisualStyleBackColor = True
-        Me.cmdRetirar.Visible = False
         '
         'cmdAdd
         '

@@ -67,17 +67,17 @@ Partial Public Class frmPreference
 	''' Fill and Update open a closed connection themselves and close it again afterwards, but leave
 	''' an already open one open. Direct command execution needs the connection opened first.
 	''' </summary>
-	Private conn As System.Data.OleDb.OleDbConnection
+	Private conn As New System.Data.OleDb.OleDbConnection
 	''' <summary>
 	''' OleDb commands bind parameters by their order in the collection, not by name, so each ?
 	''' placeholder must match the order in which parameters are added.
 	''' </summary>
-	Private cmd As System.Data.OleDb.OleDbCommand
+	Private cmd As New System.Data.OleDb.OleDbCommand
 	''' <summary>
 	''' Update on a data adapter writes each added, changed or deleted row with the matching insert,
 	''' update or delete command. A row change whose command is not set makes Update throw
 	''' InvalidOperationException.
 	''' </summary>
-	Private daCoord As System.Data.OleDb.OleDbDataAdapter
-	Private dsCoord As DataSet
+	Private daCoord As New System.Data.OleDb.OleDbDataAdapter
+	Private dsCoord As New DataSet
 End Class

@@ -48,6 +48,10 @@ Public Module Programa
         ui.IsBackground = True
         ui.Start()
         pronto.WaitOne()
+        ' The main window is released on its own thread when the tests end: left to the finalizer,
+        ' a painted control's back buffer (e.g. the status bar's RP progress bar) makes Mono's
+        ' X11 layer throw there and the run ends with no results.
+        AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() mfrmPrincipal.Invoke(New MethodInvoker(Sub() mfrmPrincipal.Dispose()))
     End Sub
 
     ''' <summary>
