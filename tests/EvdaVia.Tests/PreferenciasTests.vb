@@ -60,6 +60,17 @@ Public Class PreferenciasTests
     End Sub
 
     ''' <summary>
+    ''' The seed again with the blank file's preferences and the start's neighbour count, for the
+    ''' tests that follow.
+    ''' </summary>
+    Private Shared Sub RepoePreferencias()
+        Executa(Sub()
+                    AbreAmostras()
+                    gintNumVizihos = 4
+                End Sub)
+    End Sub
+
+    ''' <summary>
     ''' Answers the next colour dialog as a user picking pCor and pressing OK (run on the program's
     ''' thread before the click that opens it).
     ''' </summary>
@@ -143,6 +154,7 @@ Public Class PreferenciasTests
                     Assert.Equal("-160 mm", frm.lblValorProfundidade2.Text)
                     frm.Close()
                 End Sub)
+        RepoePreferencias()
     End Sub
 
     <Fact>
@@ -184,6 +196,7 @@ Public Class PreferenciasTests
                     Assert.Equal(102D, frm.nUDRange4Max.Value)
                     frm.Close()
                 End Sub)
+        RepoePreferencias()
     End Sub
 
     <Fact>
@@ -224,6 +237,7 @@ Public Class PreferenciasTests
                     Assert.False(frm.cmdAdd.Enabled)
                     frm.Close()
                 End Sub)
+        RepoePreferencias()
     End Sub
 
     <Fact>
@@ -257,6 +271,7 @@ Public Class PreferenciasTests
                 End Sub)
         Assert.Equal(3, Consulta("SELECT * FROM CrossValidation").Rows.Count)
         Assert.Empty(Mensagens)
+        RepoePreferencias()
     End Sub
 
     <Fact>
@@ -302,10 +317,11 @@ Public Class PreferenciasTests
                     dados.Close()
                     frm.Close()
                 End Sub)
+        RepoePreferencias()
     End Sub
 
     <Fact>
-    Public Sub PreferencesWithoutFileOrWithOneSample()
+    Public Sub PreferencesWithoutFileOrWithFewSamples()
         Mensagens.Clear()
         Executa(Sub()
                     AbreAmostras()
@@ -322,9 +338,16 @@ Public Class PreferenciasTests
                     Assert.False(frm.nUDMaxVizinhos.Enabled)
                     Assert.Equal(Color.Red, frm.nUDMaxVizinhos.BackColor)
                     frm.Close()
+                    ' The count of one left by that file starts at the minimum, two, in a file of three.
+                    Assert.Equal(1, gintNumVizihos)
+                    AbreAmostras()
+                    Principal.mnuPreferencia.PerformClick()
+                    Assert.Equal(2D, Preferencias.nUDMaxVizinhos.Value)
+                    Preferencias.Close()
                 End Sub)
         Assert.Equal({"Não é possível realizar a interpolação pois a quantidade de pontos vizinhos é menor que 2."}, Mensagens)
         Mensagens.Clear()
+        RepoePreferencias()
     End Sub
 
 End Class
