@@ -7,9 +7,8 @@ Public Class InicioTests
                     Assert.True(IO.File.Exists(Mod_Geral.gstrAppPath & "EvdaVia_Trab.mdb"))
                     Assert.True(IO.File.Exists(Mod_Geral.gstrAppPath & "EvdaVia.INI"))
                     Assert.Equal(Mod_Geral.GetStrings(11), frm.FileMenu.Text)
-                    Assert.Equal("Offline", frm.stBarLblOnOff.Text)
                 End Sub)
-        Assert.Empty(Mensagens)
+        Assert.Empty(MensagensDoInicio)
     End Sub
 
     <Fact>

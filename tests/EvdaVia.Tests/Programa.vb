@@ -7,6 +7,7 @@ Public Module Programa
 
     Public Resposta As DialogResult = DialogResult.OK
     Public ReadOnly Mensagens As New List(Of String)
+    Public MensagensDoInicio As String()
     Private mfrmPrincipal As frmMain
 
     ''' <summary>
@@ -48,6 +49,7 @@ Public Module Programa
         ui.IsBackground = True
         ui.Start()
         pronto.WaitOne()
+        MensagensDoInicio = Mensagens.ToArray()
         ' The main window is released on its own thread when the tests end: left to the finalizer,
         ' a painted control's back buffer (e.g. the status bar's RP progress bar) makes Mono's
         ' X11 layer throw there and the run ends with no results.
