@@ -1,41 +1,41 @@
 Imports GraphicsServer.GSNet.Charting
 
 ''' <summary>
-''' Polygon cut (frmMontaPoligono), opened by the toolbar's Recorte Polígono button over a work file
-''' holding three samples, with clicks raised on its chart as a real click raises them.
+''' Polygon cut (frmMontaPoligono), opened by the toolbar's Recorte Polígono button over the work file
+''' with the seed's three samples, with clicks raised on its chart as a real click raises them.
 ''' </summary>
 Public Class PoligonoTests
+    Implements IDisposable
 
-    ' The device stand-in's example samples: latitude, longitude, UTM easting and northing (zone 23K, by cs2cs).
+    ' The seed's samples (tests/Data/amostras.sql): latitude, longitude, UTM easting and northing (zone 23K, by cs2cs).
     Private Shared ReadOnly Amostras As Double(,) = {
         {-22.70885, -47.6352, 229297.501, 7486305.479},
         {-22.7089416667, -47.6350866667, 229309.33, 7486295.531},
         {-22.709035, -47.6353116667, 229286.389, 7486284.781}}
 
+    Private ReadOnly mintTipoCoord As Integer = Le(Function() CInt(gStructPreferencia.TipoCoordenadas))
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Executa(Sub()
+                    If EvdaVia.My.MyProject.Forms.frmMain.MGE_CheckIsFormOpened("frmMontaPoligono") Then EvdaVia.My.MyProject.Forms.frmMontaPoligono.Close()
+                    gStrDefPolingono = Nothing
+                    gStructPreferencia.TipoCoordenadas = mintTipoCoord
+                End Sub)
+    End Sub
+
     ''' <summary>
-    ''' Puts the samples in the work file with the file state an upload leaves, sets the coordinate
-    ''' setting and opens the polygon window through its toolbar button.
+    ''' Puts the samples in the work file as an upload leaves them (then saved: no change pending),
+    ''' sets the coordinate setting and opens the polygon window through its toolbar button.
     ''' </summary>
     Private Shared Function AbrePoligono(ByVal pintTipoCoord As Integer) As frmMontaPoligono
         Mensagens.Clear()
+        Carrega()
         Executa(Sub()
                     Dim frm = EvdaVia.My.MyProject.Forms.frmMain
                     If frm.MGE_CheckIsFormOpened("frmMontaPoligono") Then EvdaVia.My.MyProject.Forms.frmMontaPoligono.Close()
-                    gdbTrab.Execute("DELETE * FROM Amostragens ;")
-                    gdbTrab.Execute("DELETE * FROM Poligono ;")
-                    For i As Integer = 0 To 2
-                        gdbTrab.Execute(String.Format(Globalization.CultureInfo.InvariantCulture,
-                            "INSERT INTO Amostragens (Index_Amostra, QtdeRegistros, NomePonto, Tipo_Cone, Latitude_Orientacao, Latitude_Decimal, " &
-                            "Longitude_Orientacao, Longitude_Decimal, IntervaloAquisicao, UTM_Easting, UTM_Northing, UTM_Zone) " &
-                            "VALUES ({0}, 16, 'Aquis: {0}', 1, 'S', {1}, 'W', {2}, 25, {3}, {4}, '23K') ;",
-                            i + 1, Amostras(i, 0), Amostras(i, 1), Amostras(i, 2), Amostras(i, 3)))
-                    Next
                     gStrDefPolingono = Nothing
                     gStructPreferencia.TipoCoordenadas = pintTipoCoord
-                    gobjFileStatus.FileOpened = True
-                    gobjFileStatus.FileSaved = False
-                    gobjFileStatus.Modified = False
-                    frm.Sub_EnableMenusStart(True)
+                    frm.Sub_IndicarMudanca(False)
                     frm._tbToolBar_RecortePoligono.PerformClick()
                 End Sub)
         Return Le(Function() EvdaVia.My.MyProject.Forms.frmMontaPoligono)
