@@ -215,8 +215,8 @@ Public Class frmStatistic
             ObjDataAdaptador_Stat.Fill(Me.tabAquisi)
 
             Me.dsStat.Tables.Add(Me.tabAquisi)
-            ' Multiplying by -1 again shows the depths as positive, as in "10 a 50 cm".
-            lblIntervalo.Text = "Intervalo: " & -1 * ProfundAjusteIni & " a " & -1 * ProfundAjusteFim & " cm"
+            ' Multiplying by -1 again shows the depths as positive, as in "10 a 50 mm".
+            lblIntervalo.Text = "Intervalo: " & -1 * ProfundAjusteIni & " a " & -1 * ProfundAjusteFim & " mm"
 
         Catch ex As Exception
 

@@ -525,8 +525,12 @@ Namespace Global.GraphicsServer.GSNet.Charting
                     Next
                 Else
                     Dim n As Integer = If(MajorTickCount > 0, MajorTickCount, 5)
+                    Dim passo As Double = (Maximo - Minimo) / n
+                    ' A mask with no decimals ("#0.") steps by whole numbers, so no two labels read the same.
+                    If LabelFormatMask <> "" AndAlso Not System.Text.RegularExpressions.Regex.IsMatch(LabelFormatMask, "\.[0#]") Then passo = Math.Ceiling(passo)
                     For i As Integer = 0 To n
-                        Dim v As Double = Minimo + i * (Maximo - Minimo) / n
+                        Dim v As Double = Minimo + i * passo
+                        If v > Maximo + passo / 1000 Then Exit For
                         valores.Add(New KeyValuePair(Of Double, String)(v, v.ToString(If(LabelFormatMask = "", "G6", LabelFormatMask))))
                     Next
                 End If
@@ -542,7 +546,17 @@ Namespace Global.GraphicsServer.GSNet.Charting
                         t += Grafico.Grid.Location.X
                         If GridLinesOn Then g.DrawLine(canetaGrade, t, area.Top, t, area.Bottom)
                         Dim y As Single = If(longe, area.Top - 4 - tamanho.Height, area.Bottom + 4)
-                        g.DrawString(par.Value, fonte, System.Drawing.Brushes.Black, t - tamanho.Width / 2, y)
+                        If LabelProperties.RotateAngle <> 0 Then
+                            ' A turned label hangs from its tick: clockwise turns (30) start there, the others (270) end there.
+                            Dim estado As System.Drawing.Drawing2D.GraphicsState = g.Save()
+                            g.TranslateTransform(t, y)
+                            g.RotateTransform(LabelProperties.RotateAngle)
+                            Dim inicio As Single = If((LabelProperties.RotateAngle + 360) Mod 360 < 180, 0, -tamanho.Width)
+                            g.DrawString(par.Value, fonte, System.Drawing.Brushes.Black, inicio, -tamanho.Height / 2)
+                            g.Restore(estado)
+                        Else
+                            g.DrawString(par.Value, fonte, System.Drawing.Brushes.Black, t - tamanho.Width / 2, y)
+                        End If
                     End If
                 Next
                 If TypeOf Me Is Axis2DLinear AndAlso CType(Me, Axis2DLinear).DisplayOriginLine AndAlso Minimo < 0 AndAlso Maximo > 0 Then

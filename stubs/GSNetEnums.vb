@@ -22,7 +22,8 @@ Namespace Global.GraphicsServer.GSNet.Charting
         Linear = 3
         Logarithmic = 4
         Off = 5
-        None = 5
+        ' No ticks: the axis and its labels are still drawn.
+        None = 6
     End Enum
     ' Near side (bottom for X, left for Y) or far side (top for X, right for Y).
     Public Enum AxisPositionType
