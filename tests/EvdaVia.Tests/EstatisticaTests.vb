@@ -1,38 +1,21 @@
+Imports Mono.Data.Sqlite
+
 Public Class EstatisticaTests
 
     ''' <summary>
-    ''' Two samples of five readings 10 mm apart, as the upload writes them (depths 0, -10 .. -40);
-    ''' the reading at depth 0 holds 50 and the other eight 2, 4, 4, 4 and 5, 5, 7, 9. The band is
-    ''' reset to the whole depth and the file state set as the end of the upload sets it.
+    ''' Loads into the work file the samples the program's own upload of DeviceSim's example memory
+    ''' writes (tests/Data/amostras.sql: three samples at 25, 25 and 20 mm intervals; Escolha_IC with
+    ''' depth indexes 0 to 19 of 20 mm) and sets the file state as the end of the upload sets it.
     ''' </summary>
-    Private Shared Sub GravaAmostras()
-        Dim valores()() As Integer = {New Integer() {50, 2, 4, 4, 4}, New Integer() {50, 5, 5, 7, 9}}
-        gdbTrab.Execute("DELETE * FROM Aquisicoes;")
-        gdbTrab.Execute("DELETE * FROM Amostragens;")
-        Dim rsAmostra As DAO.Recordset = gdbTrab.OpenRecordset("Amostragens", DAO.RecordsetTypeEnum.dbOpenDynaset)
-        Dim rsAqc As DAO.Recordset = gdbTrab.OpenRecordset("Aquisicoes", DAO.RecordsetTypeEnum.dbOpenDynaset)
-        For intAmostra As Integer = 1 To 2
-            rsAmostra.AddNew()
-            rsAmostra.Fields("Index_Amostra").Value = intAmostra
-            rsAmostra.Fields("QtdeRegistros").Value = 5
-            rsAmostra.Fields("IntervaloAquisicao").Value = 10
-            rsAmostra.Update()
-            For intReg As Integer = 1 To 5
-                rsAqc.AddNew()
-                rsAqc.Fields("Index_Amostra").Value = intAmostra
-                rsAqc.Fields("Index_Registro").Value = intReg
-                rsAqc.Fields("Profundidade").Value = -10 * (intReg - 1)
-                rsAqc.Fields("RP_N").Value = valores(intAmostra - 1)(intReg - 1)
-                rsAqc.Fields("RP_Pa").Value = valores(intAmostra - 1)(intReg - 1)
-                rsAqc.Fields("RP_Kg").Value = valores(intAmostra - 1)(intReg - 1) * 10.2
-                rsAqc.Update()
-            Next
-        Next
-        rsAmostra.Close()
-        rsAqc.Close()
+    Private Shared Sub CarregaAmostras()
+        Dim strSql As String = IO.File.ReadAllText(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../Data/amostras.sql"))
+        Using cn As New SqliteConnection("Data Source=" & gstrAppPath.Replace("\", "/") & "EvdaVia_Trab.mdb")
+            cn.Open()
+            Using cmd As New SqliteCommand("DELETE FROM Aquisicoes; DELETE FROM Amostragens; DELETE FROM Equipamento; " & strSql, cn)
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
         Dim frmMain = EvdaVia.My.MyProject.Forms.frmMain
-        frmMain.AtualizaTabelaEscolha_IC(0, 0, 0, 0, 0)
-        frmMain.InsereDadosTabelaEscolha_IC()
         frmMain.Sub_EnableMenusStart(True)
         gobjFileStatus.FileOpened = True
         gobjFileStatus.FileSaved = False
@@ -51,26 +34,26 @@ Public Class EstatisticaTests
     Public Sub StatButtonShowsBandStatisticsHistogramAndData()
         Executa(Sub()
                     Mensagens.Clear()
-                    GravaAmostras()
+                    CarregaAmostras()
                     Dim principal = EvdaVia.My.MyProject.Forms.frmMain
                     principal._tbToolBar_Stat.PerformClick()
                     Dim frm = EvdaVia.My.MyProject.Forms.frmStatistic
                     Assert.True(frm.Visible)
                     Assert.False(principal._tbToolBar_Stat.Enabled)
-                    ' Depth 0 (the 50s) lies outside the band: 8 readings from -10 to -40 mm.
-                    Assert.Equal("Intervalo: 0 a 40 mm", frm.lblIntervalo.Text)
+                    ' -380 <= Profundidade < 0: 15 + 15 + 19 readings; depth 0 and sample 2's -400 and -425 stay out.
+                    Assert.Equal("Intervalo: 0 a 380 mm", frm.lblIntervalo.Text)
                     Dim linhas() As String = frm.TextBox1.Text.Split({vbCrLf}, StringSplitOptions.RemoveEmptyEntries)
-                    Assert.Equal({"Qtde: 8", "Valor Mínimo: 2", "Valor Máximo: 9", "Intervalo: 7", "Soma: 40", "Média: 5",
-                                  "Mediana: " & 4.5, "Variância: " & 4.571, "Desvio padrão: " & 2.138,
-                                  "Assimetria: " & 0.818, "Curtose: " & 0.941}, linhas)
-                    ' Ten intervals 1.15 wide from 2 to 13.5 (1.5 x the maximum).
-                    Assert.Equal({1.0, 3, 2, 0, 1, 0, 1, 0, 0, 0}, Contagens(frm))
+                    Assert.Equal({"Qtde: 49", "Valor Mínimo: " & 0.814, "Valor Máximo: " & 3.721, "Intervalo: " & 2.907,
+                                  "Soma: " & 130.969, "Média: " & 2.673, "Mediana: " & 2.791, "Variância: " & 0.57,
+                                  "Desvio padrão: " & 0.755, "Assimetria: " & -1.004, "Curtose: " & 0.373}, linhas)
+                    ' Ten intervals from 0.814 to 5.5815 (1.5 x the maximum).
+                    Assert.Equal({5.0, 2, 3, 12, 15, 11, 1, 0, 0, 0}, Contagens(frm))
                     frm.numIntervals.Value = 5
-                    Assert.Equal({4.0, 2, 1, 1, 0}, Contagens(frm))
+                    Assert.Equal({7.0, 15, 26, 1, 0}, Contagens(frm))
                     frm.cmdVizualizarDados.PerformClick()
                     Dim dados = EvdaVia.My.MyProject.Forms.FrmVerDadosStatistic
                     Assert.True(dados.Visible)
-                    Assert.Equal(8, CType(dados.dgDados.DataSource, DataTable).Rows.Count)
+                    Assert.Equal(49, CType(dados.dgDados.DataSource, DataTable).Rows.Count)
                     dados.Close()
                     frm.cmdFechar.PerformClick()
                     Assert.True(principal._tbToolBar_Stat.Enabled)
@@ -81,13 +64,14 @@ Public Class EstatisticaTests
     <Fact>
     Public Sub BandExcludesItsStartDepthAndKeepsItsEnd()
         Executa(Sub()
-                    GravaAmostras()
-                    Dim frmMain = EvdaVia.My.MyProject.Forms.frmMain
-                    ' Depth indexes 1 to 3 of 10 mm: -30 <= Profundidade < -10, readings 3 and 4 of each sample.
-                    frmMain.AtualizaTabelaEscolha_IC(4, 0, 1, 3, 10)
+                    CarregaAmostras()
+                    ' Depth indexes 1 to 3 of 25 mm: -75 <= Profundidade < -25, i.e. -50 and -75
+                    ' (samples 1, 2) and -40 and -60 (sample 3).
+                    EvdaVia.My.MyProject.Forms.frmMain.AtualizaTabelaEscolha_IC(19, 0, 1, 3, 25)
                     Dim frm As New frmStatistic
-                    Assert.Equal("Intervalo: 10 a 30 mm", frm.lblIntervalo.Text)
-                    Assert.StartsWith("Qtde: 4" & vbCrLf & "Valor Mínimo: 4" & vbCrLf & "Valor Máximo: 7" & vbCrLf & "Intervalo: 3" & vbCrLf & "Soma: 20", frm.TextBox1.Text)
+                    Assert.Equal("Intervalo: 25 a 75 mm", frm.lblIntervalo.Text)
+                    Assert.StartsWith("Qtde: 6" & vbCrLf & "Valor Mínimo: " & 1.163 & vbCrLf & "Valor Máximo: " & 1.899 & vbCrLf &
+                                      "Intervalo: " & 0.736 & vbCrLf & "Soma: " & 9.108, frm.TextBox1.Text)
                     frm.Close()
                 End Sub)
     End Sub
