@@ -1,27 +1,4 @@
-Imports Mono.Data.Sqlite
-
 Public Class EstatisticaTests
-
-    ''' <summary>
-    ''' Loads into the work file the samples the program's own upload of DeviceSim's example memory
-    ''' writes (tests/Data/amostras.sql: three samples at 25, 25 and 20 mm intervals; Escolha_IC with
-    ''' depth indexes 0 to 19 of 20 mm) and sets the file state as the end of the upload sets it.
-    ''' </summary>
-    Private Shared Sub CarregaAmostras()
-        Dim strSql As String = IO.File.ReadAllText(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../Data/amostras.sql"))
-        Using cn As New SqliteConnection("Data Source=" & gstrAppPath.Replace("\", "/") & "EvdaVia_Trab.mdb")
-            cn.Open()
-            Using cmd As New SqliteCommand("DELETE FROM Aquisicoes; DELETE FROM Amostragens; DELETE FROM Equipamento; " & strSql, cn)
-                cmd.ExecuteNonQuery()
-            End Using
-        End Using
-        Dim frmMain = EvdaVia.My.MyProject.Forms.frmMain
-        frmMain.Sub_EnableMenusStart(True)
-        gobjFileStatus.FileOpened = True
-        gobjFileStatus.FileSaved = False
-        gobjFileStatus.Modified = False
-        frmMain.Sub_IndicarMudanca(True)
-    End Sub
 
     ''' <summary>The counts of the histogram series the chart shows.</summary>
     Private Shared Function Contagens(ByVal frm As frmStatistic) As Double()
@@ -32,9 +9,10 @@ Public Class EstatisticaTests
 
     <Fact>
     Public Sub StatButtonShowsBandStatisticsHistogramAndData()
+        ' The seed: three samples at 25, 25 and 20 mm; Escolha_IC with depth indexes 0 to 19 of 20 mm.
+        AmostrasTeste.Carrega()
         Executa(Sub()
                     Mensagens.Clear()
-                    CarregaAmostras()
                     Dim principal = EvdaVia.My.MyProject.Forms.frmMain
                     principal._tbToolBar_Stat.PerformClick()
                     Dim frm = EvdaVia.My.MyProject.Forms.frmStatistic
@@ -63,8 +41,8 @@ Public Class EstatisticaTests
 
     <Fact>
     Public Sub BandExcludesItsStartDepthAndKeepsItsEnd()
+        AmostrasTeste.Carrega()
         Executa(Sub()
-                    CarregaAmostras()
                     ' Depth indexes 1 to 3 of 25 mm: -75 <= Profundidade < -25, i.e. -50 and -75
                     ' (samples 1, 2) and -40 and -60 (sample 3).
                     EvdaVia.My.MyProject.Forms.frmMain.AtualizaTabelaEscolha_IC(19, 0, 1, 3, 25)
