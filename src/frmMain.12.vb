@@ -234,6 +234,11 @@ Partial Public Class frmMain
             MsgBox("Por favor aguarde até que seja concluído o processo de cálculo do RP.", MsgBoxStyle.Exclamation)
             Exit Sub
         End If
+        ' The grid worker has the work file closed until it ends: a second run is refused.
+        If bgwThreadFillGraficoIso.IsBusy Then
+            MsgBox(GetStrings(432 + gintLanguage), MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
 
 
         Me.fbytTipoGraficoIC = 3

@@ -2,7 +2,7 @@ Public Class frmTotalAreasRanges
 
     ''' <summary>
     ''' Adds one cell's area to the global range total for each grid point that falls inside the
-    ''' polygon. It relies on the totals being zero on entry.
+    ''' polygon (every grid point when none is defined). It relies on the totals being zero on entry.
     ''' </summary>
     Private Sub CalcArea()
         Dim vldtbConexao2 As New System.Data.OleDb.OleDbConnection
@@ -39,7 +39,7 @@ Public Class frmTotalAreasRanges
             Dim X, Y As Single
             Dim CoordPoli() As CoordPoligono
             X = dr("UTM_Easting") : Y = dr("UTM_Northing")
-            ' With no polygon defined, no point is counted and every total stays zero.
+            ' With no polygon defined, every grid point is counted.
             If Not gStrDefPolingono Is Nothing Then
                 ' Point coordinates are always read as UTM. The polygon's UTM copies are used only
                 ' when TipoCoordenadas is 1.
@@ -52,7 +52,8 @@ Public Class frmTotalAreasRanges
                 Else
                     CoordPoli = gStrDefPolingono
                 End If
-                If PointInPolygon_Coord(CoordPoli, X, Y) Then
+            End If
+                If gStrDefPolingono Is Nothing OrElse PointInPolygon_Coord(CoordPoli, X, Y) Then
                     Debug.Print("Esta dentro do polígono")
                     ' Ranges are tested in order, with the minimum included and the maximum
                     ' excluded. A value inside two ranges counts only toward the first. A value
@@ -67,7 +68,6 @@ Public Class frmTotalAreasRanges
                         gStrucUserRangesIC.Range4TotalArea += vldblArea
                     End If
                 End If
-            End If
         Next
 
         gStrucUserRangesIC.Range1TotalArea = Math.Round(gStrucUserRangesIC.Range1TotalArea, 2)

@@ -755,8 +755,8 @@ Namespace Global.Nevron.Chart.WinForm
                     Escreve(g, fz.End.ToString("0.##"), Nothing, p01.X - 75, p01.Y)
                     Escreve(g, gV0.ToString("0.##"), Nothing, p01.X - 40, p01.Y - 16)
                     Escreve(g, (gV0 + gLargV).ToString("0.##"), Nothing, p01.X - 40, Projeta(0, 1, 1).Y - 8)
-                    Escreve(g, Charts(0).Axis(StandardAxis.PrimaryX).ScaleConfigurator.Title, (p00.X + p10.X) / 2 + 10, (p00.Y + p10.Y) / 2 + 12)
-                    Escreve(g, Charts(0).Axis(StandardAxis.Depth).ScaleConfigurator.Title, (p00.X + p01.X) / 2 - 220, (p00.Y + p01.Y) / 2 + 12)
+                    Escreve(g, Charts(0).Axis(StandardAxis.PrimaryX).ScaleConfigurator.Title, p00.X + 20, p00.Y + 22)
+                    Escreve(g, Charts(0).Axis(StandardAxis.Depth).ScaleConfigurator.Title, Math.Max(2, p01.X - 40), p00.Y + 22)
                     direita = CSng(gEsq + (gSxMax - gSxMin) * gK)
                     topo = Projeta(1, 1, 1).Y
                 Else
