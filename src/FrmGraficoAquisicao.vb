@@ -56,7 +56,7 @@ Public Class frmGraficoAquisicao
 
     End Sub
 
-    Private Sub frmGraficoAquisicao_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub frmGraficoAquisicao_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         'Verifica se esta em modo editar
 
 
@@ -78,7 +78,7 @@ Public Class frmGraficoAquisicao
     End Sub
 
 
-    Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' NOTE:	These two settings must be set for the MouseHoverMarkerEvent (below) to fire
         VbChartWin1.MouseHoverReFire = True
@@ -88,6 +88,7 @@ Public Class frmGraficoAquisicao
         AddHandler VbChartWin1.MouseHoverMarkerEvent, AddressOf Chart_MouseHoverMarkerEvent
 
         VbChartWin1.Chart.RecalcLayout()
+        Sub_InicializaFormGraficoAquisicao()
     End Sub
 
     Private Sub Chart_MouseHoverMarkerEvent(ByVal sender As System.Object, ByVal e As MarkerMouseEventArgs)

@@ -47,6 +47,10 @@ Public Class frmAmostra
         VbChartWin1.Chart.RecalcLayout()
 
         Call CalcularMaxXY()
+        Call Sub_InicializaFormAmostra()
+        Call FindMinMaxSeriesValues()
+        Call FormatChart()
+        Call SetUpScroller()
 
     End Sub
 
@@ -352,15 +356,15 @@ Public Class frmAmostra
         Dim minY As Double
         thisSeries.FindMinMaxValues(SeriesComponent.Y, 0, 1000, minY, maxY)
 
-        ' The range is widened by 0.0001 on each side, but a minimum is lowered only when it is
-        ' above its threshold: 0.0001 for X and 0.001 for Y. Only series 0 and points 0 to 1000
-        ' are searched.
-        If min > 0.0001 Then
+        ' The range is widened by 0.0001 on each side, but a minimum is lowered only when its size
+        ' is above its threshold: 0.0001 for X and 0.001 for Y (negative southern and western
+        ' degrees too). Only series 0 and points 0 to 1000 are searched.
+        If Math.Abs(min) > 0.0001 Then
             min = min - 0.0001
         End If
         max = max + 0.0001
 
-        If minY > 0.001 Then
+        If Math.Abs(minY) > 0.001 Then
             minY = minY - 0.0001
         End If
         maxY = maxY + 0.0001

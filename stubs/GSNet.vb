@@ -122,7 +122,8 @@ Namespace Global.GraphicsServer.GSNet.Charting
         Public ReadOnly Property Border As New Border
         Public ReadOnly Property ChartEventsToEnable As New ChartEventsToEnable
         Public ReadOnly Property ChartTitle As New Annotation
-        Public Property ChartType As ChartType
+        ' A new chart draws lines: FrmGraficoAquisicao opens with its line option checked and the type unset.
+        Public Property ChartType As ChartType = ChartType.LineXY2D
         Public ReadOnly Property Grid As Grid
         Public ReadOnly Property GridTitles As GridTitles
         Public ReadOnly Property Legend As New Legend
@@ -259,7 +260,8 @@ Namespace Global.GraphicsServer.GSNet.Charting
             Grid.AxisY.Desenhar(g, area, Nothing)
             g.DrawRectangle(System.Drawing.Pens.Gray, area)
 
-            g.SetClip(area)
+            ' Markers centred on the plot area's edge stay whole.
+            g.SetClip(System.Drawing.Rectangle.Inflate(area, 6, 6))
             Dim larguraBarra As Single = CSng(area.Width / (Grid.AxisX.Maximo - Grid.AxisX.Minimo) * (100 - Grid.AxisX.BarGap) / 100)
             Dim base As Single = Grid.Location.Y + Grid.AxisY.TransformPoint(Math.Max(0, Grid.AxisY.Minimo))
             For Each desenho As SeriesDrawing In SeriesDrawingList
@@ -396,7 +398,7 @@ Namespace Global.GraphicsServer.GSNet.Charting
         End Property
     End Class
 
-    ' A linear axis. The range is MinAxisValueUser..MaxAxisValueUser once set, else the series' data range.
+    ' A linear axis. The range is MinAxisValueUser..MaxAxisValueUser once set, else (or when the user range is empty or reversed) the series' data range.
     Public Class AxisLinear
         Private fMinUser As Double = Double.NaN
         Private fMaxUser As Double = Double.NaN
@@ -447,7 +449,7 @@ Namespace Global.GraphicsServer.GSNet.Charting
 
         Friend ReadOnly Property Minimo As Double
             Get
-                If Not Double.IsNaN(fMinUser) Then Return fMinUser
+                If Not Double.IsNaN(fMinUser) AndAlso Not (fMaxUser <= fMinUser) Then Return fMinUser
                 Dim minimoDados, maximoDados As Double
                 FaixaDados(minimoDados, maximoDados)
                 Return minimoDados
@@ -456,7 +458,7 @@ Namespace Global.GraphicsServer.GSNet.Charting
 
         Friend ReadOnly Property Maximo As Double
             Get
-                If Not Double.IsNaN(fMaxUser) Then Return fMaxUser
+                If Not Double.IsNaN(fMaxUser) AndAlso Not (fMaxUser <= fMinUser) Then Return fMaxUser
                 Dim minimoDados, maximoDados As Double
                 FaixaDados(minimoDados, maximoDados)
                 Return maximoDados
@@ -542,7 +544,16 @@ Namespace Global.GraphicsServer.GSNet.Charting
                         t += Grafico.Grid.Location.X
                         If GridLinesOn Then g.DrawLine(canetaGrade, t, area.Top, t, area.Bottom)
                         Dim y As Single = If(longe, area.Top - 4 - tamanho.Height, area.Bottom + 4)
-                        g.DrawString(par.Value, fonte, System.Drawing.Brushes.Black, t - tamanho.Width / 2, y)
+                        If LabelProperties.RotateAngle = 0 Then
+                            g.DrawString(par.Value, fonte, System.Drawing.Brushes.Black, t - tamanho.Width / 2, y)
+                        Else
+                            ' Turned labels run from the axis outwards.
+                            Dim estado As System.Drawing.Drawing2D.GraphicsState = g.Save()
+                            g.TranslateTransform(t, If(longe, area.Top - 4, area.Bottom + 4))
+                            g.RotateTransform(LabelProperties.RotateAngle)
+                            g.DrawString(par.Value, fonte, System.Drawing.Brushes.Black, If(longe, 0, -tamanho.Width), -tamanho.Height / 2)
+                            g.Restore(estado)
+                        End If
                     End If
                 Next
                 If TypeOf Me Is Axis2DLinear AndAlso CType(Me, Axis2DLinear).DisplayOriginLine AndAlso Minimo < 0 AndAlso Maximo > 0 Then
