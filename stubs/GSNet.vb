@@ -87,7 +87,7 @@ Namespace Global.GraphicsServer.GSNet.Charting
             MouseButtons = e.Button
             ButtonState = estado
             ChartPoint = e.Location
-            SenderType = If(grafico.Grid.AreaDados.Contains(e.Location), GetType(Grid), GetType(Chart))
+            SenderType = If(grafico.Grid.NaAreaDados(e.Location), GetType(Grid), GetType(Chart))
             AxisValues = New AxisValues With {
                 .XValue = grafico.Grid.AxisX.ValorDoPixel(e.X),
                 .YValue = grafico.Grid.AxisY.ValorDoPixel(e.Y)}
@@ -236,7 +236,7 @@ Namespace Global.GraphicsServer.GSNet.Charting
 
         ' The marker under the mouse, within 5 pixels, or Nothing.
         Friend Function MarcadorEm(ByVal p As System.Drawing.Point) As MarkerMouseEventArgs
-            If Not Grid.AreaDados.Contains(p) Then Return Nothing
+            If Not Grid.NaAreaDados(p) Then Return Nothing
             For Each desenho As SeriesDrawing In SeriesDrawingList
                 For Each ponto As Single() In Pontos(desenho)
                     If Math.Abs(ponto(1) - p.X) <= 5 AndAlso Math.Abs(ponto(2) - p.Y) <= 5 Then
@@ -388,6 +388,11 @@ Namespace Global.GraphicsServer.GSNet.Charting
                 Return New System.Drawing.Rectangle(Location, Size)
             End Get
         End Property
+
+        ' Over the plot area or its edge lines, where markers of extreme values sit.
+        Friend Function NaAreaDados(ByVal p As System.Drawing.Point) As Boolean
+            Return System.Drawing.Rectangle.Inflate(AreaDados, 1, 1).Contains(p)
+        End Function
 
         ' The plot area: the grid rectangle less the axis margins, in the control's pixels.
         Friend ReadOnly Property AreaDados As System.Drawing.Rectangle

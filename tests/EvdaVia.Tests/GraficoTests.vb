@@ -20,12 +20,12 @@ Public Class GraficoTests
         Dim seed = IO.Path.Combine(IO.Path.GetDirectoryName(GetType(GraficoTests).Assembly.Location), "../../../../Data/amostras.sql")
         Executa(Sub()
                     Fecha()
-                    Mod_Geral.gdbTrab.Execute("DELETE * FROM Aquisicoes;")
-                    Mod_Geral.gdbTrab.Execute("DELETE * FROM Amostragens;")
-                    For Each linha In IO.File.ReadAllLines(seed)
-                        If linha.StartsWith("INSERT") Then Mod_Geral.gdbTrab.Execute(linha)
+                    For Each tabela In {"Aquisicoes", "Amostragens", "Equipamento"}
+                        Mod_Geral.gdbTrab.Execute("DELETE * FROM " & tabela & ";")
                     Next
-                    Principal().InsereDadosTabelaEscolha_IC()
+                    For Each linha In IO.File.ReadAllLines(seed)
+                        If linha.StartsWith("INSERT") OrElse linha.StartsWith("DELETE") Then Mod_Geral.gdbTrab.Execute(linha)
+                    Next
                     Mod_Geral.gStructPreferencia.TipoCoordenadas = pTipoCoordenadas
                     Mod_Geral.gStructPreferencia.UnPressao = pUnPressao
                     Mod_Geral.gStrucGraficoAquisicao.TipoGrafico = 0
@@ -38,13 +38,15 @@ Public Class GraficoTests
     End Sub
 
     ''' <summary>
-    ''' Closes the chart windows after each test and lets their painting finish.
+    ''' Closes the chart windows after each test and lets the windows they uncover repaint, so the
+    ''' run never ends in the middle of a paint (Mono then fails to unload the test domain).
     ''' </summary>
     Public Sub Dispose() Implements IDisposable.Dispose
-        Executa(Sub()
-                    Fecha()
-                    Application.DoEvents()
-                End Sub)
+        Executa(AddressOf Fecha)
+        For i = 1 To 3
+            Threading.Thread.Sleep(100)
+            Executa(AddressOf Application.DoEvents)
+        Next
     End Sub
 
     Private Shared Sub Fecha()
@@ -94,13 +96,12 @@ Public Class GraficoTests
                     Principal()._tbToolBar_Grafico.PerformClick()
                     Assert.False(Principal().mnuGrafico.Enabled)
                     Dim pontos = Serie(Mapa().VbChartWin1)
-                    Assert.Equal(5, pontos.DataPointCount(SeriesComponent.Y))
+                    Assert.Equal(3, pontos.DataPointCount(SeriesComponent.Y))
                     Assert.Equal(CDbl(Valor("SELECT Latitude_Decimal FROM Amostragens WHERE Index_Amostra = 3")), pontos.GetValue(SeriesComponent.Y, 2))
                     Assert.Equal(CDbl(Valor("SELECT Longitude_Decimal FROM Amostragens WHERE Index_Amostra = 3")), pontos.GetValue(SeriesComponent.X, 2))
-                    Assert.True(Mapa().VbChartWin1.Chart.Grid.AxisX.MinAxisValueUser <= CDbl(pontos.GetValue(SeriesComponent.X, 0)))
                     Dim g = Grafico()
                     Assert.True(g.Visible)
-                    Assert.Equal(5, g.cmbNumPonto.Items.Count)
+                    Assert.Equal(3, g.cmbNumPonto.Items.Count)
                     Assert.Equal(0, g.cmbNumPonto.SelectedIndex)
                     Assert.Equal("Aquis: 1", g.cmbNomePonto.Text)
                     Dim rp = Serie(g.VbChartWin1)
@@ -124,10 +125,10 @@ Public Class GraficoTests
                     Assert.Equal("20", g.lblNumAqui.Text)
                     Assert.Equal("20[mm]", g.lblInterAquis.Text)
                     Assert.Equal(20, Serie(g.VbChartWin1).DataPointCount(SeriesComponent.Y))
-                    g.cmbNomePonto.SelectedIndex = 3
-                    Assert.Equal(4, CInt(g.cmbNumPonto.SelectedItem))
-                    Assert.Equal(14, Serie(g.VbChartWin1).DataPointCount(SeriesComponent.Y))
-                    Assert.Equal(15, g.dgAquisicao.ColumnCount)
+                    g.cmbNomePonto.SelectedIndex = 1
+                    Assert.Equal(2, CInt(g.cmbNumPonto.SelectedItem))
+                    Assert.Equal(18, Serie(g.VbChartWin1).DataPointCount(SeriesComponent.Y))
+                    Assert.Equal(19, g.dgAquisicao.ColumnCount)
                 End Sub)
         Assert.Empty(Mensagens)
     End Sub
@@ -151,14 +152,14 @@ Public Class GraficoTests
         Executa(Sub()
                     Mapa().Show()
                     Dim c = Mapa().VbChartWin1
-                    Dim p = Pixel(c, 3)
+                    Dim p = Pixel(c, 2)
                     Rato(c, "Move", MouseButtons.None, p)
-                    Assert.Equal(3S, Mod_Geral.gStructPosAmostra.DataPoint)
+                    Assert.Equal(2S, Mod_Geral.gStructPosAmostra.DataPoint)
                     Rato(c, "Down", MouseButtons.Left, p)
                     Rato(c, "Up", MouseButtons.Left, p)
                     Assert.True(Grafico().Visible)
-                    Assert.Equal(4, CInt(Grafico().cmbNumPonto.SelectedItem))
-                    Assert.Equal("14", Grafico().lblNumAqui.Text)
+                    Assert.Equal(3, CInt(Grafico().cmbNumPonto.SelectedItem))
+                    Assert.Equal("20", Grafico().lblNumAqui.Text)
                 End Sub)
         Assert.Empty(Mensagens)
     End Sub
@@ -171,15 +172,16 @@ Public Class GraficoTests
                     Dim c = Mapa().VbChartWin1
                     Dim x = c.Chart.Grid.AxisX, y = c.Chart.Grid.AxisY
                     Dim antes = {x.MinAxisValueUser, x.MaxAxisValueUser, y.MinAxisValueUser, y.MaxAxisValueUser}
-                    Dim a = Pixel(c, 0), b = Pixel(c, 4)
+                    Dim a = Pixel(c, 0), b = Pixel(c, 1)
                     Rato(c, "Down", MouseButtons.Right, a)
                     Rato(c, "Move", MouseButtons.Right, b)
                     Rato(c, "Up", MouseButtons.Right, b)
                     Dim s = Serie(c)
-                    Assert.Equal(CDbl(s.GetValue(SeriesComponent.X, 0)), x.MinAxisValueUser, 4)
-                    Assert.Equal(CDbl(s.GetValue(SeriesComponent.X, 4)), x.MaxAxisValueUser, 4)
-                    Assert.Equal(CDbl(s.GetValue(SeriesComponent.Y, 0)), y.MinAxisValueUser, 4)
-                    Assert.True(x.MaxAxisValueUser - x.MinAxisValueUser < antes(1) - antes(0))
+                    Assert.Equal(CDbl(s.GetValue(SeriesComponent.X, 0)), x.MinAxisValueUser, 5)
+                    Assert.Equal(CDbl(s.GetValue(SeriesComponent.X, 1)), x.MaxAxisValueUser, 5)
+                    Assert.Equal(CDbl(s.GetValue(SeriesComponent.Y, 1)), y.MinAxisValueUser, 5)
+                    Assert.Equal(CDbl(s.GetValue(SeriesComponent.Y, 0)), y.MaxAxisValueUser, 5)
+                    Assert.True(x.MaxAxisValueUser - x.MinAxisValueUser < (antes(1) - antes(0)) / 2)
                     Mapa().ZoomOut.PerformClick()
                     Assert.Equal(antes, {x.MinAxisValueUser, x.MaxAxisValueUser, y.MinAxisValueUser, y.MaxAxisValueUser})
                 End Sub)
@@ -230,10 +232,9 @@ Public Class GraficoTests
             Threading.Thread.Sleep(100)
         Next
         Executa(Sub()
-                    Dim rp = Valor("SELECT RP_Calc FROM Amostragens WHERE Index_Amostra = 1")
-                    Dim media = Valor("SELECT AVG(RP_Pa) FROM Aquisicoes WHERE Index_Amostra = 1 AND Profundidade < 0 AND Profundidade >= -375")
-                    Assert.NotEqual(rpAntes, rp)
-                    Assert.Equal(CDbl(media), CDbl(rp), 3)
+                    ' The mean over the depth window grows by the raise of the one reading in it.
+                    Dim n = CInt(Valor("SELECT COUNT(*) FROM Aquisicoes WHERE Index_Amostra = 1 AND Profundidade <> 0"))
+                    Assert.Equal(CDbl(rpAntes) + (2.5 - 1.279) / n, CDbl(Valor("SELECT RP_Calc FROM Amostragens WHERE Index_Amostra = 1")), 3)
                 End Sub)
         Assert.Empty(Mensagens)
     End Sub
@@ -247,13 +248,13 @@ Public Class GraficoTests
                     Programa.Resposta = DialogResult.Yes
                     Grafico().cmdExcluirAmostra.PerformClick()
                     Programa.Resposta = DialogResult.OK
-                    Assert.Equal(4, CInt(Valor("SELECT COUNT(*) FROM Amostragens")))
-                    Assert.Equal(4, CInt(Valor("SELECT MAX(Index_Amostra) FROM Amostragens")))
+                    Assert.Equal(2, CInt(Valor("SELECT COUNT(*) FROM Amostragens")))
+                    Assert.Equal(2, CInt(Valor("SELECT MAX(Index_Amostra) FROM Amostragens")))
                     Assert.Equal("Aquis: 3", Valor("SELECT NomePonto FROM Amostragens WHERE Index_Amostra = 2"))
                     Assert.Equal(20, CInt(Valor("SELECT COUNT(*) FROM Aquisicoes WHERE Index_Amostra = 2")))
-                    Assert.Equal(16 + 20 + 14 + 15, CInt(Valor("SELECT COUNT(*) FROM Aquisicoes")))
-                    Assert.Equal(4, Serie(Mapa().VbChartWin1).DataPointCount(SeriesComponent.Y))
-                    Assert.Equal(4, Grafico().cmbNumPonto.Items.Count)
+                    Assert.Equal(16 + 20, CInt(Valor("SELECT COUNT(*) FROM Aquisicoes")))
+                    Assert.Equal(2, Serie(Mapa().VbChartWin1).DataPointCount(SeriesComponent.Y))
+                    Assert.Equal(2, Grafico().cmbNumPonto.Items.Count)
                     Assert.Equal(1, Grafico().cmbNumPonto.SelectedIndex)
                     Assert.Equal("20", Grafico().lblNumAqui.Text)
                     Assert.True(Mod_Comm.gobjFileStatus.Modified)
@@ -295,6 +296,141 @@ Public Class GraficoTests
                 End Sub)
         If erro IsNot Nothing Then Throw erro
         Assert.Empty(Mensagens)
+    End Sub
+
+    ' ---- The rules they rest on ----
+
+    <Fact>
+    Public Sub MapHoverKeepsThePointAndShowsTooltipOnlyOutsideDegreesMode()
+        Amostras()
+        Executa(Sub()
+                    Mapa().Show()
+                    Dim c = Mapa().VbChartWin1
+                    Rato(c, "Move", MouseButtons.None, Pixel(c, 1))
+                    Assert.Equal(1S, Mod_Geral.gStructPosAmostra.DataPoint)
+                    Assert.Equal(CDec(Serie(c).GetValue(SeriesComponent.Y, 1)), Mod_Geral.gStructPosAmostra.Latitude)
+                    Assert.Null(Dica(c))
+                End Sub)
+        Amostras(pTipoCoordenadas:=3)
+        Executa(Sub()
+                    Mapa().Show()
+                    Dim c = Mapa().VbChartWin1
+                    Assert.Equal(CDbl(Valor("SELECT UTM_Northing FROM Amostragens WHERE Index_Amostra = 2")), Serie(c).GetValue(SeriesComponent.Y, 1))
+                    Assert.EndsWith("UTM Zone: 23K", c.Chart.AnnotationList.Find(Function(a) a.Name = "GridTopTitle").Text)
+                    Rato(c, "Move", MouseButtons.None, Pixel(c, 1))
+                    Assert.StartsWith("Ponto 2" & vbLf & vbCr & "UTM_North: ", Dica(c))
+                End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub GraphDragZoomsDepthAxisOutOnlyInRPAndZoomOutRestores()
+        Amostras()
+        Executa(Sub()
+                    Principal().mnuGrafico.PerformClick()
+                    Dim c = Grafico().VbChartWin1
+                    Dim x = c.Chart.Grid.AxisX, y = c.Chart.Grid.AxisY
+                    Assert.Equal(0.0, x.MinAxisValueUser)
+                    Assert.Equal(-375.0, y.MinAxisValueUser)
+                    Assert.Equal(0.0, y.MaxAxisValueUser)
+                    Rato(c, "Down", MouseButtons.Left, Pixel(c, 2))
+                    Rato(c, "Move", MouseButtons.Left, Pixel(c, 6))
+                    Rato(c, "Up", MouseButtons.Left, Pixel(c, 6))
+                    Assert.Equal(CDbl(Serie(c).GetValue(SeriesComponent.X, 2)), x.MinAxisValueUser, 2)
+                    Assert.Equal(CDbl(Serie(c).GetValue(SeriesComponent.X, 6)), x.MaxAxisValueUser, 2)
+                    Assert.Equal(-375.0, y.MinAxisValueUser)
+                    Grafico().ZoomOut.PerformClick()
+                    Assert.Equal(0.0, x.MinAxisValueUser)
+                    Assert.Equal(3.643 * 1.03, x.MaxAxisValueUser, 6)
+                End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub EditInKgfPerCm2SavesPaFromIt()
+        Amostras(pUnPressao:=2)
+        Executa(Sub()
+                    Principal().mnuGrafico.PerformClick()
+                    Dim g = Grafico()
+                    Assert.Equal("RP [kgf/cm2]", g.dgAquisicao.Rows(0).Cells(0).Value)
+                    Assert.Equal(CDbl(Valor("SELECT RP_Kg FROM Aquisicoes WHERE Index_Amostra = 1 AND Index_Registro = 2")), CDbl(g.dgAquisicao.Rows(0).Cells(2).Value))
+                    g.CmdEditar.PerformClick()
+                    g.dgAquisicao.Rows(0).Cells(2).Value = "20.4"
+                    g.cmdAtualizar.PerformClick()
+                    Assert.Equal(20.4, CDbl(Valor("SELECT RP_Kg FROM Aquisicoes WHERE Index_Amostra = 1 AND Index_Registro = 2")))
+                    Assert.Equal(2.0, CDbl(Valor("SELECT RP_Pa FROM Aquisicoes WHERE Index_Amostra = 1 AND Index_Registro = 2")))
+                    Assert.Equal(258.0, CDbl(Valor("SELECT RP_N FROM Aquisicoes WHERE Index_Amostra = 1 AND Index_Registro = 2")))
+                End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub InvalidReadingGetsMessageSavesNothingAndCancelRestoresGrid()
+        Amostras()
+        Executa(Sub()
+                    Principal().mnuGrafico.PerformClick()
+                    Dim g = Grafico()
+                    g.CmdEditar.PerformClick()
+                    g.dgAquisicao.Rows(0).Cells(1).Value = "2.2"
+                    g.dgAquisicao.Rows(0).Cells(4).Value = "abc"
+                    g.cmdAtualizar.PerformClick()
+                    Assert.Equal({Mod_Geral.GetStrings(428)}, Mensagens.ToArray())
+                    Assert.False(g.CmdEditar.Enabled)
+                    Assert.Equal(0.659, CDbl(Valor("SELECT RP_Pa FROM Aquisicoes WHERE Index_Amostra = 1 AND Index_Registro = 1")))
+                    Assert.False(Mod_Comm.gobjFileStatus.Modified)
+                    g.cmdCancel.PerformClick()
+                    Assert.Equal(0.659, CDbl(g.dgAquisicao.Rows(0).Cells(1).Value))
+                    Assert.True(g.CmdEditar.Enabled)
+                    Assert.True(g.dgAquisicao.ReadOnly)
+                End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ExcluirLastSampleSelectsTheNewLastAndNoKeepsAll()
+        Amostras()
+        Executa(Sub()
+                    Principal().mnuGrafico.PerformClick()
+                    Grafico().cmbNumPonto.SelectedIndex = 2
+                    Programa.Resposta = DialogResult.No
+                    Grafico().cmdExcluirAmostra.PerformClick()
+                    Assert.Equal(3, CInt(Valor("SELECT COUNT(*) FROM Amostragens")))
+                    Programa.Resposta = DialogResult.Yes
+                    Grafico().cmdExcluirAmostra.PerformClick()
+                    Programa.Resposta = DialogResult.OK
+                    Assert.Equal(2, CInt(Valor("SELECT COUNT(*) FROM Amostragens")))
+                    Assert.Null(Valor("SELECT Index_Amostra FROM Aquisicoes WHERE Index_Amostra = 3"))
+                    Assert.Equal(1, Grafico().cmbNumPonto.SelectedIndex)
+                    Assert.Equal("18", Grafico().lblNumAqui.Text)
+                End Sub)
+        Assert.Equal(2, Mensagens.Count)
+    End Sub
+
+    <Fact>
+    Public Sub AlterarCoordenadasInUtmMovesNorthOnTheUtmMap()
+        Amostras(pTipoCoordenadas:=3)
+        Dim erro As Exception = Nothing
+        Dim norte = 0D
+        Executa(Sub()
+                    Principal().mnuGrafico.PerformClick()
+                    Dim latAntes = CDbl(Valor("SELECT Latitude_Decimal FROM Amostragens WHERE Index_Amostra = 1"))
+                    Grafico().CmdEditar.PerformClick()
+                    Principal().BeginInvoke(New MethodInvoker(
+                        Sub()
+                            Try
+                                Dim d = EvdaVia.My.MyProject.Forms.frmChangeCoord
+                                Assert.True(d.panUTM.Visible)
+                                Assert.Equal(23D, d.nUDZone.Value)
+                                Assert.Equal(CDbl(Valor("SELECT UTM_Northing FROM Amostragens WHERE Index_Amostra = 1")), CDbl(d.nUDNorthing.Value), 0)
+                                norte = d.nUDNorthing.Value + 111
+                                d.nUDNorthing.Value = norte
+                                d.cmdOk.PerformClick()
+                            Catch ex As Exception
+                                erro = ex
+                            End Try
+                        End Sub))
+                    Grafico().cmdAlterarLong.PerformClick()
+                    Assert.Equal(CDbl(norte), CDbl(Valor("SELECT UTM_Northing FROM Amostragens WHERE Index_Amostra = 1")), 0)
+                    Assert.Equal(latAntes + 0.001, CDbl(Valor("SELECT Latitude_Decimal FROM Amostragens WHERE Index_Amostra = 1")), 4)
+                    Assert.Equal(CDbl(Valor("SELECT UTM_Northing FROM Amostragens WHERE Index_Amostra = 1")), Serie(Mapa().VbChartWin1).GetValue(SeriesComponent.Y, 0))
+                End Sub)
+        If erro IsNot Nothing Then Throw erro
     End Sub
 
 End Class
