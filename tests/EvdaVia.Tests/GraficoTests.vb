@@ -13,40 +13,35 @@ Public Class GraficoTests
     Private Shared ReadOnly Grafico As Func(Of frmGraficoAquisicao) = Function() EvdaVia.My.MyProject.Forms.frmGraficoAquisicao
 
     ''' <summary>
-    ''' Closes the chart windows and puts the seed samples in the work file, with the file state the
-    ''' upload leaves (frmOnline.cmdUpl_Click), not yet changed, and the given preferences.
+    ''' Closes the chart windows, puts the seed samples in the work file as after an upload, the file
+    ''' not yet changed, and sets the given preferences.
     ''' </summary>
-    Private Shared Sub Amostras(Optional ByVal pTipoCoordenadas As Short = 1, Optional ByVal pUnPressao As Short = 1)
-        Dim seed = IO.Path.Combine(IO.Path.GetDirectoryName(GetType(GraficoTests).Assembly.Location), "../../../../Data/amostras.sql")
+    Private Sub Amostras(Optional ByVal pTipoCoordenadas As Short = 1, Optional ByVal pUnPressao As Short = 1)
+        Executa(AddressOf Fecha)
+        AmostrasTeste.Carrega()
         Executa(Sub()
-                    Fecha()
-                    For Each tabela In {"Aquisicoes", "Amostragens", "Equipamento"}
-                        Mod_Geral.gdbTrab.Execute("DELETE * FROM " & tabela & ";")
-                    Next
-                    For Each linha In IO.File.ReadAllLines(seed)
-                        If linha.StartsWith("INSERT") OrElse linha.StartsWith("DELETE") Then Mod_Geral.gdbTrab.Execute(linha)
-                    Next
+                    Principal().Sub_IndicarMudanca(False)
+                    If mPreferencias Is Nothing Then mPreferencias = {Mod_Geral.gStructPreferencia.TipoCoordenadas, Mod_Geral.gStructPreferencia.UnPressao}
                     Mod_Geral.gStructPreferencia.TipoCoordenadas = pTipoCoordenadas
                     Mod_Geral.gStructPreferencia.UnPressao = pUnPressao
                     Mod_Geral.gStrucGraficoAquisicao.TipoGrafico = 0
-                    Mod_Comm.gobjFileStatus.FileOpened = True
-                    Mod_Comm.gobjFileStatus.FileSaved = False
-                    Principal().Sub_IndicarMudanca(False)
-                    Principal().Sub_EnableMenusStart(True)
                 End Sub)
         Mensagens.Clear()
     End Sub
 
+    Private mPreferencias As Short()
+
     ''' <summary>
-    ''' Closes the chart windows after each test and lets the windows they uncover repaint, so the
-    ''' run never ends in the middle of a paint (Mono then fails to unload the test domain).
+    ''' Closes the chart windows after each test and puts the preferences back.
     ''' </summary>
     Public Sub Dispose() Implements IDisposable.Dispose
-        Executa(AddressOf Fecha)
-        For i = 1 To 3
-            Threading.Thread.Sleep(100)
-            Executa(AddressOf Application.DoEvents)
-        Next
+        Executa(Sub()
+                    Fecha()
+                    If mPreferencias IsNot Nothing Then
+                        Mod_Geral.gStructPreferencia.TipoCoordenadas = mPreferencias(0)
+                        Mod_Geral.gStructPreferencia.UnPressao = mPreferencias(1)
+                    End If
+                End Sub)
     End Sub
 
     Private Shared Sub Fecha()
