@@ -32,9 +32,10 @@ Public Class GraficoTests
     Private mPreferencias As Short()
 
     ''' <summary>
-    ''' Closes the chart windows after each test and puts the preferences back.
+    ''' Closes the chart windows after each test and puts the preferences and the answer back.
     ''' </summary>
     Public Sub Dispose() Implements IDisposable.Dispose
+        Programa.Resposta = DialogResult.OK
         Executa(Sub()
                     Fecha()
                     If mPreferencias IsNot Nothing Then
@@ -105,6 +106,9 @@ Public Class GraficoTests
                     Assert.Equal(CDbl(Valor("SELECT RP_Pa FROM Aquisicoes WHERE Index_Amostra = 1 AND Index_Registro = 1")), rp.GetValue(SeriesComponent.X, 0))
                     Assert.Equal(17, g.dgAquisicao.ColumnCount)
                     Assert.Equal("16", g.lblNumAqui.Text)
+                    Mapa().Close()
+                    Assert.True(Principal().mnuGrafico.Enabled)
+                    Assert.True(Principal()._tbToolBar_Grafico.Enabled)
                 End Sub)
         Assert.Empty(Mensagens)
     End Sub
@@ -375,6 +379,26 @@ Public Class GraficoTests
                     Assert.True(g.CmdEditar.Enabled)
                     Assert.True(g.dgAquisicao.ReadOnly)
                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ClosingGraphWhileEditingAsksAndSavesOrStaysOnInvalidValue()
+        Amostras()
+        Executa(Sub()
+                    Principal().mnuGrafico.PerformClick()
+                    Dim g = Grafico()
+                    g.CmdEditar.PerformClick()
+                    g.dgAquisicao.Rows(0).Cells(1).Value = "x"
+                    Programa.Resposta = DialogResult.Yes
+                    g.cmdSair.PerformClick()
+                    Assert.True(g.Visible)
+                    g.dgAquisicao.Rows(0).Cells(1).Value = "0.7"
+                    g.cmdSair.PerformClick()
+                    Assert.False(Principal().MGE_CheckIsFormOpened("frmGraficoAquisicao"))
+                    Assert.Equal(0.7, CDbl(Valor("SELECT RP_Pa FROM Aquisicoes WHERE Index_Amostra = 1 AND Index_Registro = 1")))
+                End Sub)
+        Assert.Equal(Mod_Geral.GetStrings(428), Mensagens(1))
+        Assert.Equal(3, Mensagens.Count)
     End Sub
 
     <Fact>
