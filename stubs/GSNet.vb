@@ -88,7 +88,7 @@ Namespace Global.GraphicsServer.GSNet.Charting
             MouseButtons = e.Button
             ButtonState = estado
             ChartPoint = e.Location
-            SenderType = If(grafico.Grid.AreaDados.Contains(e.Location), GetType(Grid), GetType(Chart))
+            SenderType = If(grafico.Grid.NaAreaDados(e.Location), GetType(Grid), GetType(Chart))
             AxisValues = New AxisValues With {
                 .XValue = grafico.Grid.AxisX.ValorDoPixel(e.X),
                 .YValue = grafico.Grid.AxisY.ValorDoPixel(e.Y)}
@@ -123,7 +123,8 @@ Namespace Global.GraphicsServer.GSNet.Charting
         Public ReadOnly Property Border As New Border
         Public ReadOnly Property ChartEventsToEnable As New ChartEventsToEnable
         Public ReadOnly Property ChartTitle As New Annotation
-        Public Property ChartType As ChartType
+        ' A new chart draws lines: FrmGraficoAquisicao opens with its line option checked and the type unset.
+        Public Property ChartType As ChartType = ChartType.LineXY2D
         Public ReadOnly Property Grid As Grid
         Public ReadOnly Property GridTitles As GridTitles
         Public ReadOnly Property Legend As New Legend
@@ -236,7 +237,7 @@ Namespace Global.GraphicsServer.GSNet.Charting
 
         ' The marker under the mouse, within 5 pixels, or Nothing.
         Friend Function MarcadorEm(ByVal p As System.Drawing.Point) As MarkerMouseEventArgs
-            If Not Grid.AreaDados.Contains(p) Then Return Nothing
+            If Not Grid.NaAreaDados(p) Then Return Nothing
             For Each desenho As SeriesDrawing In SeriesDrawingList
                 For Each ponto As Single() In Pontos(desenho)
                     If Math.Abs(ponto(1) - p.X) <= 5 AndAlso Math.Abs(ponto(2) - p.Y) <= 5 Then
@@ -260,7 +261,8 @@ Namespace Global.GraphicsServer.GSNet.Charting
             Grid.AxisY.Desenhar(g, area, Nothing)
             g.DrawRectangle(System.Drawing.Pens.Gray, area)
 
-            g.SetClip(area)
+            ' Markers centred on the plot area's edge stay whole.
+            g.SetClip(System.Drawing.Rectangle.Inflate(area, 6, 6))
             Dim larguraBarra As Single = CSng(area.Width / (Grid.AxisX.Maximo - Grid.AxisX.Minimo) * (100 - Grid.AxisX.BarGap) / 100)
             Dim base As Single = Grid.Location.Y + Grid.AxisY.TransformPoint(Math.Max(0, Grid.AxisY.Minimo))
             For Each desenho As SeriesDrawing In SeriesDrawingList
@@ -388,6 +390,11 @@ Namespace Global.GraphicsServer.GSNet.Charting
             End Get
         End Property
 
+        ' Over the plot area or its edge lines, where markers of extreme values sit.
+        Friend Function NaAreaDados(ByVal p As System.Drawing.Point) As Boolean
+            Return System.Drawing.Rectangle.Inflate(AreaDados, 1, 1).Contains(p)
+        End Function
+
         ' The plot area: the grid rectangle less the axis margins, in the control's pixels.
         Friend ReadOnly Property AreaDados As System.Drawing.Rectangle
             Get
@@ -397,7 +404,7 @@ Namespace Global.GraphicsServer.GSNet.Charting
         End Property
     End Class
 
-    ' A linear axis. The range is MinAxisValueUser..MaxAxisValueUser once set, else the series' data range.
+    ' A linear axis. The range is MinAxisValueUser..MaxAxisValueUser once set, else (or when the user range is empty or reversed) the series' data range.
     Public Class AxisLinear
         Private fMinUser As Double = Double.NaN
         Private fMaxUser As Double = Double.NaN
@@ -448,7 +455,7 @@ Namespace Global.GraphicsServer.GSNet.Charting
 
         Friend ReadOnly Property Minimo As Double
             Get
-                If Not Double.IsNaN(fMinUser) Then Return fMinUser
+                If Not Double.IsNaN(fMinUser) AndAlso Not (fMaxUser <= fMinUser) Then Return fMinUser
                 Dim minimoDados, maximoDados As Double
                 FaixaDados(minimoDados, maximoDados)
                 Return minimoDados
@@ -457,7 +464,7 @@ Namespace Global.GraphicsServer.GSNet.Charting
 
         Friend ReadOnly Property Maximo As Double
             Get
-                If Not Double.IsNaN(fMaxUser) Then Return fMaxUser
+                If Not Double.IsNaN(fMaxUser) AndAlso Not (fMaxUser <= fMinUser) Then Return fMaxUser
                 Dim minimoDados, maximoDados As Double
                 FaixaDados(minimoDados, maximoDados)
                 Return maximoDados
@@ -548,11 +555,12 @@ Namespace Global.GraphicsServer.GSNet.Charting
                         If GridLinesOn Then g.DrawLine(canetaGrade, t, area.Top, t, area.Bottom)
                         Dim y As Single = If(longe, area.Top - 4 - tamanho.Height, area.Bottom + 4)
                         If LabelProperties.RotateAngle <> 0 Then
-                            ' A turned label hangs from its tick: clockwise turns (30) start there, the others (270) end there.
+                            ' A turned label hangs from its tick: clockwise turns (30) start there, the others (270) end there;
+                            ' above a top (Far) axis the other way round, so it rises from the axis.
                             Dim estado As System.Drawing.Drawing2D.GraphicsState = g.Save()
-                            g.TranslateTransform(t, y)
+                            g.TranslateTransform(t, If(longe, area.Top - 4, y))
                             g.RotateTransform(LabelProperties.RotateAngle)
-                            Dim inicio As Single = If((LabelProperties.RotateAngle + 360) Mod 360 < 180, 0, -tamanho.Width)
+                            Dim inicio As Single = If((LabelProperties.RotateAngle + 360) Mod 360 < 180 Xor longe, 0, -tamanho.Width)
                             g.DrawString(par.Value, fonte, System.Drawing.Brushes.Black, inicio, -tamanho.Height / 2)
                             g.Restore(estado)
                         Else
