@@ -24,8 +24,9 @@ Public Class ContornoTests
     Private ReadOnly mQtdeFaixas As Short = Le(Function() gStructPreferencia.TotalDeRangesDefinidos)
 
     ''' <summary>
-    ''' Loads the seed as an upload leaves the file, then puts the known samples in place of its
-    ''' three, with a pDiv by pDiv grid, 4 neighbours, no polygon and nothing calculated.
+    ''' Loads the seed as an upload leaves the file, adds copies of its samples 1 and 2 (readings
+    ''' too) as 4 and 5 and puts the five at the known places with the known RP_Calc; a pDiv by pDiv
+    ''' grid, 4 neighbours, no polygon and nothing calculated.
     ''' </summary>
     Friend Shared Sub GravaAmostras(ByVal pDiv As Integer)
         AmostrasTeste.Carrega()
@@ -33,27 +34,25 @@ Public Class ContornoTests
                     For Each filho As Form In EvdaVia.My.MyProject.Forms.frmMain.MdiChildren
                         filho.Close()
                     Next
-                    gdbTrab.Execute("DELETE * FROM Aquisicoes ;")
-                    gdbTrab.Execute("DELETE * FROM Amostragens ;")
-                    gdbTrab.Execute("DELETE * FROM SettingsGraficoIsolinhas ;")
-                    Dim rs As DAO.Recordset = gdbTrab.OpenRecordset("Amostragens", DAO.RecordsetTypeEnum.dbOpenDynaset)
-                    For i As Integer = 0 To mAmostras.GetUpperBound(0)
-                        rs.AddNew()
-                        rs.Fields("Index_Amostra").Value = i + 1
-                        rs.Fields("NomePonto").Value = "Aquis: " & (i + 1)
-                        rs.Fields("Longitude_Num").Value = 47.381 - (mAmostras(i, 0) - 500000) / 250000
-                        rs.Fields("Longitude_NumString").Value = "04738.1000"
-                        rs.Fields("Longitude_Orientacao").Value = "W"
-                        rs.Fields("Latitude_Num").Value = 22.4256 - (mAmostras(i, 1) - 7490000) / 250000
-                        rs.Fields("Latitude_NumString").Value = "2242.5600"
-                        rs.Fields("Latitude_Orientacao").Value = "S"
-                        rs.Fields("UTM_Easting").Value = mAmostras(i, 0)
-                        rs.Fields("UTM_Northing").Value = mAmostras(i, 1)
-                        rs.Fields("UTM_Zone").Value = "23K"
-                        rs.Fields("RP_Calc").Value = mAmostras(i, 2)
-                        rs.Update()
-                    Next
-                    rs.Close()
+                    Using cn As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & gstrAppPath.Replace("\", "/") & "EvdaVia_Trab.mdb"), cmd As Mono.Data.Sqlite.SqliteCommand = cn.CreateCommand()
+                        cn.Open()
+                        cmd.CommandText = "DELETE FROM SettingsGraficoIsolinhas;" &
+                            "CREATE TEMP TABLE a AS SELECT * FROM Amostragens WHERE Index_Amostra < 3;" &
+                            "UPDATE a SET Index_Amostra = Index_Amostra + 3, NomePonto = 'Aquis: ' || (Index_Amostra + 3); INSERT INTO Amostragens SELECT * FROM a;" &
+                            "CREATE TEMP TABLE q AS SELECT * FROM Aquisicoes WHERE Index_Amostra < 3;" &
+                            "UPDATE q SET Index_Amostra = Index_Amostra + 3; INSERT INTO Aquisicoes SELECT * FROM q;"
+                        cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE Amostragens SET UTM_Easting = @e, UTM_Northing = @n, RP_Calc = @rp," &
+                            " Longitude_Num = 47.381 - (@e - 500000) / 250000.0, Latitude_Num = 22.4256 - (@n - 7490000) / 250000.0 WHERE Index_Amostra = @i"
+                        For i As Integer = 0 To mAmostras.GetUpperBound(0)
+                            cmd.Parameters.Clear()
+                            cmd.Parameters.AddWithValue("@e", mAmostras(i, 0))
+                            cmd.Parameters.AddWithValue("@n", mAmostras(i, 1))
+                            cmd.Parameters.AddWithValue("@rp", mAmostras(i, 2))
+                            cmd.Parameters.AddWithValue("@i", i + 1)
+                            cmd.ExecuteNonQuery()
+                        Next
+                    End Using
                     gintQtdeDivX = pDiv
                     gintQtdeDivY = pDiv
                     gintNumVizihos = 4
@@ -109,8 +108,9 @@ Public Class ContornoTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Executa(Sub()
-                    If Principal().MGE_CheckIsFormOpened("frmTotalAreasRanges") Then EvdaVia.My.MyProject.Forms.frmTotalAreasRanges.Close()
-                    If Principal().MGE_CheckIsFormOpened("frmGraficoIC_3D") Then Grafico().Close()
+                    For Each filho As Form In Principal().MdiChildren
+                        filho.Close()
+                    Next
                     gStrucUserRangesIC = mFaixas
                     gStructPreferencia.TotalDeRangesDefinidos = mQtdeFaixas
                     gStrDefPolingono = Nothing
@@ -229,15 +229,18 @@ Public Class ContornoTests
                     Assert.False(frm.DrawFlatCheck.Checked)
                     Assert.False(Principal()._tbToolBar_IC_3D.Enabled)
                     Perto(mGrade(4), Superficie().Data.Y(1, 1))
+                    ' The zone comes from the sample picked in the RP graph (sample 1, 23K, as it opens).
+                    Principal()._tbToolBar_Grafico.PerformClick()
                     Dim centro As New MouseEventArgs(MouseButtons.None, 0, frm.Chartcontrol.Width \ 2, frm.Chartcontrol.Height \ 2, 0)
                     frm.OnChartMouseMove(frm.Chartcontrol, centro)
                     Assert.InRange(CDbl(frm.lblEast.Text), 500000.0, 500100.0)
                     Assert.InRange(CDbl(frm.lblNorth.Text), 7490000.0, 7490100.0)
-                    Assert.EndsWith("S", frm.lblLat.Text)
-                    Assert.NotEqual("", frm.lblLong.Text)
+                    Assert.Matches("^22°4[12]'.*S$", frm.lblLat.Text)
+                    Assert.Matches("^(44°59'|45°00').*W$", frm.lblLong.Text)
+                    Assert.Equal("23K", frm.lblZone.Text)
                     ' Off the surface the labels are cleared.
                     frm.OnChartMouseMove(frm.Chartcontrol, New MouseEventArgs(MouseButtons.None, 0, 2, 2, 0))
-                    Assert.Equal("", frm.lblEast.Text & frm.lblNorth.Text & frm.lblLat.Text & frm.lblLong.Text)
+                    Assert.Equal("", frm.lblEast.Text & frm.lblNorth.Text & frm.lblLat.Text & frm.lblLong.Text & frm.lblZone.Text)
                 End Sub)
         Assert.Empty(Mensagens)
     End Sub
