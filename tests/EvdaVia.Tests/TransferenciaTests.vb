@@ -11,6 +11,16 @@ Public Class TransferenciaTests
     Private mobjSimulador As Process
     Private ReadOnly mstrMemoria As String = IO.Path.Combine(IO.Path.GetTempPath(), "memoria_" & Guid.NewGuid().ToString("N") & ".txt")
 
+    ' At the run's end the windows are disposed while X is still there: Mono's finalizers of live
+    ' double-buffered controls (the MDI area after a large child) crash the runner's unload.
+    Shared Sub New()
+        AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() Executa(Sub()
+                                                                          For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                                                              frm.Dispose()
+                                                                          Next
+                                                                      End Sub)
+    End Sub
+
     Public Sub New()
         IO.File.Copy(Raiz("stubs/DeviceSim/memoria_exemplo.txt"), mstrMemoria)
         IniciaSimulador()
@@ -19,11 +29,14 @@ Public Class TransferenciaTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Programa.Resposta = DialogResult.OK
+        ' The windows these tests open are closed, and the modal one (hidden by Close) disposed:
+        ' Mono's finalizers of undisposed windows can hang the runner at its end.
         Executa(Sub()
                     For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList()
-                        If frm.Name = "frmOnline" OrElse frm.Name = "frmTestComm" OrElse frm.Name = "frmEquipamento" Then frm.Close()
+                        If {"frmOnline", "frmTestComm", "frmEquipamento", "frmAmostra"}.Contains(frm.Name) Then frm.Close()
                     Next
                 End Sub)
+        Executa(Sub() EvdaVia.My.MyProject.Forms.frmOnline = Nothing)
         ParaSimulador()
         IO.File.Delete(mstrMemoria)
     End Sub
@@ -179,7 +192,10 @@ Public Class TransferenciaTests
             Assert.Equal(-25, CInt(Consulta("SELECT Profundidade FROM Aquisicoes WHERE Index_Amostra = 1 AND Index_Registro = 2").Rows(0)(0)))
             Assert.Equal(-(22 + 42.531 / 60), CDbl(.Item("Latitude_Decimal")), 6)
             Assert.Equal(-(47 + 38.112 / 60), CDbl(.Item("Longitude_Decimal")), 6)
+            ' UTM on the southern grid (PROJ: 229297.501 E, 7486305.479 N, zone 23 south).
             Assert.Equal("23K", .Item("UTM_Zone"))
+            Assert.Equal(229297.5, CDbl(.Item("UTM_Easting")), 2)
+            Assert.Equal(7486305.48, CDbl(.Item("UTM_Northing")), 2)
             Assert.Equal(7 * 25, CInt(.Item("Prof_RPMax")))
         End With
 
@@ -227,6 +243,10 @@ Public Class TransferenciaTests
                     Dim grade As DataGridView = EvdaVia.My.MyProject.Forms.frmEquipamento.DataGridView1
                     Assert.Equal("PD-7", grade.Rows(0).Cells(GetStrings(60 + gintLanguage)).Value)
                     Assert.Equal("Datalogger de penetrômetro PD-7", grade.Rows(0).Cells(GetStrings(156 + gintLanguage)).Value)
+                    Principal.mnuLangEnglish.PerformClick()
+                    grade = EvdaVia.My.MyProject.Forms.frmEquipamento.DataGridView1
+                    Assert.Equal("Penetrometer datalogger PD-7", grade.Rows(0).Cells(GetStrings(10156)).Value)
+                    Principal.mnuLangPortuguese.PerformClick()
                 End Sub)
     End Sub
 
