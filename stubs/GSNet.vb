@@ -20,7 +20,6 @@ Namespace Global.GraphicsServer.GSNet.Charting
 
         Public Sub New()
             Chart = New Chart(Me)
-            DoubleBuffered = True
             ResizeRedraw = True
         End Sub
 
@@ -35,9 +34,11 @@ Namespace Global.GraphicsServer.GSNet.Charting
             MyBase.OnResize(e)
         End Sub
 
+        ' The Paint event comes after the chart is drawn, on the screen itself (no double buffer), so
+        ' what its handlers draw with CreateGraphics stays on top.
         Protected Overrides Sub OnPaint(ByVal e As System.Windows.Forms.PaintEventArgs)
-            MyBase.OnPaint(e)
             Chart.Desenhar(e.Graphics)
+            MyBase.OnPaint(e)
         End Sub
 
         Protected Overrides Sub OnMouseDown(ByVal e As System.Windows.Forms.MouseEventArgs)
@@ -87,7 +88,7 @@ Namespace Global.GraphicsServer.GSNet.Charting
             MouseButtons = e.Button
             ButtonState = estado
             ChartPoint = e.Location
-            SenderType = If(grafico.Grid.AreaDados.Contains(e.Location), GetType(Grid), GetType(Chart))
+            SenderType = If(grafico.Grid.NaAreaDados(e.Location), GetType(Grid), GetType(Chart))
             AxisValues = New AxisValues With {
                 .XValue = grafico.Grid.AxisX.ValorDoPixel(e.X),
                 .YValue = grafico.Grid.AxisY.ValorDoPixel(e.Y)}
@@ -122,7 +123,8 @@ Namespace Global.GraphicsServer.GSNet.Charting
         Public ReadOnly Property Border As New Border
         Public ReadOnly Property ChartEventsToEnable As New ChartEventsToEnable
         Public ReadOnly Property ChartTitle As New Annotation
-        Public Property ChartType As ChartType
+        ' A new chart draws lines: FrmGraficoAquisicao opens with its line option checked and the type unset.
+        Public Property ChartType As ChartType = ChartType.LineXY2D
         Public ReadOnly Property Grid As Grid
         Public ReadOnly Property GridTitles As GridTitles
         Public ReadOnly Property Legend As New Legend
@@ -235,7 +237,7 @@ Namespace Global.GraphicsServer.GSNet.Charting
 
         ' The marker under the mouse, within 5 pixels, or Nothing.
         Friend Function MarcadorEm(ByVal p As System.Drawing.Point) As MarkerMouseEventArgs
-            If Not Grid.AreaDados.Contains(p) Then Return Nothing
+            If Not Grid.NaAreaDados(p) Then Return Nothing
             For Each desenho As SeriesDrawing In SeriesDrawingList
                 For Each ponto As Single() In Pontos(desenho)
                     If Math.Abs(ponto(1) - p.X) <= 5 AndAlso Math.Abs(ponto(2) - p.Y) <= 5 Then
@@ -259,7 +261,8 @@ Namespace Global.GraphicsServer.GSNet.Charting
             Grid.AxisY.Desenhar(g, area, Nothing)
             g.DrawRectangle(System.Drawing.Pens.Gray, area)
 
-            g.SetClip(area)
+            ' Markers centred on the plot area's edge stay whole.
+            g.SetClip(System.Drawing.Rectangle.Inflate(area, 6, 6))
             Dim larguraBarra As Single = CSng(area.Width / (Grid.AxisX.Maximo - Grid.AxisX.Minimo) * (100 - Grid.AxisX.BarGap) / 100)
             Dim base As Single = Grid.Location.Y + Grid.AxisY.TransformPoint(Math.Max(0, Grid.AxisY.Minimo))
             For Each desenho As SeriesDrawing In SeriesDrawingList
@@ -387,6 +390,11 @@ Namespace Global.GraphicsServer.GSNet.Charting
             End Get
         End Property
 
+        ' Over the plot area or its edge lines, where markers of extreme values sit.
+        Friend Function NaAreaDados(ByVal p As System.Drawing.Point) As Boolean
+            Return System.Drawing.Rectangle.Inflate(AreaDados, 1, 1).Contains(p)
+        End Function
+
         ' The plot area: the grid rectangle less the axis margins, in the control's pixels.
         Friend ReadOnly Property AreaDados As System.Drawing.Rectangle
             Get
@@ -396,7 +404,7 @@ Namespace Global.GraphicsServer.GSNet.Charting
         End Property
     End Class
 
-    ' A linear axis. The range is MinAxisValueUser..MaxAxisValueUser once set, else the series' data range.
+    ' A linear axis. The range is MinAxisValueUser..MaxAxisValueUser once set, else (or when the user range is empty or reversed) the series' data range.
     Public Class AxisLinear
         Private fMinUser As Double = Double.NaN
         Private fMaxUser As Double = Double.NaN
@@ -447,7 +455,7 @@ Namespace Global.GraphicsServer.GSNet.Charting
 
         Friend ReadOnly Property Minimo As Double
             Get
-                If Not Double.IsNaN(fMinUser) Then Return fMinUser
+                If Not Double.IsNaN(fMinUser) AndAlso Not (fMaxUser <= fMinUser) Then Return fMinUser
                 Dim minimoDados, maximoDados As Double
                 FaixaDados(minimoDados, maximoDados)
                 Return minimoDados
@@ -456,7 +464,7 @@ Namespace Global.GraphicsServer.GSNet.Charting
 
         Friend ReadOnly Property Maximo As Double
             Get
-                If Not Double.IsNaN(fMaxUser) Then Return fMaxUser
+                If Not Double.IsNaN(fMaxUser) AndAlso Not (fMaxUser <= fMinUser) Then Return fMaxUser
                 Dim minimoDados, maximoDados As Double
                 FaixaDados(minimoDados, maximoDados)
                 Return maximoDados
@@ -525,8 +533,12 @@ Namespace Global.GraphicsServer.GSNet.Charting
                     Next
                 Else
                     Dim n As Integer = If(MajorTickCount > 0, MajorTickCount, 5)
+                    Dim passo As Double = (Maximo - Minimo) / n
+                    ' A mask with no decimals ("#0.") steps by whole numbers, so no two labels read the same.
+                    If LabelFormatMask <> "" AndAlso Not System.Text.RegularExpressions.Regex.IsMatch(LabelFormatMask, "\.[0#]") Then passo = Math.Ceiling(passo)
                     For i As Integer = 0 To n
-                        Dim v As Double = Minimo + i * (Maximo - Minimo) / n
+                        Dim v As Double = Minimo + i * passo
+                        If v > Maximo + passo / 1000 Then Exit For
                         valores.Add(New KeyValuePair(Of Double, String)(v, v.ToString(If(LabelFormatMask = "", "G6", LabelFormatMask))))
                     Next
                 End If
@@ -542,7 +554,18 @@ Namespace Global.GraphicsServer.GSNet.Charting
                         t += Grafico.Grid.Location.X
                         If GridLinesOn Then g.DrawLine(canetaGrade, t, area.Top, t, area.Bottom)
                         Dim y As Single = If(longe, area.Top - 4 - tamanho.Height, area.Bottom + 4)
-                        g.DrawString(par.Value, fonte, System.Drawing.Brushes.Black, t - tamanho.Width / 2, y)
+                        If LabelProperties.RotateAngle <> 0 Then
+                            ' A turned label hangs from its tick: clockwise turns (30) start there, the others (270) end there;
+                            ' above a top (Far) axis the other way round, so it rises from the axis.
+                            Dim estado As System.Drawing.Drawing2D.GraphicsState = g.Save()
+                            g.TranslateTransform(t, If(longe, area.Top - 4, y))
+                            g.RotateTransform(LabelProperties.RotateAngle)
+                            Dim inicio As Single = If((LabelProperties.RotateAngle + 360) Mod 360 < 180 Xor longe, 0, -tamanho.Width)
+                            g.DrawString(par.Value, fonte, System.Drawing.Brushes.Black, inicio, -tamanho.Height / 2)
+                            g.Restore(estado)
+                        Else
+                            g.DrawString(par.Value, fonte, System.Drawing.Brushes.Black, t - tamanho.Width / 2, y)
+                        End If
                     End If
                 Next
                 If TypeOf Me Is Axis2DLinear AndAlso CType(Me, Axis2DLinear).DisplayOriginLine AndAlso Minimo < 0 AndAlso Maximo > 0 Then
