@@ -11,16 +11,6 @@ Public Class TransferenciaTests
     Private mobjSimulador As Process
     Private ReadOnly mstrMemoria As String = IO.Path.Combine(IO.Path.GetTempPath(), "memoria_" & Guid.NewGuid().ToString("N") & ".txt")
 
-    ' At the run's end the windows are disposed while X is still there: Mono's finalizers of live
-    ' double-buffered controls (the MDI area after a large child) crash the runner's unload.
-    Shared Sub New()
-        AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() Executa(Sub()
-                                                                          For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                                                              frm.Dispose()
-                                                                          Next
-                                                                      End Sub)
-    End Sub
-
     Public Sub New()
         IO.File.Copy(Raiz("stubs/DeviceSim/memoria_exemplo.txt"), mstrMemoria)
         IniciaSimulador()
