@@ -143,18 +143,25 @@ Friend Module AmostrasTeste
     Friend Sub RespondeDialogo(ByVal pArquivo As String, ByVal pTipo As Integer)
         Dim privado As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
         Dim tmr As New Timer With {.Interval = 100}
+        Dim frmRespondido As Form = Nothing
+        ' The same file dialog is answered again on each tick until it has closed.
         AddHandler tmr.Tick, Sub()
-                                 Dim frm As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.GetType().Name = "DialogForm" AndAlso f.Visible)
-                                 If frm Is Nothing Then Exit Sub
-                                 tmr.Dispose()
+                                 Dim frm As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Visible AndAlso TypeOf f.GetType().GetField("owner", privado)?.GetValue(f) Is FileDialog)
+                                 If frmRespondido IsNot Nothing AndAlso frm IsNot frmRespondido Then tmr.Dispose()
+                                 If frm Is Nothing OrElse (frmRespondido IsNot Nothing AndAlso frm IsNot frmRespondido) Then Exit Sub
+                                 frmRespondido = frm
                                  If pArquivo Is Nothing Then
                                      frm.DialogResult = DialogResult.Cancel
                                      Exit Sub
                                  End If
                                  Dim dlg As Object = frm.GetType().GetField("owner", privado).GetValue(frm)
+                                 ' The dialog first goes to the file's folder: it refuses a name typed in a folder that doesn't exist.
+                                 Dim vista As Object = GetType(FileDialog).GetField("mwfFileView", privado).GetValue(dlg)
+                                 vista.GetType().GetMethod("ChangeDirectory", {GetType(Object), GetType(String)}).Invoke(vista, {Nothing, IO.Path.GetDirectoryName(pArquivo)})
                                  CType(GetType(FileDialog).GetField("fileTypeComboBox", privado).GetValue(dlg), ComboBox).SelectedIndex = pTipo - 1
                                  CType(GetType(FileDialog).GetField("fileNameComboBox", privado).GetValue(dlg), ComboBox).Text = pArquivo
-                                 CType(GetType(FileDialog).GetField("openSaveButton", privado).GetValue(dlg), Button).PerformClick()
+                                 ' Clicked after this tick returns, so a message box the dialog shows is answered.
+                                 frm.BeginInvoke(New MethodInvoker(AddressOf CType(GetType(FileDialog).GetField("openSaveButton", privado).GetValue(dlg), Button).PerformClick))
                              End Sub
         tmr.Start()
     End Sub
