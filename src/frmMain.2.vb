@@ -475,30 +475,9 @@ Partial Public Class frmMain
             Next
         Else
             For intI = 0 To intQtdeHistory - 1
-                ' On a normal save, history lines are written only while the history menu captions
-                ' are non-empty. An empty mnuHistoryFilePath0 writes no history lines at all.
-                If Len(mnuHistoryFilePath0.Text) > 0 Then
-                    PrintLine(intFile, "File History Path " & intI & " = " & gstrFileHistoryPath(intI))
-                    PrintLine(intFile, "File History Name " & intI & " = " & gstrFileHistoryName(intI))
-                Else
-                    Exit For
-                End If
-
-                If Len(mnuHistoryFilePath1.Text) > 0 Then
-                    PrintLine(intFile, "File History Path " & intI & " = " & gstrFileHistoryPath(intI))
-                    PrintLine(intFile, "File History Name " & intI & " = " & gstrFileHistoryName(intI))
-                Else
-                    Exit For
-                End If
-
-                If Len(mnuHistoryFilePath2.Text) > 0 Then
-                    PrintLine(intFile, "File History Path " & intI & " = " & gstrFileHistoryPath(intI))
-                    PrintLine(intFile, "File History Name " & intI & " = " & gstrFileHistoryName(intI))
-                Else
-                    Exit For
-                End If
-
-                If Len(mnuHistoryFilePath3.Text) > 0 Then
+                ' On a normal save, the history lines of each slot are written while its menu caption
+                ' is non-empty. An empty mnuHistoryFilePath0 writes no history lines at all.
+                If Len(New ToolStripMenuItem() {mnuHistoryFilePath0, mnuHistoryFilePath1, mnuHistoryFilePath2, mnuHistoryFilePath3}(intI).Text) > 0 Then
                     PrintLine(intFile, "File History Path " & intI & " = " & gstrFileHistoryPath(intI))
                     PrintLine(intFile, "File History Name " & intI & " = " & gstrFileHistoryName(intI))
                 Else

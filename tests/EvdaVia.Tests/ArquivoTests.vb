@@ -10,6 +10,15 @@ Public Class ArquivoTests
         Return arq
     End Function
 
+    Private Sub EsvaziaHistorico(ByVal frm As frmMain)
+        For i = 0 To 3
+            Mod_Geral.gstrFileHistoryPath(i) = "" : Mod_Geral.gstrFileHistoryName(i) = ""
+        Next
+        For Each mnu In {frm.mnuHistoryFilePath0, frm.mnuHistoryFilePath1, frm.mnuHistoryFilePath2, frm.mnuHistoryFilePath3}
+            mnu.Text = ""
+        Next
+    End Sub
+
     <Fact>
     Public Sub OpenSaveSaveAsAndRecentFilesKeptInTheIni()
         Dim pasta = AmostrasTeste.Pasta("arquivo")
@@ -17,6 +26,7 @@ Public Class ArquivoTests
         Dim copia = pasta & "copia.pnt"
         Executa(Sub()
                     Dim frm = EvdaVia.My.MyProject.Forms.frmMain
+                    EsvaziaHistorico(frm)
                     RespondeDialogo(campo, 1)
                     frm._tbToolBar_Open.PerformClick()
                     Assert.EndsWith("campo.pnt]", frm.Text)
@@ -42,10 +52,7 @@ Public Class ArquivoTests
                     frm.mnuHistoryFilePath1.PerformClick()
                     Assert.EndsWith("campo.pnt]", frm.Text)
                     frm.Sub_INISave(False)
-                    For i = 0 To 3
-                        Mod_Geral.gstrFileHistoryPath(i) = "" : Mod_Geral.gstrFileHistoryName(i) = ""
-                    Next
-                    frm.mnuHistoryFilePath1.Text = ""
+                    EsvaziaHistorico(frm)
                     frm.Sub_INISetup()
                     Assert.Equal("campo.pnt", Mod_Geral.gstrFileHistoryName(0))
                     Assert.Equal("copia.pnt", Mod_Geral.gstrFileHistoryName(1))
