@@ -1,5 +1,3 @@
-Imports Nevron.Chart
-
 ''' <summary>
 ''' Contour view and IC 3D: the grid worker (frmMain.10), frmGraficoIC_3D and the areas per IC
 ''' range (frmTotalAreasRanges), run from the toolbar as the program runs them.

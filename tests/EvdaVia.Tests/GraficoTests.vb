@@ -1,6 +1,3 @@
-Imports GraphicsServer.GSNet.Charting
-Imports GraphicsServer.GSNet.SeriesData
-
 ''' <summary>
 ''' Sample map (frmAmostra), RP-by-depth graph (frmGraficoAquisicao) and coordinate change
 ''' (frmChangeCoord), on the samples of tests/Data/amostras.sql.

@@ -1,5 +1,3 @@
-Imports GraphicsServer.GSNet.Charting
-
 ''' <summary>
 ''' Polygon cut (frmMontaPoligono), opened by the toolbar's Recorte Polígono button over the work file
 ''' with the seed's three samples, with clicks raised on its chart as a real click raises them.

@@ -18,16 +18,9 @@ Public Class PreferenciasTests
     ''' state the upload sets, then unchanged (as after saving). Runs on the program's thread.
     ''' </summary>
     Private Shared Sub AbreAmostras()
-        Dim strSeed As String = IO.File.ReadAllText(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../Data/amostras.sql"))
         gdbTrab.Close()
         Principal.sub_CriaDBTrab()
-        Using cn As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & BancoTrab())
-            cn.Open()
-            Using cmd As Mono.Data.Sqlite.SqliteCommand = cn.CreateCommand()
-                cmd.CommandText = strSeed
-                cmd.ExecuteNonQuery()
-            End Using
-        End Using
+        AmostrasTeste.Semeia(AmostrasTeste.Banco())
         Principal.Sub_AtualizaVariaveis()
         Principal.Sub_EnableMenusStart(True)
         gobjFileStatus.FileOpened = True
@@ -35,21 +28,6 @@ Public Class PreferenciasTests
         gobjFileStatus.Modified = True
         Principal.Sub_IndicarMudanca(False)
     End Sub
-
-    Private Shared Function BancoTrab() As String
-        Return gstrAppPath.Replace("\", "/") & "EvdaVia_Trab.mdb"
-    End Function
-
-    Private Shared Function Consulta(ByVal pstrSql As String) As DataTable
-        Dim tab As New DataTable
-        Using cn As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & BancoTrab())
-            cn.Open()
-            Using da As New Mono.Data.Sqlite.SqliteDataAdapter(pstrSql, cn)
-                da.Fill(tab)
-            End Using
-        End Using
-        Return tab
-    End Function
 
     ''' <summary>Waits for the RP worker that the OK started.</summary>
     Private Shared Sub EsperaRP()
@@ -130,14 +108,14 @@ Public Class PreferenciasTests
         EsperaRP()
         Assert.Equal({"Alguns parâmetros foram alterados. É necessário fechar o(s) gráfico(s) e abrí-lo(s) novamente."}, Mensagens)
         Mensagens.Clear()
-        Dim ranges = Consulta("SELECT * FROM RangesGraficoIsolinhas ORDER BY Range").Rows
+        Dim ranges = AmostrasTeste.Consulta("SELECT * FROM RangesGraficoIsolinhas ORDER BY Range").Rows
         Assert.Equal({"1 0 1.5 255,0,128,0 True", "2 1.5 2 255,0,0,255 True", "3 2 3 255,255,165,0 True", "4 3 10 255,255,0,0 False"},
                      ranges.Cast(Of DataRow).Select(Function(r) String.Join(" ", r.ItemArray.Select(Function(v) Convert.ToString(v, Globalization.CultureInfo.InvariantCulture)))))
-        Assert.Equal({10L, 12, 3}, Consulta("SELECT QtdeDivX, QtdeDivY, TipoCoordenadas FROM SettingsGraficoIsolinhas").Rows(0).ItemArray.Select(Function(v) CLng(v)))
-        Assert.Equal({1L, 2, 8, 20}, Consulta("SELECT Tipo_IC, Profun_Escolhida, Profun_Escolhida_Final, IntervaloAquisicao FROM Escolha_IC").Rows(0).ItemArray.Select(Function(v) CLng(v)))
+        Assert.Equal({10L, 12, 3}, AmostrasTeste.Consulta("SELECT QtdeDivX, QtdeDivY, TipoCoordenadas FROM SettingsGraficoIsolinhas").Rows(0).ItemArray.Select(Function(v) CLng(v)))
+        Assert.Equal({1L, 2, 8, 20}, AmostrasTeste.Consulta("SELECT Tipo_IC, Profun_Escolhida, Profun_Escolhida_Final, IntervaloAquisicao FROM Escolha_IC").Rows(0).ItemArray.Select(Function(v) CLng(v)))
         ' RP recalculated: the maximum reading of each sample from 40 mm (excluded) to 160 mm.
-        Dim esperado = Consulta("SELECT MAX(RP_Pa) FROM Aquisicoes WHERE Profundidade < -40 AND Profundidade >= -160 GROUP BY Index_Amostra ORDER BY Index_Amostra").Rows
-        Dim calculado = Consulta("SELECT RP_Calc FROM Amostragens ORDER BY Index_Amostra").Rows
+        Dim esperado = AmostrasTeste.Consulta("SELECT MAX(RP_Pa) FROM Aquisicoes WHERE Profundidade < -40 AND Profundidade >= -160 GROUP BY Index_Amostra ORDER BY Index_Amostra").Rows
+        Dim calculado = AmostrasTeste.Consulta("SELECT RP_Calc FROM Amostragens ORDER BY Index_Amostra").Rows
         Assert.Equal(esperado.Cast(Of DataRow).Select(Function(r) Math.Round(CDbl(r(0)), 5)), calculado.Cast(Of DataRow).Select(Function(r) CDbl(r(0))))
 
         Executa(Sub()
@@ -179,11 +157,11 @@ Public Class PreferenciasTests
         EsperaRP()
         Assert.Single(Mensagens)
         Mensagens.Clear()
-        Assert.Equal(2L, CLng(Consulta("SELECT UnPressao FROM UnidadePressao").Rows(0)(0)))
-        Assert.Equal(102.0, CDbl(Consulta("SELECT [Max] FROM RangesGraficoIsolinhas WHERE Range = 4").Rows(0)(0)), 6)
+        Assert.Equal(2L, CLng(AmostrasTeste.Consulta("SELECT UnPressao FROM UnidadePressao").Rows(0)(0)))
+        Assert.Equal(102.0, CDbl(AmostrasTeste.Consulta("SELECT [Max] FROM RangesGraficoIsolinhas WHERE Range = 4").Rows(0)(0)), 6)
         ' RP recalculated in kgf/cm2: the mean of RP_Kg over the whole depth (0 excluded, down to 380 mm).
-        Dim esperado = Consulta("SELECT AVG(RP_Kg) FROM Aquisicoes WHERE Profundidade < 0 AND Profundidade >= -380 GROUP BY Index_Amostra ORDER BY Index_Amostra").Rows
-        Dim calculado = Consulta("SELECT RP_Calc FROM Amostragens ORDER BY Index_Amostra").Rows
+        Dim esperado = AmostrasTeste.Consulta("SELECT AVG(RP_Kg) FROM Aquisicoes WHERE Profundidade < 0 AND Profundidade >= -380 GROUP BY Index_Amostra ORDER BY Index_Amostra").Rows
+        Dim calculado = AmostrasTeste.Consulta("SELECT RP_Calc FROM Amostragens ORDER BY Index_Amostra").Rows
         For i As Integer = 0 To 2
             Assert.Equal(CDbl(esperado(i)(0)), CDbl(calculado(i)(0)), 4)
         Next
@@ -225,7 +203,7 @@ Public Class PreferenciasTests
         EsperaRP()
         Assert.Single(Mensagens)
         Mensagens.Clear()
-        Assert.Equal({-1L, -1, 0, 0}, Consulta("SELECT Habilitado FROM RangesGraficoIsolinhas ORDER BY Range").Rows.Cast(Of DataRow).Select(Function(r) CLng(r(0))))
+        Assert.Equal({-1L, -1, 0, 0}, AmostrasTeste.Consulta("SELECT Habilitado FROM RangesGraficoIsolinhas ORDER BY Range").Rows.Cast(Of DataRow).Select(Function(r) CLng(r(0))))
         Executa(Sub()
                     Principal.mnuPreferencia.PerformClick()
                     Dim frm = Preferencias
@@ -254,7 +232,7 @@ Public Class PreferenciasTests
                     Assert.Same(Principal, cv.MdiParent)
                     ' Two neighbours: the sample itself (distance 0, no weight) and the nearest other
                     ' one, so each estimate is the nearest other sample's IC.
-                    Dim amostras = Consulta("SELECT UTM_Easting, UTM_Northing, RP_Calc FROM Amostragens ORDER BY UTM_Easting").Rows.Cast(Of DataRow).ToList()
+                    Dim amostras = AmostrasTeste.Consulta("SELECT UTM_Easting, UTM_Northing, RP_Calc FROM Amostragens ORDER BY UTM_Easting").Rows.Cast(Of DataRow).ToList()
                     Dim distancia = Function(a As DataRow, b As DataRow) Math.Sqrt((CDbl(a(0)) - CDbl(b(0))) ^ 2 + (CDbl(a(1)) - CDbl(b(1))) ^ 2)
                     Assert.Equal(amostras.Select(Function(a) CDbl(a(2))), gCrossValidation_IC)
                     For i As Integer = 0 To 2
@@ -269,7 +247,7 @@ Public Class PreferenciasTests
                     cv.Close()
                     frm.Close()
                 End Sub)
-        Assert.Equal(3, Consulta("SELECT * FROM CrossValidation").Rows.Count)
+        Assert.Equal(3, AmostrasTeste.Consulta("SELECT * FROM CrossValidation").Rows.Count)
         Assert.Empty(Mensagens)
         RepoePreferencias()
     End Sub

@@ -79,7 +79,7 @@ Friend Module AmostrasTeste
     ' The seed tests/Data/amostras.sql holds the rows the program's own upload writes.
     Private ReadOnly mSemente As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../Data/amostras.sql")
 
-    Private Function Banco() As String
+    Friend Function Banco() As String
         Return Mod_Geral.gstrAppPath.Replace("\", "/") & "EvdaVia_Trab.mdb"
     End Function
 
@@ -107,6 +107,20 @@ Friend Module AmostrasTeste
             cmd.ExecuteNonQuery()
         End Using
     End Sub
+
+    ''' <summary>
+    ''' The rows of a query on the work file.
+    ''' </summary>
+    Friend Function Consulta(ByVal pSql As String) As DataTable
+        Dim tabela As New DataTable
+        Using cn As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & Banco()), cmd As New Mono.Data.Sqlite.SqliteCommand(pSql, cn)
+            cn.Open()
+            Using r As Mono.Data.Sqlite.SqliteDataReader = cmd.ExecuteReader()
+                tabela.Load(r)
+            End Using
+        End Using
+        Return tabela
+    End Function
 
     ''' <summary>
     ''' The values of the first column of a query on the work file.

@@ -1,4 +1,3 @@
-Imports Mono.Data.Sqlite
 
 ''' <summary>
 ''' Transfer from the device (frmOnline: scan, upload, erase), the RP worker, the communication test
@@ -122,16 +121,6 @@ Public Class TransferenciaTests
         Espera(Function() Aberto("frmAmostra") AndAlso Not Principal.bgwThread_CalcRP.IsBusy AndAlso Not Aberto("frmPrgProcessImage"))
     End Sub
 
-    Private Shared Function Consulta(ByVal strSql As String) As DataTable
-        Dim tabela As New DataTable
-        Using cn As New SqliteConnection("Data Source=" & Le(Function() gstrAppPath).Replace("\", "/") & "EvdaVia_Trab.mdb")
-            cn.Open()
-            Using cmd As New SqliteCommand(strSql, cn), r As SqliteDataReader = cmd.ExecuteReader()
-                tabela.Load(r)
-            End Using
-        End Using
-        Return tabela
-    End Function
 
     ' The readings of stored test n of the example memory.
     Private Function Leituras(ByVal n As Integer) As Integer()
@@ -161,11 +150,11 @@ Public Class TransferenciaTests
         Transfere()
         Assert.DoesNotContain(Mensagens, Function(m) m <> Texto(180))
 
-        Dim amostras As DataTable = Consulta("SELECT * FROM Amostragens ORDER BY Index_Amostra")
+        Dim amostras As DataTable = AmostrasTeste.Consulta("SELECT * FROM Amostragens ORDER BY Index_Amostra")
         Assert.Equal(3, amostras.Rows.Count)
         For n As Integer = 1 To 3
             Dim intLeituras() As Integer = Leituras(n)
-            Dim leiturasDb As DataTable = Consulta("SELECT * FROM Aquisicoes WHERE Index_Amostra = " & n & " ORDER BY Index_Registro")
+            Dim leiturasDb As DataTable = AmostrasTeste.Consulta("SELECT * FROM Aquisicoes WHERE Index_Amostra = " & n & " ORDER BY Index_Registro")
             Assert.Equal(intLeituras.Length, leiturasDb.Rows.Count)
             Assert.Equal(intLeituras.Length, CInt(amostras.Rows(n - 1)("QtdeRegistros")))
             Assert.Equal(intLeituras.Max(), CDbl(amostras.Rows(n - 1)("RP_MaxN")))
@@ -179,7 +168,7 @@ Public Class TransferenciaTests
 
         With amostras.Rows(0)
             Assert.Equal(New Date(2024, 3, 14), CDate(.Item("Data_Time")))
-            Assert.Equal(-25, CInt(Consulta("SELECT Profundidade FROM Aquisicoes WHERE Index_Amostra = 1 AND Index_Registro = 2").Rows(0)(0)))
+            Assert.Equal(-25, CInt(AmostrasTeste.Consulta("SELECT Profundidade FROM Aquisicoes WHERE Index_Amostra = 1 AND Index_Registro = 2").Rows(0)(0)))
             Assert.Equal(-(22 + 42.531 / 60), CDbl(.Item("Latitude_Decimal")), 6)
             Assert.Equal(-(47 + 38.112 / 60), CDbl(.Item("Longitude_Decimal")), 6)
             ' UTM on the southern grid (PROJ: 229297.501 E, 7486305.479 N, zone 23 south).
@@ -190,9 +179,9 @@ Public Class TransferenciaTests
         End With
 
         ' RP_Calc: the mean RP over the depth window of Escolha_IC (indexes x the interval, mm).
-        Dim escolha As DataRow = Consulta("SELECT * FROM Escolha_IC").Rows(0)
+        Dim escolha As DataRow = AmostrasTeste.Consulta("SELECT * FROM Escolha_IC").Rows(0)
         Dim intFim As Integer = -CInt(escolha("Profun_Escolhida_Final")) * CInt(escolha("IntervaloAquisicao"))
-        Dim dblMedia As Double = CDbl(Consulta("SELECT AVG(RP_Pa) FROM Aquisicoes WHERE Index_Amostra = 1 AND Profundidade < 0 AND Profundidade >= " & intFim).Rows(0)(0))
+        Dim dblMedia As Double = CDbl(AmostrasTeste.Consulta("SELECT AVG(RP_Pa) FROM Aquisicoes WHERE Index_Amostra = 1 AND Profundidade < 0 AND Profundidade >= " & intFim).Rows(0)(0))
         Assert.Equal(Math.Round(dblMedia, 5), CDbl(amostras.Rows(0)("RP_Calc")), 5)
         Assert.DoesNotContain(amostras.Rows.Cast(Of DataRow), Function(r) IsDBNull(r("RP_Calc")))
     End Sub
