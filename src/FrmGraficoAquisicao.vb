@@ -78,6 +78,16 @@ Public Class frmGraficoAquisicao
     End Sub
 
 
+    Public Sub New()
+
+        InitializeComponent()
+
+        ' Add any initialization after the InitializeComponent() call.
+        MdiParent = frmMain
+        frmMain.Show()
+
+    End Sub
+
     Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' NOTE:	These two settings must be set for the MouseHoverMarkerEvent (below) to fire

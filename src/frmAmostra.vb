@@ -37,6 +37,16 @@ Public Class frmAmostra
         My.Forms.frmMain.sub_AjustaMenuToolBar(My.Forms.frmMain.mnuGrafico, Nothing, True, Nothing, My.Forms.frmMain._tbToolBar_Grafico, Nothing, True, Nothing)
     End Sub
 
+    Public Sub New()
+
+        InitializeComponent()
+
+        ' Add any initialization after the InitializeComponent() call.
+        MdiParent = frmMain
+        frmMain.Show()
+
+    End Sub
+
     Private Sub frmAmostra_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' The hover event has to be enabled on the chart, and its handler is attached here because

@@ -64,6 +64,16 @@ Public Class frmMontaPoligono
         Call ShowPoligono()
         Call ShowReta()
     End Sub
+    Public Sub New()
+
+        InitializeComponent()
+
+        ' Add any initialization after the InitializeComponent() call.
+        MdiParent = frmMain
+        frmMain.Show()
+
+    End Sub
+
     Private Sub frmAmostra_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         VbChartWin1.MouseHoverReFire = True
         lblComp.Text = ""

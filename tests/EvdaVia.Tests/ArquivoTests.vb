@@ -30,7 +30,8 @@ Public Class ArquivoTests
                     RespondeDialogo(campo, 1)
                     frm._tbToolBar_Open.PerformClick()
                     Assert.EndsWith("campo.pnt]", frm.Text)
-                    Assert.True(EvdaVia.My.MyProject.Forms.frmAmostra.Visible)
+                    Dim mapa = EvdaVia.My.MyProject.Forms.frmAmostra
+                    Assert.True(mapa.Visible)
                     Assert.Equal(3L, Coluna("SELECT COUNT(*) FROM Amostragens")(0))
 
                     ' Save writes the work database back to the file.
@@ -51,6 +52,7 @@ Public Class ArquivoTests
                     ' The second recent file is the first one opened; both are kept in the INI.
                     frm.mnuHistoryFilePath1.PerformClick()
                     Assert.EndsWith("campo.pnt]", frm.Text)
+                    Assert.True(mapa.IsDisposed)
                     frm.Sub_INISave(False)
                     EsvaziaHistorico(frm)
                     frm.Sub_INISetup()
@@ -67,6 +69,7 @@ Public Class ArquivoTests
                     Dim frm = EvdaVia.My.MyProject.Forms.frmMain
                     RespondeDialogo(campo, 1)
                     frm.mnuFileOpen.PerformClick()
+                    Dim mapa = EvdaVia.My.MyProject.Forms.frmAmostra
                     frm.Sub_IndicarMudanca(True)
                     Mensagens.Clear()
                     Resposta = DialogResult.Cancel
@@ -84,6 +87,7 @@ Public Class ArquivoTests
                     End Try
                     Assert.False(gobjFileStatus.FileOpened)
                     Assert.Empty(frm.MdiChildren)
+                    Assert.True(mapa.IsDisposed)
                     Assert.Equal("EvdaVia", frm.Text)
                 End Sub)
     End Sub

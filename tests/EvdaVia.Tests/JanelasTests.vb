@@ -46,14 +46,18 @@ Public Class JanelasTests
 
     <Fact>
     Public Sub WindowMenuArrangesAndClosesChildrenAndViewMenuHidesBars()
+        AmostrasTeste.Carrega()
         Executa(Sub()
                     Dim frm = EvdaVia.My.MyProject.Forms.frmMain
                     frm.AboutToolStripMenuItem.PerformClick()
                     frm.mnuWebBrowser.PerformClick()
+                    ' The map, the RP graph and the polygon window are the file's windows too.
+                    frm._tbToolBar_Grafico.PerformClick()
+                    frm._tbToolBar_RecortePoligono.PerformClick()
                     frm.TileHorizontalToolStripMenuItem.PerformClick()
                     Dim filhos = frm.MdiChildren
-                    Assert.Equal(2, filhos.Length)
-                    Assert.Equal(filhos(0).Width, filhos(1).Width)
+                    Assert.Equal(5, filhos.Length)
+                    Assert.All(filhos, Sub(f) Assert.Equal(filhos(0).Width, f.Width))
                     Assert.NotEqual(filhos(0).Top, filhos(1).Top)
                     frm.CloseAllToolStripMenuItem.PerformClick()
                     Assert.Empty(frm.MdiChildren)
