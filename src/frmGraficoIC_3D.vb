@@ -411,8 +411,8 @@ CaptVB_ErrMessage:
     End Sub
 
     ''' <summary>
-    ''' Only indexes 0 and 1 change the frame colour: 0 sets Uniform and 1 sets Zone. Any other
-    ''' index matches no case, so FrameColorMode stays as it was.
+    ''' Only indexes 1 and 2 change the frame colour: 1 ("Uniform") sets Uniform and 2 ("Zone") sets
+    ''' Zone. Any other index, such as 0 ("None"), matches no case, so FrameColorMode stays as it was.
     ''' </summary>
     Private Sub ComboBox2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles frameColorModeCombo.SelectedIndexChanged
         'Extrai do Chartcontrol o Chart e Series desejado para mudar as suas propriedades
@@ -421,9 +421,9 @@ CaptVB_ErrMessage:
 
         Dim surface As NMeshSurfaceSeries = chart.Series(0)
         Select Case Me.frameColorModeCombo.SelectedIndex
-            Case 0
-                surface.FrameColorMode = SurfaceFrameColorMode.Uniform
             Case 1
+                surface.FrameColorMode = SurfaceFrameColorMode.Uniform
+            Case 2
                 surface.FrameColorMode = SurfaceFrameColorMode.Zone
         End Select
 

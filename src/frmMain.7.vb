@@ -56,7 +56,7 @@ Partial Public Class frmMain
                 ' Dir$ returns only the bare file name when the file exists and an empty string
                 ' when it does not. Comparing it with the last segment of the chosen path,
                 ' ignoring case as Windows does, tells whether the target already exists.
-                arQuebra = (strFilePath.Split("\"))
+                arQuebra = (strFilePath.Split("\"c, "/"c))
                 intMaxNivel = arQuebra.GetUpperBound(0)
                 strSourceTMP = arQuebra(intMaxNivel)
 

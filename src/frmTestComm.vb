@@ -87,9 +87,9 @@ Friend Class frmTestComm
 			byteData = InStr(cont, txtSend.Text, " ")
 			
 			strByte = "&H" & Mid(txtSend.Text, cont, byteData - cont)
-			' Tokens above FF, such as "100", cancel the whole send before anything is
-			' transmitted.
-			If Val(strByte) > 255 Then
+			' Tokens outside 00-FF, such as "100" or "FFFF" (Val gives -1), cancel the whole send
+			' before anything is transmitted.
+			If Val(strByte) > 255 Or Val(strByte) < 0 Then
 				MsgBox(GetStrings(185 + gintLanguage), MsgBoxStyle.Information)
 				With txtSend
 					.Focus()

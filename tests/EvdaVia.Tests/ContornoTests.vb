@@ -198,6 +198,8 @@ Public Class ContornoTests
                     Assert.Equal(SurfaceFrameMode.Contour, Superficie().FrameMode)
                     Assert.True(frm.frameColorModeCombo.Enabled)
                     frm.frameColorModeCombo.SelectedIndex = 1
+                    Assert.Equal(SurfaceFrameColorMode.Uniform, Superficie().FrameColorMode)
+                    frm.frameColorModeCombo.SelectedIndex = 2
                     Assert.Equal(SurfaceFrameColorMode.Zone, Superficie().FrameColorMode)
                     ' Smooth palette: one stop per range, blended; unchecked: two stops per range.
                     frm.SmoothPaletteCheck.Checked = True

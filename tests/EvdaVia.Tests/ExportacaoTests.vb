@@ -40,6 +40,22 @@ Public Class ExportacaoTests
         Assert.Equal(CDbl(rp(rp.Count - 1)), aquisicoes.GetRow(rp.Count).GetCell(5).NumericCellValue, 6)
         Assert.Equal("Índice de Cone", livro.GetSheet("Espacialização do IC").GetRow(0).GetCell(7).StringCellValue)
         Assert.Equal("UTM_Easting", livro.GetSheet("Coord Poligono").GetRow(0).GetCell(1).StringCellValue)
+
+        ' Again over the same file, after the dialog's overwrite question: the new file holds the data.
+        AmostrasTeste.Coluna("UPDATE Amostragens SET NomePonto = 'outro' WHERE Index_Amostra = 1")
+        Programa.Resposta = DialogResult.Yes
+        Try
+            Executa(Sub()
+                        AmostrasTeste.RespondeDialogo(arquivo, 1)
+                        EvdaVia.My.MyProject.Forms.frmMain.mnuExportData.PerformClick()
+                    End Sub)
+        Finally
+            Programa.Resposta = DialogResult.OK
+        End Try
+        Assert.Single(Mensagens)
+        Using f As New IO.FileStream(arquivo, IO.FileMode.Open, IO.FileAccess.Read)
+            Assert.Equal("outro", New NPOI.HSSF.UserModel.HSSFWorkbook(f).GetSheet("Pontos amostrados").GetRow(1).GetCell(2).StringCellValue)
+        End Using
     End Sub
 
     <Fact>

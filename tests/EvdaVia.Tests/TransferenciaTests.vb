@@ -212,6 +212,9 @@ Public Class TransferenciaTests
         Assert.StartsWith("01  11  0B  DE  01  00  07  02  01  4F  C1  03  00  03  ", strResposta)
         Assert.Equal(16 * 4 + 2, strResposta.Length)
         Assert.Empty(Mensagens)
+        ' A token outside 00-FF ("FFFF": Val gives -1) is refused before anything is sent.
+        Assert.Equal("", TestaComunicacao("01 FFFF"))
+        Assert.Equal({Texto(185)}, Mensagens)
     End Sub
 
     <Fact>
