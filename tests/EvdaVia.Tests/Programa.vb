@@ -149,6 +149,8 @@ Friend Module AmostrasTeste
         Return nome
     End Function
 
+    Private mtmrDialogo As Timer
+
     ''' <summary>
     ''' Answers the next file dialog the program shows (Mono's own dialog form): picks the file type
     ''' at FilterIndex pTipo and the name pArquivo, then Save; with no name, Cancel. Call it on the
@@ -157,12 +159,18 @@ Friend Module AmostrasTeste
     Friend Sub RespondeDialogo(ByVal pArquivo As String, ByVal pTipo As Integer)
         Dim privado As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
         Dim tmr As New Timer With {.Interval = 100}
+        ' The program reuses its dialog (and the dialog its window): the previous answer's timer stops here.
+        mtmrDialogo?.Dispose()
+        mtmrDialogo = tmr
         Dim frmRespondido As Form = Nothing
+        Dim blnClicando As Boolean
         ' The same file dialog is answered again on each tick until it has closed.
         AddHandler tmr.Tick, Sub()
                                  Dim frm As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Visible AndAlso TypeOf f.GetType().GetField("owner", privado)?.GetValue(f) Is FileDialog)
                                  If frmRespondido IsNot Nothing AndAlso frm IsNot frmRespondido Then tmr.Dispose()
                                  If frm Is Nothing OrElse (frmRespondido IsNot Nothing AndAlso frm IsNot frmRespondido) Then Exit Sub
+                                 ' Not while the last click still runs (the dialog's overwrite question waits in it): a click then nests in it.
+                                 If blnClicando Then Exit Sub
                                  frmRespondido = frm
                                  If pArquivo Is Nothing Then
                                      frm.DialogResult = DialogResult.Cancel
@@ -175,7 +183,12 @@ Friend Module AmostrasTeste
                                  CType(GetType(FileDialog).GetField("fileTypeComboBox", privado).GetValue(dlg), ComboBox).SelectedIndex = pTipo - 1
                                  CType(GetType(FileDialog).GetField("fileNameComboBox", privado).GetValue(dlg), ComboBox).Text = pArquivo
                                  ' Clicked after this tick returns, so a message box the dialog shows is answered.
-                                 frm.BeginInvoke(New MethodInvoker(AddressOf CType(GetType(FileDialog).GetField("openSaveButton", privado).GetValue(dlg), Button).PerformClick))
+                                 Dim btnSalvar As Button = CType(GetType(FileDialog).GetField("openSaveButton", privado).GetValue(dlg), Button)
+                                 blnClicando = True
+                                 frm.BeginInvoke(New MethodInvoker(Sub()
+                                                                       btnSalvar.PerformClick()
+                                                                       blnClicando = False
+                                                                   End Sub))
                              End Sub
         tmr.Start()
     End Sub
