@@ -4,21 +4,31 @@
 ''' </summary>
 Public Class ExportacaoTests
 
+    ''' <summary>
+    ''' Ferramentas > Exportar dados, answering its dialog with the name pArquivo and file type pTipo.
+    ''' </summary>
+    Private Shared Sub Exporta(ByVal pArquivo As String, ByVal pTipo As Integer)
+        Executa(Sub()
+                    AmostrasTeste.RespondeDialogo(pArquivo, pTipo)
+                    EvdaVia.My.MyProject.Forms.frmMain.mnuExportData.PerformClick()
+                End Sub)
+    End Sub
+
+    Private Shared Function LeLivro(ByVal pArquivo As String) As NPOI.HSSF.UserModel.HSSFWorkbook
+        Using f As New IO.FileStream(pArquivo, IO.FileMode.Open, IO.FileAccess.Read)
+            Return New NPOI.HSSF.UserModel.HSSFWorkbook(f)
+        End Using
+    End Function
+
     <Fact>
     Public Sub ExportarDadosAsXlsWritesOneSheetPerTableOfTheWorkFile()
         Dim arquivo As String = AmostrasTeste.Pasta() & "dados.xls"
         AmostrasTeste.Carrega()
         Mensagens.Clear()
-        Executa(Sub()
-                    AmostrasTeste.RespondeDialogo(arquivo, 1)
-                    EvdaVia.My.MyProject.Forms.frmMain.mnuExportData.PerformClick()
-                End Sub)
+        Exporta(arquivo, 1)
         Assert.Empty(Mensagens)
 
-        Dim livro As NPOI.HSSF.UserModel.HSSFWorkbook
-        Using f As New IO.FileStream(arquivo, IO.FileMode.Open, IO.FileAccess.Read)
-            livro = New NPOI.HSSF.UserModel.HSSFWorkbook(f)
-        End Using
+        Dim livro = LeLivro(arquivo)
         Dim folhas = Enumerable.Range(0, livro.NumberOfSheets).Select(Function(i) livro.GetSheetName(i)).ToArray()
         Assert.Equal({"Pontos amostrados", "Aquisições", "Espacialização do IC", "Coord Poligono"}, folhas)
 
@@ -45,17 +55,12 @@ Public Class ExportacaoTests
         AmostrasTeste.Coluna("UPDATE Amostragens SET NomePonto = 'outro' WHERE Index_Amostra = 1")
         Programa.Resposta = DialogResult.Yes
         Try
-            Executa(Sub()
-                        AmostrasTeste.RespondeDialogo(arquivo, 1)
-                        EvdaVia.My.MyProject.Forms.frmMain.mnuExportData.PerformClick()
-                    End Sub)
+            Exporta(arquivo, 1)
         Finally
             Programa.Resposta = DialogResult.OK
         End Try
         Assert.Single(Mensagens)
-        Using f As New IO.FileStream(arquivo, IO.FileMode.Open, IO.FileAccess.Read)
-            Assert.Equal("outro", New NPOI.HSSF.UserModel.HSSFWorkbook(f).GetSheet("Pontos amostrados").GetRow(1).GetCell(2).StringCellValue)
-        End Using
+        Assert.Equal("outro", LeLivro(arquivo).GetSheet("Pontos amostrados").GetRow(1).GetCell(2).StringCellValue)
     End Sub
 
     <Fact>
@@ -64,10 +69,7 @@ Public Class ExportacaoTests
         Dim arquivo As String = pasta & "dados.HTML"
         AmostrasTeste.Carrega()
         Mensagens.Clear()
-        Executa(Sub()
-                    AmostrasTeste.RespondeDialogo(pasta & "dados", 2)
-                    EvdaVia.My.MyProject.Forms.frmMain.mnuExportData.PerformClick()
-                End Sub)
+        Exporta(pasta & "dados", 2)
         Assert.Empty(Mensagens)
 
         Assert.Equal({arquivo}, IO.Directory.GetFiles(pasta).Select(Function(f) f.Replace("\", "/")).ToArray())
@@ -103,10 +105,7 @@ Public Class ExportacaoTests
                     frm.mnuExportData.PerformClick()
                 End Sub)
         Assert.Empty(Mensagens)
-        Dim livro As NPOI.HSSF.UserModel.HSSFWorkbook
-        Using f As New IO.FileStream(arquivo, IO.FileMode.Open, IO.FileAccess.Read)
-            livro = New NPOI.HSSF.UserModel.HSSFWorkbook(f)
-        End Using
+        Dim livro = LeLivro(arquivo)
         Assert.Equal({arquivo}, IO.Directory.GetFiles(pasta).Select(Function(f) f.Replace("\", "/")).ToArray())
         Assert.Equal(4, livro.NumberOfSheets)
         Assert.Equal(0, livro.GetSheet("Pontos amostrados").LastRowNum)
