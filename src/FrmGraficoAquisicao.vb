@@ -165,7 +165,10 @@ Public Class frmGraficoAquisicao
                 Dim tipText As String = toolTips(curHoverSeries).Item(e.DataPoint)
 
                 'Create/Modify the Annotation that will be the ToolTip
-                If hoverAnnotation Is Nothing Then hoverAnnotation = New Annotation
+                If hoverAnnotation Is Nothing Then
+                    hoverAnnotation = New Annotation
+                    hoverAnnotation.TextFormat.Font = New Font("Arial", 10, FontStyle.Regular)
+                End If
 
                 ' Set its properties
                 'NOTE: IMPORTANT *** -- TextRenderingHint.SystemDefault is your best choice
@@ -173,12 +176,12 @@ Public Class frmGraficoAquisicao
                 '	property is set partially transparent, 
                 '	otherwise use .AntiAliasGridFit
                 hoverAnnotation.Text = tipText
-                hoverAnnotation.TextFormat.Font = New Font("Arial", 10, FontStyle.Regular)
                 hoverAnnotation.TextFormat.TextRenderingMode = TextRenderingHint.SystemDefault
 
                 ' Now measure the text as rendered by the TextRenderingMode SystemDefault
                 Dim strMeasure As Graphics = Me.CreateGraphics()
                 Dim size As SizeF = strMeasure.MeasureString(tipText, hoverAnnotation.TextFormat.Font)
+                strMeasure.Dispose()
 
                 ' Set the size and location
                 hoverAnnotation.Size = New Size(size.Width, size.Height)
@@ -294,14 +297,14 @@ Public Class frmGraficoAquisicao
         Dim minXRange, maxXRange As Double
         Dim minYRange, maxYRange As Double
 
-        SerieX.FindMinMaxValues(SeriesComponent.X, 0, 180, minXRange, maxXRange)
-        SerieX.FindMinMaxValues(SeriesComponent.Y, 0, 90, minYRange, maxYRange)
+        SerieX.FindMinMaxValues(SeriesComponent.X, 0, toolTips(0).Count - 1, minXRange, maxXRange)
+        SerieX.FindMinMaxValues(SeriesComponent.Y, 0, toolTips(0).Count - 1, minYRange, maxYRange)
 
-        ' The minimums are forced to 0 so the axes always start at the origin, and only the maxima
-        ' come from the data.
+        ' The X minimum is forced to 0 so the X axis always starts at the origin. Depths are stored
+        ' negative, so the Y range comes from the data.
         seriesMinX = 0
         seriesMaxX = maxXRange
-        seriesMinY = 0
+        seriesMinY = minYRange
         seriesMaxY = maxYRange
 
     End Sub
@@ -889,8 +892,8 @@ L0:
 
             Dim Tmp_UnPressao As String
 
-            Dim qCon As OleDb.OleDbConnection = New OleDb.OleDbConnection          'Criar conexão com o banco de dados
-            Dim qCmd As OleDb.OleDbCommand = New OleDb.OleDbCommand
+            Using qCon As OleDb.OleDbConnection = New OleDb.OleDbConnection          'Criar conexão com o banco de dados
+            Using qCmd As OleDb.OleDbCommand = New OleDb.OleDbCommand
 
             qCon.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source = " & gstrAppPath & "EvdaVia_Trab.mdb"
             qCmd.Connection = qCon
@@ -944,6 +947,8 @@ L0:
             qCon.Dispose()
             qCmd.Dispose()
             queryReader3.Close()
+            End Using
+            End Using
 
 
         Catch ex As Exception
@@ -1190,6 +1195,21 @@ L0:
 
         Dim Tmp_StrCaminhoDBTrab As String = String.Empty
         Dim Tmp_IndexPonto As Integer
+
+        ' An editable grid marks edit mode here: CmdEditar also reads disabled while a dialog
+        ' disables the form, when only code can change the sample.
+        If dgAquisicao.ReadOnly = False AndAlso cmbNumPonto.SelectedIndex >= 0 AndAlso cmbNumPonto.SelectedIndex <> fstrucEditPrm.iIndex Then 'significa que está EditON
+            Dim Rst As MsgBoxResult
+            Rst = MsgBox(GetStrings(427 + gintLanguage), 36)
+            If Rst = MsgBoxResult.Yes Then
+                cmdAtualizar_Click(sender, New System.EventArgs)
+                If fblnIsNotOKClose = True Then
+                    Exit Sub
+                End If
+            Else
+                cmdCancel_Click(sender, New System.EventArgs)
+            End If
+        End If
 
         Tmp_IndexPonto = CInt(cmbNumPonto.SelectedItem)
         ' Both combos are filled in parallel from one query, so the same index names the same

@@ -319,7 +319,7 @@ Public Class GraficoTests
     End Sub
 
     <Fact>
-    Public Sub GraphDragZoomsDepthAxisOutOnlyInRPAndZoomOutRestores()
+    Public Sub GraphDragZoomsBothAxesAndZoomOutRestores()
         Amostras()
         Executa(Sub()
                     Principal().mnuGrafico.PerformClick()
@@ -333,7 +333,7 @@ Public Class GraficoTests
                     Rato(c, "Up", MouseButtons.Left, Pixel(c, 6))
                     Assert.Equal(CDbl(Serie(c).GetValue(SeriesComponent.X, 2)), x.MinAxisValueUser, 2)
                     Assert.Equal(CDbl(Serie(c).GetValue(SeriesComponent.X, 6)), x.MaxAxisValueUser, 2)
-                    Assert.Equal(-375.0, y.MinAxisValueUser)
+                    Assert.InRange(y.MinAxisValueUser, CDbl(Serie(c).GetValue(SeriesComponent.Y, 6)) - 1, CDbl(Serie(c).GetValue(SeriesComponent.Y, 6)) + 1)
                     Grafico().ZoomOut.PerformClick()
                     Assert.Equal(0.0, x.MinAxisValueUser)
                     Assert.Equal(3.643 * 1.03, x.MaxAxisValueUser, 6)
@@ -396,6 +396,24 @@ Public Class GraficoTests
                 End Sub)
         Assert.Equal(Mod_Geral.GetStrings(428), Mensagens(1))
         Assert.Equal(3, Mensagens.Count)
+    End Sub
+
+    <Fact>
+    Public Sub ChangingSampleWhileEditingAsksAndSaves()
+        Amostras()
+        Executa(Sub()
+                    Principal().mnuGrafico.PerformClick()
+                    Dim g = Grafico()
+                    g.CmdEditar.PerformClick()
+                    g.dgAquisicao.Rows(0).Cells(1).Value = "0.7"
+                    ' As the arrow keys or the mouse wheel change it, with the list closed.
+                    Programa.Resposta = DialogResult.Yes
+                    g.cmbNumPonto.SelectedIndex = 1
+                    Programa.Resposta = DialogResult.OK
+                    Assert.Equal(0.7, CDbl(Valor("SELECT RP_Pa FROM Aquisicoes WHERE Index_Amostra = 1 AND Index_Registro = 1")))
+                    Assert.True(g.CmdEditar.Enabled)
+                End Sub)
+        Assert.Equal({Mod_Geral.GetStrings(427)}, Mensagens.ToArray())
     End Sub
 
     <Fact>
