@@ -324,6 +324,8 @@ Module Mod_DataBase
             MDB_FunIntGetIDDevice = 0
         End If
 
+        rcsMDB.Close()
+
     End Function
 
     Public Function FunDbl_GetAreaCone_mm2(ByVal pintTipoCone As Integer) As Double
@@ -495,6 +497,7 @@ Module Mod_DataBase
         If rcs_devices_List.EOF <> True Then
         Else
             MsgBox(Err.Description, MsgBoxStyle.Critical)
+            rcs_devices_List.Close()
             Exit Sub
         End If
 
@@ -554,6 +557,7 @@ Module Mod_DataBase
 
                 Else
                     MsgBox(Err.Description, MsgBoxStyle.Critical)
+                    rcsTable_Desc.Close()
                     Exit Do
                 End If
 
@@ -840,6 +844,8 @@ L0:
 
         End If
 
+        rcsNameDevice.Close()
+
     End Function
 
     Public Function Mod_FunstrGetCasaDecimal(ByVal pintCasaDecimal As Integer) As String
@@ -862,6 +868,8 @@ L0:
 
         End If
 
+        rcsNameDevice.Close()
+
     End Function
 
     Public Function Mod_FunStrGetNameOfSensor(ByVal pintTypeOf As Integer) As String
@@ -883,6 +891,8 @@ L0:
             Mod_FunStrGetNameOfSensor = ""
 
         End If
+
+        rcsNameSensor.Close()
     End Function
 
 End Module
