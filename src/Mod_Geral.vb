@@ -383,7 +383,8 @@ Module Mod_Geral
         strNum = strAux_Naux.Split(".")
 
         strAux01 = strNum(strNum.GetLowerBound(0))     'Parte inteira
-        strAux02 = strNum(strNum.GetUpperBound(0))     'Parte decimal
+        strAux02 = String.Empty                        'Parte decimal
+        If strNum.GetUpperBound(0) > strNum.GetLowerBound(0) Then strAux02 = strNum(strNum.GetUpperBound(0))
 
         intQtdeDec = strAux02.Length  'Numero de casas decimais
 
@@ -476,7 +477,7 @@ ErrProc:
             FunBlnCheckGPSstringIsOk = False
 
         ElseIf IsNumeric(strLongitude) Then
-            intCoord = Left(Longitude, 2)
+            intCoord = Left(Longitude, 3)
             If intCoord >= 0 And intCoord <= 180 Then
             Else
                 FunBlnCheckGPSstringIsOk = False
@@ -760,20 +761,27 @@ Err:
         'Abre Conexão
         cn.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source = " & gstrAppPath & gcstConst & ".mdb"
         cn.Open()
-        cmd.Connection = cn
-        cmd.CommandText = "Select * From TipoAmostragem Where TipoAmostragem = ?  ;"
-        ' OleDb binds '?' by position, and the name given here is not used for matching.
-        cmd.Parameters.AddWithValue("?", pintTipoAmostragem)
+        Try
+            cmd.Connection = cn
+            cmd.CommandText = "Select * From TipoAmostragem Where TipoAmostragem = ?  ;"
+            ' OleDb binds '?' by position, and the name given here is not used for matching.
+            cmd.Parameters.AddWithValue("?", pintTipoAmostragem)
 
-        dr = cmd.ExecuteReader
+            dr = cmd.ExecuteReader
 
-        If dr.HasRows Then
-            dr.Read()
-            Return dr("Amostragem")
-        Else
-            ' An unknown sampling type gives an empty string.
-            Return ""
-        End If
+            If dr.HasRows Then
+                dr.Read()
+                Return dr("Amostragem")
+            Else
+                ' An unknown sampling type gives an empty string.
+                Return ""
+            End If
+        Finally
+            If dr IsNot Nothing Then dr.Close()
+            cn.Close()
+            cn.Dispose()
+            cmd.Dispose()
+        End Try
 
     End Function
 
@@ -879,6 +887,7 @@ Err:
 
             'Retorna o Valor do Zone do GPS calibrado.
             pintZone = Val(strTmp)
+            FunblnGetZone = True
         End If
 
         rstFields.Close()

@@ -276,7 +276,9 @@ Public Class TransferenciaTests
                     Assert.Equal(129.3F, sngArea)
                     ' Positions arrive as space-padded text, DDMM.mmmm and DDDMM.mmmm.
                     Assert.Equal(2242.531, MOG_FuncConvertStringToSingle("2242.5310      "), 6)
+                    Assert.Equal(12.0, MOG_FuncConvertStringToSingle("12"), 6)
                     Assert.True(FunBlnCheckGPSstringIsOk("2242.5310      ", "04738.1120     "))
+                    Assert.False(FunBlnCheckGPSstringIsOk("2242.5310      ", "19038.1120     "))
                     Assert.False(FunBlnCheckGPSstringIsOk("               ", "04738.1120     "))
                     ' The device's name and version come back from the scan row "Nome/Vn".
                     Assert.Equal(7, MDB_FunIntGetIDDevice("PD-7", 1))
