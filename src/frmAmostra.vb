@@ -154,14 +154,13 @@ Public Class frmAmostra
 
                 If hoverAnnotation Is Nothing Then
                     hoverAnnotation = New Annotation
+                    hoverAnnotation.TextFormat.Font = _
+                        New Font("Arial", 18, FontStyle.Regular)
                 End If
 
                 ' The + is evaluated before the &, so data point 0 is shown as "Ponto 1".
                 hoverAnnotation.Text = _
                     "Ponto " & e.DataPoint + 1 & vbLf & vbCr & pointText
-
-                hoverAnnotation.TextFormat.Font = _
-                    New Font("Arial", 18, FontStyle.Regular)
 
                 hoverAnnotation.TextFormat.TextRenderingMode = _
                     Drawing.Text.TextRenderingHint.SystemDefault
@@ -170,6 +169,7 @@ Public Class frmAmostra
 
                 Dim sf As SizeF = _
                     gr.MeasureString(pointText, hoverAnnotation.TextFormat.Font)
+                gr.Dispose()
 
                 hoverAnnotation.Size = New Size(sf.Width - 150, sf.Height)
                 hoverAnnotation.Location = New Point(e.ChartPoint.X - 80, e.ChartPoint.Y - 65)
@@ -361,10 +361,10 @@ Public Class frmAmostra
 
         Dim max As Double
         Dim min As Double
-        thisSeries.FindMinMaxValues(SeriesComponent.X, 0, 1000, min, max)
+        thisSeries.FindMinMaxValues(SeriesComponent.X, 0, thisSeries.DataPointCount(SeriesComponent.X) - 1, min, max)
         Dim maxY As Double
         Dim minY As Double
-        thisSeries.FindMinMaxValues(SeriesComponent.Y, 0, 1000, minY, maxY)
+        thisSeries.FindMinMaxValues(SeriesComponent.Y, 0, thisSeries.DataPointCount(SeriesComponent.Y) - 1, minY, maxY)
 
         ' The range is widened by 0.0001 on each side, but a minimum is lowered only when its size
         ' is above its threshold: 0.0001 for X and 0.001 for Y (negative southern and western
@@ -686,31 +686,34 @@ Public Class frmAmostra
                         strSQL = "Select * From Amostragens Where Index_Amostra = " & intAmostra & ";"
                         rs = gdbTrab.OpenRecordset(strSQL, DAO.RecordsetTypeEnum.dbOpenDynaset)
 
-                        If rs.EOF = False Then
+                        Try
+                            If rs.EOF = False Then
 
-                            strUTMZone = rs.Fields("UTM_Zone").Value
+                                strUTMZone = rs.Fields("UTM_Zone").Value
 
-                            ' Keeps only the leading digits of UTM_Zone and stops at the first
-                            ' other character, so "23K" gives 23.
-                            For i As Int16 = 1 To strUTMZone.Length Step 1
+                                ' Keeps only the leading digits of UTM_Zone and stops at the first
+                                ' other character, so "23K" gives 23.
+                                For i As Int16 = 1 To strUTMZone.Length Step 1
 
-                                strAux = Microsoft.VisualBasic.Mid(strUTMZone, i, 1)
+                                    strAux = Microsoft.VisualBasic.Mid(strUTMZone, i, 1)
 
-                                If IsNumeric(strAux) = True Then
-                                    strAux_Zone &= strAux
-                                Else
-                                    Exit For
-                                End If
+                                    If IsNumeric(strAux) = True Then
+                                        strAux_Zone &= strAux
+                                    Else
+                                        Exit For
+                                    End If
 
-                            Next i
+                                Next i
 
-                            ' Val("") is 0, so an empty zone, or a zone with no leading digit,
-                            ' gives zone 0. Zone 0 is also used when no record is found.
-                            byteZone = Val(strAux_Zone)
+                                ' Val("") is 0, so an empty zone, or a zone with no leading digit,
+                                ' gives zone 0. Zone 0 is also used when no record is found.
+                                byteZone = Val(strAux_Zone)
 
-                        End If
+                            End If
 
-                        rs.Close()
+                        Finally
+                            rs.Close()
+                        End Try
 
                         ConverterUTMtoDMS(e.AxisValues.YValue, e.AxisValues.XValue, byteZone, strLat, strLong)
 
@@ -915,6 +918,7 @@ Public Class frmAmostra
     Private Sub Sub_InicializaFormAmostra()
         Dim lngIndex_Equip As Integer = 0
         Dim strNomeEqui As String = ""
+        Dim conn As OleDBDataProvider = Nothing
 
 
         Try
@@ -924,7 +928,6 @@ Public Class frmAmostra
             Dim iPoligono As Integer
             Dim SerieAmostra As Series
             Dim SerieAmos_Concentr As Series
-            Dim conn As OleDBDataProvider
             Dim blnSerie As Boolean
 
             iPoligono = 0
@@ -1085,6 +1088,7 @@ Public Class frmAmostra
             ZoomStartClick = False
 
         Catch ex As Exception
+            If conn IsNot Nothing Then conn.CloseConnection()
             MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
 
