@@ -57,23 +57,26 @@ Public Class frmCalcAreaPol
         Dim Rectangle1 As New System.Drawing.Rectangle(e.X, e.Y, 5, 5)
 
         Dim Font1 As New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular)
+        Dim Graphics1 As Graphics = PictureBox1.CreateGraphics
 
         'Draw Rectangle to screen.
 
         If fintIndex > 0 Then
 
             Dim MyPen As New Pen(Color.FromArgb(255, 0, 0, 0))
-            PictureBox1.CreateGraphics.FillRectangle(SolidBrush1, Rectangle1)
-            PictureBox1.CreateGraphics.DrawLine(MyPen, sArray(fintIndex - 1).XMaq, sArray(fintIndex - 1).YMaq, sArray(fintIndex).XMaq, sArray(fintIndex).YMaq)
+            Graphics1.FillRectangle(SolidBrush1, Rectangle1)
+            Graphics1.DrawLine(MyPen, sArray(fintIndex - 1).XMaq, sArray(fintIndex - 1).YMaq, sArray(fintIndex).XMaq, sArray(fintIndex).YMaq)
             MyPen.Dispose()
 
         End If
 
-        PictureBox1.CreateGraphics.FillRectangle(SolidBrush1, Rectangle1)
+        Graphics1.FillRectangle(SolidBrush1, Rectangle1)
         ' The label is the zero-based index of the point.
-        PictureBox1.CreateGraphics.DrawString(fintIndex, Font1, SolidBrush1, sArray(fintIndex).XMaq, sArray(fintIndex).YMaq)
+        Graphics1.DrawString(fintIndex, Font1, SolidBrush1, sArray(fintIndex).XMaq, sArray(fintIndex).YMaq)
         'Dispose of resources.
         SolidBrush1.Dispose()
+        Font1.Dispose()
+        Graphics1.Dispose()
 
         fintIndex = fintIndex + 1
 
@@ -101,19 +104,24 @@ Public Class frmCalcAreaPol
 
         If sArray.Length > 2 Then
             Dim MyPen As New Pen(Color.FromArgb(255, 0, 0, 0))
-            PictureBox1.CreateGraphics.DrawLine(MyPen, sArray(intIndex).XMaq, sArray(intIndex).YMaq, sArray(0).XMaq, sArray(0).YMaq)
+            Using Graphics1 As Graphics = PictureBox1.CreateGraphics
+                Graphics1.DrawLine(MyPen, sArray(intIndex).XMaq, sArray(intIndex).YMaq, sArray(0).XMaq, sArray(0).YMaq)
+            End Using
             MyPen.Dispose()
         Else
 
             MsgBox("Não é possível fechar o poligono pois existem menos que 3 pontos!", MsgBoxStyle.Information)
 
         End If
+        Font1.Dispose()
 
     End Sub
 
     Private Sub cmdLimpar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdLimpar.Click
 
-        PictureBox1.CreateGraphics.Clear(Color.White)
+        Using Graphics1 As Graphics = PictureBox1.CreateGraphics
+            Graphics1.Clear(Color.White)
+        End Using
 
         sArray = Nothing
         ' Must be reset together with sArray so that indices start at 0 again.
