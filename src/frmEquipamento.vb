@@ -98,6 +98,7 @@ Public Class frmEquipamento
         ' The field name is "Descricao" plus a language suffix, so each language needs its own
         ' column in Equipamento.
         strDescricao = rstGeral.Fields("Descricao" & strIdioma).Value
+        rstGeral.Close()
 
         ' Writes into row 0 only, so the Equipamento table must return at least one row.
         DataGridView1.Rows(0).Cells(GetStrings(156 + gintLanguage)).Value = strDescricao
