@@ -44,6 +44,7 @@ Public Class frmExportReport
         cmdSel.CommandText = ("SELECT * From Aquisicoes ; ")
         cmdSelAqu.SelectCommand = cmdSel
         cmdSelAqu.Fill(DtSel, "Aquisicoes")
+        cnSel.Close()
 
         ' Declared as Object, so SetDataSource is late-bound.
         Dim aux As Object = New crpExportAmostras
