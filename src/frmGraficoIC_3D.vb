@@ -63,8 +63,8 @@ Public Class frmGraficoIC_3D
     ' 26-01-2015: Inicio das declarações  para prepraçãod o gráfico
     Private Sub frmGraficoIC_3D_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        ' Any exception ends setup at that step with no message. The palette, control defaults and
-        ' language update after it are then skipped.
+        ' Any exception ends setup at that step and its message is shown. The palette, control
+        ' defaults and language update after it are then skipped.
         Try
             Chartcontrol.Settings.RenderDevice = RenderDevice.OpenGL
             Dim chart As NChart = Chartcontrol.Charts(0)
@@ -215,22 +215,22 @@ Public Class frmGraficoIC_3D
             Call Sub_UpdateLanguage_frmIC3D()
 
         Catch ex As Exception
-            Dim strErro As String = ""
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
 
     End Sub
 
     ''' <summary>
     ''' Fills the mesh surface from the Coord_Final rows with Original = 0 in EvdaVia_Trab.mdb,
-    ''' found in the application folder. Any failure opening or reading the database is swallowed,
-    ''' which leaves the surface as filled so far with no message.
+    ''' found in the application folder. Any failure opening or reading the database is shown in a
+    ''' message and leaves the surface as filled so far.
     ''' </summary>
     Private Sub FillDataCoordFinal(ByRef surface As NMeshSurfaceSeries)
+        Dim Cn As OleDbConnection = New OleDbConnection()
+        Dim Cmd As OleDbCommand = New OleDbCommand()
+        Dim Dr As OleDbDataReader = Nothing
         Try
             '11-02-2017: Verifica se tem polígono selecionado e preenhce o Z com -2 para ficar brando
-            Dim Cn As OleDbConnection = New OleDbConnection()
-            Dim Cmd As OleDbCommand = New OleDbCommand()
-            Dim Dr As OleDbDataReader
             Dim strPath As String = My.Application.Info.DirectoryPath & "\" & "EvdaVia_Trab.mdb"
 
             Cn.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source = " & strPath & ""
@@ -323,7 +323,12 @@ Public Class frmGraficoIC_3D
             Cn.Dispose()
 
         Catch ex As Exception
-            Dim strErro As String = ""
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+        Finally
+            If Dr IsNot Nothing Then Dr.Close()
+            Cmd.Dispose()
+            Cn.Close()
+            Cn.Dispose()
         End Try
 
     End Sub
