@@ -21,8 +21,8 @@ Public Class frmGraficoIsolinhas
     Private fblnPainted As Boolean
     Private fGraphic As System.Windows.Forms.PaintEventArgs
     Private hoverAnnotation As GraphicsServer.GSNet.Charting.Annotation
-    Private prevHoverSeries As Integer
-    Private prevHoverDataPoint As Integer
+    Private prevHoverSeries As Integer = -1
+    Private prevHoverDataPoint As Integer = -1
     Private curHoverSeries As Integer
     Private curHoverDataPoint As Integer
     ''' <summary>
@@ -144,9 +144,9 @@ Public Class frmGraficoIsolinhas
                 curHoverDataPoint = e.DataPoint
                 ' The test below works because And binds tighter than Or. It is true for any
                 ' marker other than the previous one: the same point in another series, another
-                ' point in the same series, or both different. prevHover* start at 0 and change
-                ' only in timer1_Tick, so the first hover of point 0 in series 0 neither sets the
-                ' text nor adds the annotation.
+                ' point in the same series, or both different. prevHover* start at -1 and are reset
+                ' to -1 in timer1_Tick, so any hover after the annotation is removed sets the text
+                ' and adds the annotation.
                 curHoverSeries = seriesIndex
                 ' Only reset the annotation's text when this method 
                 ' is called to point at a new marker or another 
@@ -176,6 +176,7 @@ Public Class frmGraficoIsolinhas
                     Dim g As Graphics = Me.CreateGraphics()
 
                     Dim ms As SizeF = g.MeasureString(annText, hoverAnnotation.TextFormat.Font)
+                    g.Dispose()
 
                     hoverAnnotation.Size = New Size(CInt(ms.Width), CInt(ms.Height))
 
@@ -235,11 +236,10 @@ Public Class frmGraficoIsolinhas
                 .AnnotationList.RemoveAnnotation(hoverIndex)
             End If
 
-            ' The marker just shown becomes the previous one. Hovering it again after removal
-            ' fails the change test in SetChartToolTip, so no tooltip appears until a different
-            ' marker is hovered.
-            prevHoverSeries = curHoverSeries
-            prevHoverDataPoint = curHoverDataPoint
+            ' No marker counts as previous once the annotation is removed, so hovering the same
+            ' marker again passes the change test in SetChartToolTip and shows the tooltip.
+            prevHoverSeries = -1
+            prevHoverDataPoint = -1
             curHoverSeries = -1
             curHoverDataPoint = -1
 
@@ -283,10 +283,10 @@ Public Class frmGraficoIsolinhas
         Dim serDr As SeriesDrawing = VbChartWin1.Chart.SeriesDrawingList.GetSeriesDrawing(0)
         Dim ser As Series = serDr.GetSeries()
 
-        ' Only points 0 to 5000 of the first series drawing are scanned. The results set the axis
-        ' limits, scroll ranges and zoom clamp.
-        ser.FindMinMaxValues(SeriesComponent.XValue, 0, 5000, seriesMinX, seriesMaxX)
-        ser.FindMinMaxValues(SeriesComponent.YValue, 0, 5000, seriesMinY, seriesMaxY)
+        ' Every point of the first series drawing is scanned. The results set the axis limits,
+        ' scroll ranges and zoom clamp.
+        ser.FindMinMaxValues(SeriesComponent.XValue, 0, ser.DataPointCount(SeriesComponent.XValue) - 1, seriesMinX, seriesMaxX)
+        ser.FindMinMaxValues(SeriesComponent.YValue, 0, ser.DataPointCount(SeriesComponent.YValue) - 1, seriesMinY, seriesMaxY)
 
     End Sub
 
@@ -917,6 +917,7 @@ Public Class frmGraficoIsolinhas
             ZoomStartClick = False
 
         Catch ex As Exception
+            If Not plotProvider Is Nothing Then plotProvider.CloseConnection()
             MsgBox(GetStrings(431 + gintLanguage), MsgBoxStyle.Critical)
 
         End Try
@@ -1361,6 +1362,9 @@ proximã:    Dim Caneta1 As New Pen(System.Drawing.Color.Black, 0.1)
             Caneta1.Width = 0.01
             e.Graphics.DrawLine(Caneta1, iX, y, iX, y + h2)
             e.Graphics.DrawLine(Caneta1, x, iY, x + w, iY)
+            Caneta1.Dispose()
+            If Not fontArial Is Nothing Then fontArial.Dispose()
+            fontArial = Nothing
 
         Next
         ' Rounding happens once, after all cells are summed, so per-cell areas are not rounded.
@@ -1509,16 +1513,18 @@ proximã:    Dim Caneta1 As New Pen(System.Drawing.Color.Black, 0.1)
                     End If
                 End If
             End If
+            If Not fontArial Is Nothing Then fontArial.Dispose()
+            fontArial = Nothing
             ' cont stays 0 when there are no markers. The original-points legend then sits at y +
             ' 150.
             cont = CType(intCount, Int16)
         Next
 
         ' Se o ultimo novo marcador existe, marcá-lo na ultima coluna do final.
-        If gStrucPontosOriginais(0).Habilitado Then
+        If gStrucPontosOriginais.Length > 0 AndAlso gStrucPontosOriginais(0).Habilitado Then
 
-            ' Habilitado and Cor of the first entry govern every entry. The test above needs at
-            ' least one element.
+            ' Habilitado and Cor of the first entry govern every entry. The test above skips an
+            ' empty array.
             For intCount = 0 To gStrucPontosOriginais.Length - 1
 
                 intCountPt += 1
@@ -1584,6 +1590,7 @@ proximã:    Dim Caneta1 As New Pen(System.Drawing.Color.Black, 0.1)
                 ' shifted left and up by half the box size, then clipped to the plot edges.
                 e.Graphics.DrawLine(Caneta, iWidthMark - sngWidth / 2, iHeightMark, iWidthMark + sngWidth / 2, iHeightMark)
                 e.Graphics.DrawLine(Caneta, iWidthMark, iHeightMark - sngHeight / 2, iWidthMark, iHeightMark + sngHeight / 2)
+                Caneta.Dispose()
             Next
 
         End If
