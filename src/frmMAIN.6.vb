@@ -19,7 +19,7 @@ Partial Public Class frmMain
             If Len(gobjFileStatus.FilePath) = 0 Then
                 pdlgOpen.InitialDirectory = gstrAppPath & "Working"
             Else
-                pdlgOpen.InitialDirectory = gobjFileStatus.FilePath
+                pdlgOpen.InitialDirectory = System.IO.Path.GetDirectoryName(gobjFileStatus.FilePath)
             End If
 
             pdlgOpen.Filter = "Files (*.pnt)|*.pnt"
@@ -202,6 +202,10 @@ Partial Public Class frmMain
             Dim pstrFileNameTrab As String = ""
             Dim pstrErrorOpenned As String = ""
 
+            Try
+                gdbTrab.Close()
+            Catch
+            End Try
             gdbTrab = Nothing
             pstrFileNameTrab = Dir(gstrAppPath & "EvdaVia_Trab.mdb", FileAttribute.Normal)
 
@@ -528,6 +532,9 @@ Partial Public Class frmMain
         FunBln_CorrigeArquivoAberto = True
         Exit Function
 error_FunBln_CorrigeArquivoAberto:
+        On Error GoTo -1
+        On Error Resume Next
+        pdbCurrentFileHist.Close()
         MsgBox(GetStrings(369 + gintLanguage), MsgBoxStyle.OkOnly Or MsgBoxStyle.Critical)
         System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
         FunBln_CorrigeArquivoAberto = False
