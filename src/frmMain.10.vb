@@ -282,8 +282,10 @@ Partial Public Class frmMain
             rsCoord.Update()
             rsAmostragens.MoveNext()
         Loop
-        rsAmostragens.MoveFirst()
-        rsAmostragens.MoveLast()
+        If Not rsAmostragens.BOF Then
+            rsAmostragens.MoveFirst()
+            rsAmostragens.MoveLast()
+        End If
         rsAmostragens.Close()
         rsCoord.Close()
         '
@@ -349,6 +351,8 @@ Partial Public Class frmMain
                     ' A cancel here returns before any IC has been written.
                     If bgwThreadFillGraficoIso.CancellationPending = True Then
                         e.Result = 1
+                        conn.Close()
+                        conn.Dispose()
                         da.Dispose()
                         dbAux.Dispose()
                         Dt.Dispose()
@@ -390,11 +394,11 @@ Partial Public Class frmMain
                 Dim strquerySelect() As DataRow = ds_Calc_Aux.Tables(0).Select(strquery, strquerySort)
 
                 ' Grid points with two or fewer paired samples keep IC unset. Otherwise the
-                ' first gintNumVizihos rows, the nearest ones, give IC = sum(IC_Orig * D) /
-                ' sum(D). For example, IC 10 at D 100 and IC 20 at D 300 give (1000 + 6000) /
-                ' 400 = 17.5.
+                ' first gintNumVizihos rows (or all of them, if fewer), the nearest ones, give
+                ' IC = sum(IC_Orig * D) / sum(D). For example, IC 10 at D 100 and IC 20 at D 300
+                ' give (1000 + 6000) / 400 = 17.5.
                 If strquerySelect.Length > 2 Then
-                    For num2 = 0 To gintNumVizihos - 1
+                    For num2 = 0 To Math.Min(gintNumVizihos, strquerySelect.Length) - 1
                         NumNNalc = NumNNalc + (strquerySelect(num2).Item("IC_Orig") * strquerySelect(num2).Item("D"))
                         DenomNNalc = DenomNNalc + strquerySelect(num2).Item("D")
                         ' The counter keeps running from the distance pass, adding 20 per

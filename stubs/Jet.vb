@@ -678,7 +678,7 @@ Namespace Global.DAO
             End Get
         End Property
 
-        Private ReadOnly Property BOF As Boolean
+        Public ReadOnly Property BOF As Boolean
             Get
                 Return mDados.Rows.Count = 0 OrElse mPos < 0
             End Get

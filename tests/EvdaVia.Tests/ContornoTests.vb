@@ -157,6 +157,16 @@ Public Class ContornoTests
     End Sub
 
     <Fact>
+    Public Sub IsolinhasWithMoreNeighboursThanSamplesUsesThemAll()
+        GravaAmostras(3)
+        Executa(Sub() gintNumVizihos = 6)
+        ClicaEEspera(Function() Principal()._tbToolBar_Isolinhas)
+        ' The first grid point takes all five: 2.2 at D 50, 1.5 and 2.5 at 101.98, 3.5 at 120.42.
+        Perto(2.509177, CDbl(AmostrasTeste.Coluna("SELECT IC FROM Coord_Final WHERE Original = 0 ORDER BY [Index]")(0)))
+        Assert.Empty(Mensagens)
+    End Sub
+
+    <Fact>
     Public Sub IsolinhasLeavesOutsideThePolygonBlank()
         GravaAmostras(3)
         Executa(Sub() PoligonoOeste())
