@@ -344,8 +344,10 @@ Partial Public Class frmMain
 
         Loop
 
-        dtbAmostragem.MoveFirst()
-        dtbAmostragem.MoveLast()
+        If Not dtbAmostragem.BOF Then
+            dtbAmostragem.MoveFirst()
+            dtbAmostragem.MoveLast()
+        End If
         dtbAmostragem.Close()
         dtbCrossValidation.Close()
 
@@ -391,6 +393,7 @@ Partial Public Class frmMain
         If dtCrossValidation.Rows.Count = 0 Then
             MsgBox(GetStrings(431 + gintLanguage), MsgBoxStyle.Critical)
             SQLConnect.Dispose()
+            gdbTrab = DAODBEngine_definst.OpenDatabase(gstrAppPath & "EvdaVia_Trab.mdb")
             Exit Sub
         End If
 
