@@ -36,7 +36,7 @@ Partial Public Class frmMain
         'Este é usado para imprimir resultados
         Dim strResult As String = ""
 
-        If e.Error Is Nothing Then
+        If e.Error Is Nothing AndAlso Not e.Cancelled Then
             ' Results 1 to 3 pick the message shown in the process window. Any other value
             ' leaves it empty.
             Select Case e.Result
@@ -60,7 +60,7 @@ Partial Public Class frmMain
 
         ' Only result 3 opens the chart. Any other result re-enables the toolbar button of the
         ' chosen chart type. Both chart types open the same form.
-        If e.Result = 3 Then
+        If e.Error Is Nothing AndAlso Not e.Cancelled AndAlso e.Result = 3 Then
             'Bem sucedido 
             If Me.fbytTipoGraficoIC = 2 Then
                 frmGraficoIC_3D.Show()
@@ -136,6 +136,9 @@ Partial Public Class frmMain
               "FROM " & "Amostragens" & " " & _
               ";"
 
+        cmd.Dispose()
+        cnSource.Close()
+        cnSource.Dispose()
 
     End Sub
 
@@ -312,7 +315,7 @@ Partial Public Class frmMain
 
         'Limpar todos os dados que já possam ter sido escritos na tabela
         'para recebimento de valores calculados
-        For II = 1 To 21
+        For II = 1 To Math.Max(21, TotalAmostragens \ 100 + 1)
             ' SELECT INTO creates each AquisicoesAux_N table, so any left over from an earlier
             ' run are dropped first.
             ModSub_DeletaTabela(gdbTrab, "AquisicoesAux_" & II)
@@ -514,7 +517,7 @@ Partial Public Class frmMain
 
         ' The batch tables exist only for this pass and are dropped once every sample has been
         ' updated.
-        For II = 1 To 21
+        For II = 1 To Math.Max(21, Contador)
             ModSub_DeletaTabela(gdbTrab, "AquisicoesAux_" & II)
         Next
 
