@@ -273,7 +273,7 @@ Partial Public Class frmMain
                         ' Stepping back makes the Next revisit this index, so the entry just moved
                         ' in is checked for existence and numbered too. Each shift drops one
                         ' entry, so the revisits end.
-                        If lngTemp < 2 Then lngTemp = lngTemp - 1
+                        If lngTemp < 3 Then lngTemp = lngTemp - 1
                     End If
                 End If
             End If
