@@ -42,7 +42,7 @@ Partial Public Class frmMain
         ' An empty Equipamento table gets no DataFinal stamp, but the file is still copied.
         If Not rs.EOF Then
             rs.Edit()
-            rs.Fields("DataFinal").Value = Format(Now(), "d/M/yy hh:mm:ss")
+            rs.Fields("DataFinal").Value = Now()
             rs.Update()
         End If
         rs.Close()
@@ -225,6 +225,7 @@ Tratarro:
             End If
             ' The working database must be closed before it is copied, then reopened below.
             gdbTrab.Close()
+            gdbTrab = Nothing
             My.Computer.FileSystem.CopyFile(strLastFilePath, strFilePath, True)
             strFilePath = gstrAppPath & "EvdaVia_Trab.mdb"
             gdbTrab = DAODBEngine_definst.OpenDatabase(strFilePath)
@@ -245,6 +246,7 @@ Tratarro:
 ' The working database is reopened so gdbTrab is usable even when the copy failed after Close.
 tratarro:
         MsgBox(GetStrings(193 + gintLanguage), MsgBoxStyle.Information)
+        If Not gdbTrab Is Nothing Then gdbTrab.Close()
         strFilePath = gstrAppPath & "EvdaVia_Trab.mdb"
         gdbTrab = DAODBEngine_definst.OpenDatabase(strFilePath)
     End Sub
