@@ -80,9 +80,10 @@ Partial Public Class frmMain
         Cursor.Current = Cursors.Default
         Exit Sub
 
-' Any error in the handler lands here and is not reported, so the open is abandoned part-way.
+' Any error in the handler lands here and is shown to the user, and the open is abandoned part-way.
 Err_mnuHistoryFilePath0_Click:
         Cursor.Current = Cursors.Default
+        MsgBox(Err.Description, MsgBoxStyle.Critical)
         Exit Sub
 
     End Sub
