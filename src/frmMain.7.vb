@@ -328,6 +328,7 @@ Partial Public Class frmMain
         conData.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source = " & gstrAppPath & "EvdaVia_Trab.mdb"
 
         SQLCmd.Connection = conData
+        Try
         conData.Open()
 
         SQLCmd.CommandText = "SELECT " _
@@ -467,10 +468,13 @@ Partial Public Class frmMain
         ' Append mode creates the file if it is missing and keeps any existing content. Calling
         ' this twice adds the tables twice.
         FileOpen(hFile, pstrPathName, OpenMode.Append, OpenAccess.Write)
-        PrintLine(hFile, strHTML_Header)
-        PrintLine(hFile, vStrTable)
-        PrintLine(hFile, strHTML_Footer)
-        FileClose(hFile)
+        Try
+            PrintLine(hFile, strHTML_Header)
+            PrintLine(hFile, vStrTable)
+            PrintLine(hFile, strHTML_Footer)
+        Finally
+            FileClose(hFile)
+        End Try
 
         SQLCmd.CommandText = "SELECT * FROM Aquisicoes ;"
         SQLCmdReader = SQLCmd.ExecuteReader
@@ -489,7 +493,7 @@ Partial Public Class frmMain
             & "</TR><TR><TD> "
         End While
         SQLCmdReader.Close()
-        ' The connection is closed only on this path. An exception above leaves it open.
+        ' The connection is closed here on the normal path and released in the Finally block otherwise.
         conData.Close()
         conData.Dispose()
         SQLCmd.Dispose()
@@ -527,11 +531,18 @@ Partial Public Class frmMain
 
         hFile = FreeFile()
         FileOpen(hFile, pstrPathName, OpenMode.Append, OpenAccess.Write)
-        PrintLine(hFile, strHTML_Header)
-        PrintLine(hFile, vStrTableAquisicoes)
-        PrintLine(hFile, strHTML_Footer)
-        FileClose(hFile)
+        Try
+            PrintLine(hFile, strHTML_Header)
+            PrintLine(hFile, vStrTableAquisicoes)
+            PrintLine(hFile, strHTML_Footer)
+        Finally
+            FileClose(hFile)
+        End Try
 
+        Finally
+            conData.Dispose()
+            SQLCmd.Dispose()
+        End Try
 
     End Sub
     '-----------------------------------------------
