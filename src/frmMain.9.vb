@@ -117,7 +117,7 @@ Partial Public Class frmMain
         Dim SQL As String = String.Empty
         Dim cnTeste As New OleDbConnection
         Dim cmdTemp As New OleDbCommand
-        Dim int_RecordChanged As Short = 0
+        Dim int_RecordChanged As Integer = 0
 
         cnTeste.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source = " & gstrAppPath & "EvdaVia_Trab.mdb"
         cmdTemp.Connection = cnTeste
@@ -137,8 +137,8 @@ Partial Public Class frmMain
             cmdTemp.CommandText = "DELETE * FROM Aquisicoes Where Index_Amostra = " & pintIndex & ";"
             int_RecordChanged = CShort(cmdTemp.ExecuteNonQuery())
 
-            ' A sample without acquisitions stops here, so its successors are not renumbered.
-            If int_RecordChanged > 0 Then
+            ' A sample without acquisitions also goes on, so its successors are renumbered.
+            If int_RecordChanged >= 0 Then
 
                 ' *** Atualiza o indice das amostragens maiores que a deletada
                 cmdTemp.CommandText = "UPDATE Amostragens SET Index_Amostra = Index_Amostra - 1 WHERE Index_Amostra >= " & pintIndex & ";"
@@ -149,9 +149,9 @@ Partial Public Class frmMain
 
                     ' *** Atualiza o indice das aquisicoes maiores que a deletada
                     cmdTemp.CommandText = "UPDATE Aquisicoes SET Index_Amostra = Index_Amostra - 1 WHERE Index_Amostra >= " & pintIndex & ";"
-                    int_RecordChanged = CShort(cmdTemp.ExecuteNonQuery())
+                    int_RecordChanged = CInt(cmdTemp.ExecuteNonQuery())
 
-                    If int_RecordChanged > 0 Then
+                    If int_RecordChanged >= 0 Then
 
                         ' The open views are closed and shown again so they are built once more
                         ' after the renumbering.
@@ -173,8 +173,8 @@ Partial Public Class frmMain
                         Call Sub_IndicarMudanca(True)
 
                     Else
-                        ' The acquisitions renumbered no rows, which is accepted only when the
-                        ' deleted sample was the last one.
+                        ' A zero count from the acquisitions is accepted above; this path is kept
+                        ' for an unexpected count.
                         If pintTotalAmostras = pintIndex Then
                             If MGE_CheckIsFormOpened("frmAmostra") = True Then
                                 frmAmostra.Close()

@@ -254,8 +254,16 @@ Public Class GraficoTests
                     Assert.Equal(1, Grafico().cmbNumPonto.SelectedIndex)
                     Assert.Equal("20", Grafico().lblNumAqui.Text)
                     Assert.True(Mod_Comm.gobjFileStatus.Modified)
+                    ' A sample without readings goes too, and the later ones still move down.
+                    Mod_Geral.gdbTrab.Execute("DELETE FROM Aquisicoes WHERE Index_Amostra = 1;")
+                    Grafico().cmbNumPonto.SelectedIndex = 0
+                    Programa.Resposta = DialogResult.Yes
+                    Grafico().cmdExcluirAmostra.PerformClick()
+                    Programa.Resposta = DialogResult.OK
+                    Assert.Equal("Aquis: 3", Valor("SELECT NomePonto FROM Amostragens WHERE Index_Amostra = 1"))
+                    Assert.Equal(20, CInt(Valor("SELECT COUNT(*) FROM Aquisicoes WHERE Index_Amostra = 1")))
                 End Sub)
-        Assert.Single(Mensagens)
+        Assert.Equal(2, Mensagens.Count)
     End Sub
 
     <Fact>
