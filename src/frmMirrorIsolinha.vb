@@ -193,6 +193,8 @@ Public Class frmMirrorIsolinha
             .Text = "Print Chart"
             .ShowDialog()
         End With
+        printPreview.Dispose()
+        doc.Dispose()
 
     End Sub
 
@@ -223,12 +225,15 @@ Public Class frmMirrorIsolinha
         If (sArray.Length > 2) Then
             'create the new pen and set up some of its properties
             lapisPolygon = New Pen(Color.Navy, 3)
-            Me.CreateGraphics.DrawLine(lapisPolygon, sArray(intIndexLast).XMaq, sArray(intIndexLast).YMaq, sArray(0).XMaq, sArray(0).YMaq)
+            Using grfChart As Graphics = Me.CreateGraphics
+                grfChart.DrawLine(lapisPolygon, sArray(intIndexLast).XMaq, sArray(intIndexLast).YMaq, sArray(0).XMaq, sArray(0).YMaq)
+            End Using
             lapisPolygon.Dispose()
             fblnIsPolFechado = True
         Else
             MsgBox("Não é possível fechar o poligono pois existem menos que 3 pontos!", MsgBoxStyle.Information)
         End If
+        fntNumber.Dispose()
 
 
     End Sub
@@ -292,19 +297,22 @@ Public Class frmMirrorIsolinha
         solidbrushNavy = New SolidBrush(Color.Navy)
         rectPoints = New Rectangle(e.X, e.Y, 5, 5)
         fntNumber = New Font("Arial", 12, FontStyle.Bold)
+        Dim grfChart As Graphics = Me.CreateGraphics
 
         If fintIndex > 0 Then
             'create the new pen and set up some of its properties
             lapisPolygon = New Pen(Color.Navy, 3)
-            Me.CreateGraphics.FillRectangle(solidbrushNavy, rectPoints)
-            Me.CreateGraphics.DrawLine(lapisPolygon, sArray(fintIndex - 1).XMaq, sArray(fintIndex - 1).YMaq, sArray(fintIndex).XMaq, sArray(fintIndex).YMaq)
+            grfChart.FillRectangle(solidbrushNavy, rectPoints)
+            grfChart.DrawLine(lapisPolygon, sArray(fintIndex - 1).XMaq, sArray(fintIndex - 1).YMaq, sArray(fintIndex).XMaq, sArray(fintIndex).YMaq)
             lapisPolygon.Dispose()
         End If
 
-        Me.CreateGraphics.FillRectangle(solidbrushNavy, rectPoints)
-        Me.CreateGraphics.DrawString(CStr(fintIndex), fntNumber, solidbrushNavy, sArray(fintIndex).XMaq, sArray(fintIndex).YMaq)
+        grfChart.FillRectangle(solidbrushNavy, rectPoints)
+        grfChart.DrawString(CStr(fintIndex), fntNumber, solidbrushNavy, sArray(fintIndex).XMaq, sArray(fintIndex).YMaq)
 
         solidbrushNavy.Dispose()
+        fntNumber.Dispose()
+        grfChart.Dispose()
 
         If optArea.Checked = False Then
             If fintIndex > 0 Then
@@ -448,19 +456,20 @@ Public Class frmMirrorIsolinha
             If fintIndexLastt > 0 Then
                 'create the new pen and set up some of its properties
                 lapisPolygon = New Pen(Color.Navy, 3)
-                Me.CreateGraphics.FillRectangle(solidbrushNavy, rectPoints)
-                Me.CreateGraphics.DrawLine(lapisPolygon, sArray(fintIndexLastt - 1).XMaq, sArray(fintIndexLastt - 1).YMaq, sArray(fintIndexLastt).XMaq, sArray(fintIndexLastt).YMaq)
+                e.Graphics.FillRectangle(solidbrushNavy, rectPoints)
+                e.Graphics.DrawLine(lapisPolygon, sArray(fintIndexLastt - 1).XMaq, sArray(fintIndexLastt - 1).YMaq, sArray(fintIndexLastt).XMaq, sArray(fintIndexLastt).YMaq)
                 ' The closing edge is redrawn only while fblnIsPolFechado is set.
                 If fintIndexLastt = fintIndex - 1 And fblnIsPolFechado = True Then
                     'fecha o poligono
-                    Me.CreateGraphics.DrawLine(lapisPolygon, sArray(fintIndexLastt).XMaq, sArray(fintIndexLastt).YMaq, sArray(0).XMaq, sArray(0).YMaq)
+                    e.Graphics.DrawLine(lapisPolygon, sArray(fintIndexLastt).XMaq, sArray(fintIndexLastt).YMaq, sArray(0).XMaq, sArray(0).YMaq)
                 End If
                 lapisPolygon.Dispose()
             End If
 
-            Me.CreateGraphics.FillRectangle(solidbrushNavy, rectPoints)
-            Me.CreateGraphics.DrawString(CStr(fintIndexLastt), fntNumber, solidbrushNavy, sArray(fintIndexLastt).XMaq, sArray(fintIndexLastt).YMaq)
+            e.Graphics.FillRectangle(solidbrushNavy, rectPoints)
+            e.Graphics.DrawString(CStr(fintIndexLastt), fntNumber, solidbrushNavy, sArray(fintIndexLastt).XMaq, sArray(fintIndexLastt).YMaq)
             solidbrushNavy.Dispose()
+            fntNumber.Dispose()
         Next
 
     End Sub
