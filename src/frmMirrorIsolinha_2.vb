@@ -22,6 +22,8 @@ Public Class frmMirrorIsolinha_2
             .Text = "Print Chart"
             .ShowDialog()
         End With
+        dialog.Dispose()
+        doc.Dispose()
 
     End Sub
 
