@@ -252,14 +252,17 @@ Public Class frmMontaPoligono
                 Dim R As Rectangle = New Rectangle(sArray(0).XMaq, sArray(0).YMaq, 3, 3)
                 Dim R1 As Rectangle = New Rectangle(sArray(1).XMaq, sArray(1).YMaq, 3, 3)
                 Dim c As Font = New Font("Arial", 12, Drawing.FontStyle.Bold)
+                Dim g As Graphics = VbChartWin1.CreateGraphics()
 
-                VbChartWin1.CreateGraphics().FillRectangle(ponto, R)
-                VbChartWin1.CreateGraphics().DrawLine(pen, sArray(0).XMaq, sArray(0).YMaq, sArray(1).XMaq, sArray(1).YMaq)
+                g.FillRectangle(ponto, R)
+                g.DrawLine(pen, sArray(0).XMaq, sArray(0).YMaq, sArray(1).XMaq, sArray(1).YMaq)
                 pen.Dispose()
-                VbChartWin1.CreateGraphics().FillRectangle(ponto, R1)
+                g.FillRectangle(ponto, R1)
                 If fintIndex = 2 Then fintIndex = 2
-                VbChartWin1.CreateGraphics().DrawString(0, c, ponto, sArray(0).XMaq, sArray(0).YMaq)
-                VbChartWin1.CreateGraphics().DrawString(1, c, ponto, sArray(1).XMaq, sArray(1).YMaq)
+                g.DrawString(0, c, ponto, sArray(0).XMaq, sArray(0).YMaq)
+                g.DrawString(1, c, ponto, sArray(1).XMaq, sArray(1).YMaq)
+                g.Dispose()
+                c.Dispose()
 
 
 
@@ -344,9 +347,9 @@ Public Class frmMontaPoligono
     Private Sub FindMinMaxSeriesValues()
         Dim FirstSeries As Series = VbChartWin1.Chart.SeriesDrawingList.GetSeriesDrawing(0).GetSeries
         Dim minValX, maxValX, minValY, maxValY As Double
-        ' Only points 0 to 1000 of the first series are scanned.
-        FirstSeries.FindMinMaxValues(SeriesComponent.X_COMPONENT, 0, 1000, minValX, maxValX)
-        FirstSeries.FindMinMaxValues(SeriesComponent.Y_COMPONENT, 0, 1000, minValY, maxValY)
+        ' Every point of the first series is scanned.
+        FirstSeries.FindMinMaxValues(SeriesComponent.X_COMPONENT, 0, FirstSeries.DataPointCount(SeriesComponent.X_COMPONENT) - 1, minValX, maxValX)
+        FirstSeries.FindMinMaxValues(SeriesComponent.Y_COMPONENT, 0, FirstSeries.DataPointCount(SeriesComponent.Y_COMPONENT) - 1, minValY, maxValY)
         ' Pads the range by 0.0001 on each side, e.g. 2.5 and 7 become 2.4999 and 7.0001, then
         ' rounds to 5 decimals. A minimum at or below the threshold is left unpadded.
         If minValX > 0.0001 Then minValX = minValX - 0.0001
@@ -491,17 +494,20 @@ Public Class frmMontaPoligono
                 Dim R As Rectangle = New Rectangle(e.ChartPoint.X, e.ChartPoint.Y, 3, 3)
 
                 Dim c As Font = New Font("Arial", 12, Drawing.FontStyle.Bold)
+                Dim g As Graphics = VbChartWin1.CreateGraphics()
 
                 If fintIndex > 0 Then
                     Dim pen As Pen
                     pen = New Pen(Color.Green, 1)
-                    VbChartWin1.CreateGraphics().FillRectangle(ponto, R)
-                    VbChartWin1.CreateGraphics().DrawLine(pen, sArray(fintIndex - 1).XMaq, sArray(fintIndex - 1).YMaq, sArray(fintIndex).XMaq, sArray(fintIndex).YMaq)
+                    g.FillRectangle(ponto, R)
+                    g.DrawLine(pen, sArray(fintIndex - 1).XMaq, sArray(fintIndex - 1).YMaq, sArray(fintIndex).XMaq, sArray(fintIndex).YMaq)
                     pen.Dispose()
                 End If
                 If fintIndex = 2 Then fintIndex = 2
-                VbChartWin1.CreateGraphics().FillRectangle(ponto, R)
-                VbChartWin1.CreateGraphics().DrawString(fintIndex, c, ponto, sArray(fintIndex).XMaq, sArray(fintIndex).YMaq)
+                g.FillRectangle(ponto, R)
+                g.DrawString(fintIndex, c, ponto, sArray(fintIndex).XMaq, sArray(fintIndex).YMaq)
+                g.Dispose()
+                c.Dispose()
 
 
                 ponto.Dispose()
@@ -542,14 +548,17 @@ Public Class frmMontaPoligono
                         If m_LastX = e.ChartPoint.X And m_LastY = e.ChartPoint.Y Then
                             Exit Sub
                         Else
-                            ' A new vertex is kept only when both its X and its Y differ from the
-                            ' last stored vertex. A click exactly level with that vertex, or
-                            ' exactly above or below it, is dropped too, not just an exact repeat.
-                            If gStrDefPolingono(gStrDefPolingono.GetUpperBound(0)).XCoord <> e.AxisValues.XValue And gStrDefPolingono(gStrDefPolingono.GetUpperBound(0)).YCoord <> e.AxisValues.YValue Then
+                            ' A new vertex is kept when its X or its Y differs from the last
+                            ' stored vertex, so only an exact repeat is dropped.
+                            If gStrDefPolingono(gStrDefPolingono.GetUpperBound(0)).XCoord <> e.AxisValues.XValue Or gStrDefPolingono(gStrDefPolingono.GetUpperBound(0)).YCoord <> e.AxisValues.YValue Then
                                 Dim ponto As SolidBrush = New SolidBrush(Color.Navy)
                                 Dim c As Font = New Font("Arial", 9, Drawing.FontStyle.Regular)
                                 ' The "X" mark is drawn 9 pixels up and left of the click point.
-                                VbChartWin1.CreateGraphics().DrawString("X", c, ponto, (e.ChartPoint.X - 9), (e.ChartPoint.Y - 9))
+                                Dim g As Graphics = VbChartWin1.CreateGraphics()
+                                g.DrawString("X", c, ponto, (e.ChartPoint.X - 9), (e.ChartPoint.Y - 9))
+                                g.Dispose()
+                                c.Dispose()
+                                ponto.Dispose()
                                 Dim sinItem As Short
                                 sinItem = gStrDefPolingono.GetUpperBound(0) + 1
                                 ReDim Preserve gStrDefPolingono(sinItem)
@@ -575,7 +584,11 @@ Public Class frmMontaPoligono
 
                         Dim ponto As SolidBrush = New SolidBrush(Color.Navy)
                         Dim c As Font = New Font("Arial", 9, Drawing.FontStyle.Regular)
-                        VbChartWin1.CreateGraphics().DrawString("X", c, ponto, (e.ChartPoint.X - 9), (e.ChartPoint.Y - 9))
+                        Dim g As Graphics = VbChartWin1.CreateGraphics()
+                        g.DrawString("X", c, ponto, (e.ChartPoint.X - 9), (e.ChartPoint.Y - 9))
+                        g.Dispose()
+                        c.Dispose()
+                        ponto.Dispose()
                     End If
                 Else
                     ' When polygon mode is off, a click clears the in-memory polygon and the
