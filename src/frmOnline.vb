@@ -129,9 +129,9 @@ Public Class frmOnline
         lblIPAddress.Text = gstrENIP
         lblPortaE.Text = gintENPort.ToString
 
-        ' Only value 1 shows the serial controls. Any other value shows the Ethernet address and
+        ' Values below 2 show the serial controls. Any other value shows the Ethernet address and
         ' port from gstrENIP and gintENPort.
-        If gbytTipoConexao = 1 Then
+        If gbytTipoConexao < 2 Then
             cmbParity.Visible = True
             lblParity.Visible = True
             cmbPort.Visible = True
@@ -229,6 +229,7 @@ Public Class frmOnline
 
         fblnStopScan = False 'Iniciliza variável
 
+        cmdProcurar.Enabled = False
         cmdParar.Enabled = True
         cmdUpl.Enabled = False
         cmdEraseMemory.Enabled = False
@@ -566,6 +567,8 @@ Public Class frmOnline
 
 
             lblInformation.Text = GetStrings(292 + gintLanguage)
+        Finally
+            cmdProcurar.Enabled = True
         End Try
 
 
@@ -985,10 +988,16 @@ Public Class frmOnline
 Erro_local:
         Windows.Forms.Application.UseWaitCursor = False
 
+        frmMain.sbarLbl_Rx.Visible = False
+        frmMain.sbarLbl_Tx.Visible = False
+        If Not Me.IsDisposed Then Me.Visible = True
+
         If Err.Number = 3420 Then
             'Abre a tabela de Trabalho
             gdbTrab = DAODBEngine_definst.OpenDatabase(gstrAppPath & "EvdaVia_Trab.mdb")
         End If
+
+        Call MsgBox(Err.Description, MsgBoxStyle.Critical, gcstPrgExcp)
 
     End Sub
     ''' <summary>
@@ -1179,6 +1188,7 @@ Erro_local:
 
             Dim lConta As Long
             Dim lRsetAmost As Recordset
+            Dim lRsetAqc As Recordset = Nothing
 
             Cursor.Current = Cursors.WaitCursor
 
@@ -1267,6 +1277,7 @@ Erro_local:
                         gbytNumRetrans = 4
 
                         Dim lintNumTentativas As Integer = 0
+                        Dim lblnAmostGravada As Boolean = False
                         ' Each register gets up to five attempts. The send result is ignored. Only
                         ' a CRC-valid response whose byte 2 is not 160 counts as success and
                         ' leaves the loop. After the last failed attempt the failure is logged,
@@ -1517,9 +1528,10 @@ Erro_local:
                                             lRsetAmost.Fields("TipoAmostragem").Value = lintTipAmos
 
                                             lRsetAmost.Update()
+                                            lblnAmostGravada = True
                                             lRsetAmost.Close()
+                                            lRsetAmost = Nothing
 
-                                            Dim lRsetAqc As Recordset
                                             Dim lintPos As Integer = 55
 
                                             lRsetAqc = gdbTrab.OpenRecordset("Aquisicoes", 2)
@@ -1558,6 +1570,7 @@ Erro_local:
                                             Next lintContAqc
 
                                             lRsetAqc.Close()
+                                            lRsetAqc = Nothing
 
                                             pintRegOk = lintId
 
@@ -1583,6 +1596,19 @@ Erro_local:
                                     Threading.Thread.Sleep(200)
                                 End If
                             Catch excTentativa As Exception
+                                If lRsetAmost IsNot Nothing Then
+                                    lRsetAmost.Close()
+                                    lRsetAmost = Nothing
+                                End If
+                                If lRsetAqc IsNot Nothing Then
+                                    lRsetAqc.Close()
+                                    lRsetAqc = Nothing
+                                End If
+                                If lblnAmostGravada Then
+                                    gdbTrab.Execute("DELETE FROM Aquisicoes WHERE Index_Amostra = " & lintTempId & ";")
+                                    gdbTrab.Execute("DELETE FROM Amostragens WHERE Index_Amostra = " & lintTempId & ";")
+                                    lblnAmostGravada = False
+                                End If
                                 frmPrgBar.lblRegistrosOK.Text = "O Registro " & lintId & " possui dados não válidos. Código (i) "
                                 frmPrgBar.Refresh()
 
@@ -1757,7 +1783,7 @@ Erro_local:
             Dim lsngMinLong As Double
             Dim lsgnSegLong As Double
 
-            lstrTemp = CStr(pdblCoord)
+            lstrTemp = Convert.ToString(pdblCoord, objNumFormat)
             larrCoord = lstrTemp.Split(CChar("."))
             lstrCoordX = larrCoord(larrCoord.GetLowerBound(0))
             lstrCoordY = larrCoord(larrCoord.GetUpperBound(0))
