@@ -349,9 +349,13 @@ Partial Public Class frmPreference
             shtTemp = 0
             ' Setting the index to 0 and then back forces SelectedIndexChanged to fire, so the
             ' acquisition chart redraws with the new settings. When the saved index is already 0,
-            ' neither assignment raises the event.
+            ' index 1 is used instead, if the list has a second item.
             shtTemp = CShort(frmGraficoAquisicao.cmbNumPonto.SelectedIndex)
-            frmGraficoAquisicao.cmbNumPonto.SelectedIndex = 0
+            If shtTemp = 0 And frmGraficoAquisicao.cmbNumPonto.Items.Count > 1 Then
+                frmGraficoAquisicao.cmbNumPonto.SelectedIndex = 1
+            Else
+                frmGraficoAquisicao.cmbNumPonto.SelectedIndex = 0
+            End If
             frmGraficoAquisicao.cmbNumPonto.SelectedIndex = shtTemp
 
             Select Case gStructPreferencia.TipoCoordenadas
