@@ -78,6 +78,7 @@ Partial Public Class frmPreference
             Dim SepararString() As String
             Dim gintUbound As Short = 0
 
+            Try
             ' At most four ranges have controls. At four, adding is disabled. A count above four
             ' matches no case, so no range group is shown or filled.
             Select Case gStructPreferencia.TotalDeRangesDefinidos
@@ -231,11 +232,13 @@ Partial Public Class frmPreference
 
             End Select
 
+            Finally
             objConn.Close() 'Fecha a conexão com o banco de dados.
             objDataAdapter.Dispose()
             objDataTable.Dispose()
             cmd.Dispose()
             objConn.Dispose()
+            End Try
 
             '******************************************************************************
             ' Criação dos objetos e carregamento dos marcadores.                          *
@@ -494,6 +497,7 @@ Partial Public Class frmPreference
 
                 If Me.nUDMaxVizinhos.Maximum < gintNumVizihos Then
                     gintNumVizihos = Me.nUDMaxVizinhos.Maximum
+                    Me.nUDMaxVizinhos.Value = gintNumVizihos
                 Else
                     ' A count left below the control's minimum by a file of one or two samples
                     ' starts at the minimum.
@@ -604,9 +608,9 @@ Partial Public Class frmPreference
         '*************************************************************************************
         ' Entrada: Não há.                                                                  *
         '*************************************************************************************
+        Dim rstAmostras As DAO.Recordset = Nothing
         Try
 
-            Dim rstAmostras As DAO.Recordset
             Dim intTotal As Integer
             rstAmostras = gdbTrab.OpenRecordset("Amostragens", DAO.RecordsetTypeEnum.dbOpenDynaset)
             ' A DAO dynaset reports in RecordCount only the records visited so far, so MoveLast is
@@ -616,8 +620,10 @@ Partial Public Class frmPreference
             rstAmostras.MoveLast()
             intTotal = rstAmostras.RecordCount
             rstAmostras.Close()
+            rstAmostras = Nothing
             Return CShort(intTotal)
         Catch ex As Exception
+            If rstAmostras IsNot Nothing Then rstAmostras.Close()
             Return -1
         End Try
     End Function
