@@ -303,6 +303,7 @@ Public Class frmRelatorio
         End If
         ' Declared as Object so either report class fits, with its members resolved at run time.
         Dim Report As Object
+        Dim previousReport As Object = crpViewer.ReportSource
         '*************************************
         'SELECCIONAR TIPO DE RELATORIO
         '*************************************
@@ -400,6 +401,13 @@ Public Class frmRelatorio
                 crpViewer.Refresh()
         End Select
 
+        If TypeOf previousReport Is ReportClass AndAlso previousReport IsNot crpViewer.ReportSource Then
+            CType(previousReport, ReportClass).Dispose()
+        End If
+
+        myConnection.Close()
+        myConnection.Dispose()
+
     End Sub
     '*******************************************************************************************
     'FUNCION PARA DEVOVLER EL STRING DEL NOMBRE DE LA AMOSTRAGEM, TOMANDO COMO BASE EL INDICE ID
@@ -413,6 +421,7 @@ Public Class frmRelatorio
         Else
             FunStrGetNomeAmostra = ""
         End If
+        rs.Close()
     End Function
     Private Sub crpViewer_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles crpViewer.Load
 
