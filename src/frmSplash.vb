@@ -31,17 +31,27 @@ Friend Class frmSplash
         Dim VStr_Versao As String = ""
         Dim VStr_Aux As String = ""
 
-        ' CreateSubKey opens the key, creating it if absent; a missing value returns Nothing,
+        ' OpenSubKey opens the key read-only; a missing key leaves 0 and a missing value returns Nothing,
         ' which reads as 0 here.
-        intAux = My.Computer.Registry.LocalMachine.CreateSubKey("Software\LANNETOR\EvdaVia").GetValue("linguagem")
+        Using regKey As Microsoft.Win32.RegistryKey = My.Computer.Registry.LocalMachine.OpenSubKey("Software\LANNETOR\EvdaVia")
+            If regKey IsNot Nothing Then intAux = regKey.GetValue("linguagem")
+        End Using
 
         If intAux = 0 Then
             ' Stored as the string "1", read back as 1 by the late-bound conversion Option Strict
             ' Off allows; a non-numeric value would fail that conversion.
-            My.Computer.Registry.LocalMachine.CreateSubKey("Software\LANNETOR\EvdaVia").SetValue("linguagem", "1")
+            Try
+                Using regKey As Microsoft.Win32.RegistryKey = My.Computer.Registry.LocalMachine.CreateSubKey("Software\LANNETOR\EvdaVia")
+                    regKey.SetValue("linguagem", "1")
+                End Using
+            Catch ex As UnauthorizedAccessException
+            Catch ex As System.Security.SecurityException
+            End Try
         End If
 
-        intAux = My.Computer.Registry.LocalMachine.CreateSubKey("Software\LANNETOR\EvdaVia").GetValue("linguagem")
+        Using regKey As Microsoft.Win32.RegistryKey = My.Computer.Registry.LocalMachine.OpenSubKey("Software\LANNETOR\EvdaVia")
+            If regKey IsNot Nothing Then intAux = regKey.GetValue("linguagem")
+        End Using
 
         ' 1 selects Portuguese (0), 2 English (10000); anything else falls back to Portuguese.
         Select Case intAux
