@@ -219,7 +219,9 @@ Public Class frmStatistic
             lblIntervalo.Text = "Intervalo: " & -1 * ProfundAjusteIni & " a " & -1 * ProfundAjusteFim & " mm"
 
         Catch ex As Exception
-
+            Throw
+        Finally
+            myConnAcess.Close()
         End Try
 
 
