@@ -15,11 +15,20 @@ Public Class frmTotalAreasRanges
         Dim vldtTable As New DataTable
         vldtbConexao2.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source = " & gstrAppPath & "EvdaVia_Trab.mdb"
         vldtCMD2.Connection = vldtbConexao2
-        vldtbConexao2.Open()
-        ' Only rows with Original = 0 are counted.
-        vldtCMD2.CommandText = "SELECT * FROM Coord_Final Where Original = 0;"
-        vldtAdapter2.SelectCommand = vldtCMD2
-        vldtAdapter2.Fill(vldtTable)
+        Try
+            vldtbConexao2.Open()
+            ' Only rows with Original = 0 are counted.
+            vldtCMD2.CommandText = "SELECT * FROM Coord_Final Where Original = 0;"
+            vldtAdapter2.SelectCommand = vldtCMD2
+            vldtAdapter2.Fill(vldtTable)
+        Catch
+            vldtbConexao2.Close()
+            vldtbConexao2.Dispose()
+            vldtCMD2.Dispose()
+            vldtAdapter2.Dispose()
+            vldtTable.Dispose()
+            Throw
+        End Try
 
         vludtbDetecColetadas2 = gdbTrab.OpenRecordset("Plot_MaxMin", DAO.RecordsetTypeEnum.dbOpenDynaset)
         ' MoveNext runs before the read, so Xm and Ym come from the second record of Plot_MaxMin.
