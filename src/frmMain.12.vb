@@ -598,7 +598,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub ToolStripButton1_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _tbToolBar_RecortePoligono.Click
+    Private Sub _tbToolBar_RecortePoligono_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _tbToolBar_RecortePoligono.Click
 
 
         Me.sub_AjustaMenuToolBar(, , False, , Me._tbToolBar_RecortePoligono, , False)
@@ -625,7 +625,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub ToolStripButton1_Click_3(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _tbToolBar_Stat.Click
+    Private Sub _tbToolBar_Stat_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _tbToolBar_Stat.Click
 
         Me.sub_AjustaMenuToolBar(, , False, , Me._tbToolBar_Stat, , False)
         frmStatistic.Show()

@@ -671,7 +671,7 @@ Partial Public Class frmMain
     End Sub
 
 #Region "Teste"
-    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _tbToolBar_Isolinhas.Click
+    Private Sub _tbToolBar_Isolinhas_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _tbToolBar_Isolinhas.Click
 
         Dim number1 As Single
         Dim nfi As System.Globalization.NumberFormatInfo

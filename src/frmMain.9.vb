@@ -100,7 +100,7 @@ Partial Public Class frmMain
 
         If bln_Iso = True Then
             frmMirrorIsolinha.Close()
-            ToolStripButton1_Click(_tbToolBar_Isolinhas, New System.EventArgs)
+            _tbToolBar_Isolinhas_Click(_tbToolBar_Isolinhas, New System.EventArgs)
             bln_FrmAbout = False
         End If
 

@@ -98,7 +98,7 @@ Public Class frmMirrorIsolinha
 
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSaveChart.Click
+    Private Sub cmdSaveChart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSaveChart.Click
         Dim strName1 As String = ""
         Dim strName As String = ""
         Dim MyDialog As New SaveFileDialog
@@ -171,7 +171,7 @@ Public Class frmMirrorIsolinha
 
     End Sub
 
-    Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrint.Click
+    Private Sub cmdPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrint.Click
 
         Dim doc As New System.Drawing.Printing.PrintDocument
 

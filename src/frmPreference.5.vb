@@ -562,7 +562,7 @@ Partial Public Class frmPreference
     ''' <summary>
     ''' Saves the edits made in the coordinate grid back to Amostragens.
     ''' </summary>
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAtualizar.Click
+    Private Sub cmdAtualizar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAtualizar.Click
 
         ' Validate commits the cell being edited, so GetChanges below includes it.
         Me.Validate()
