@@ -62,7 +62,7 @@ Public Class frmGraficoAquisicao
 
         If CmdEditar.Enabled = False Then 'significa que está EditON
             Dim Rst As MsgBoxResult
-            Rst = MsgBox("O formulário está em modo EDIÇÃO, Clique em 'SIM' para validar as alterações ou clique em 'NÃO'para descartar as alterações.", 36)
+            Rst = MsgBox("O formulário está em modo EDIÇÃO, Clique em 'SIM' para validar as alterações ou clique em 'NÃO'para descartar as alterações.", MsgBoxStyle.YesNo Or MsgBoxStyle.Question)
 
             If Rst = MsgBoxResult.Yes Then
                 cmdAtualizar_Click(sender, New System.EventArgs)
@@ -1163,10 +1163,10 @@ L0:
 
     Private Sub cmbNumPonto_DropDownClosed(sender As Object, e As EventArgs) Handles cmbNumPonto.DropDownClosed
 
-        ' A disabled CmdEditar is how this form marks edit mode. Style 36 asks a Yes/No question.
+        ' A disabled CmdEditar is how this form marks edit mode.
         If CmdEditar.Enabled = False Then 'significa que está EditON
             Dim Rst As MsgBoxResult
-            Rst = MsgBox(GetStrings(427 + gintLanguage), 36)
+            Rst = MsgBox(GetStrings(427 + gintLanguage), MsgBoxStyle.YesNo Or MsgBoxStyle.Question)
             If Rst = MsgBoxResult.Yes Then
                 cmdAtualizar_Click(sender, New System.EventArgs)
                 ' A rejected save leaves the form in edit mode.
@@ -1200,7 +1200,7 @@ L0:
         ' disables the form, when only code can change the sample.
         If dgAquisicao.ReadOnly = False AndAlso cmbNumPonto.SelectedIndex >= 0 AndAlso cmbNumPonto.SelectedIndex <> fstrucEditPrm.iIndex Then 'significa que está EditON
             Dim Rst As MsgBoxResult
-            Rst = MsgBox(GetStrings(427 + gintLanguage), 36)
+            Rst = MsgBox(GetStrings(427 + gintLanguage), MsgBoxStyle.YesNo Or MsgBoxStyle.Question)
             If Rst = MsgBoxResult.Yes Then
                 cmdAtualizar_Click(sender, New System.EventArgs)
                 If fblnIsNotOKClose = True Then
@@ -1618,9 +1618,8 @@ L0:
         Dim Tmp_IntIndex As Integer
         Dim Tmp_IntMaxIndexCont As Integer
 
-        ' Style 36 asks a Yes/No question. The item count is passed with the index to frmMain,
-        ' which performs the delete.
-        If MsgBox("Você tem certeza que quer excluir o ponto?", 36) = MsgBoxResult.Yes Then
+        ' The item count is passed with the index to frmMain, which performs the delete.
+        If MsgBox("Você tem certeza que quer excluir o ponto?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question) = MsgBoxResult.Yes Then
             Tmp_IntIndex = CInt(cmbNumPonto.SelectedItem)
             Tmp_IntMaxIndexCont = cmbNumPonto.Items.Count
             frmMain.Sub_ExcluiAmostra(Tmp_IntIndex, Tmp_IntMaxIndexCont)

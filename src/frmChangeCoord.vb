@@ -30,7 +30,7 @@ Public Class frmChangeCoord
         strsSQL = "Select * From Amostragens Where " & "Index_Amostra = " & IndexPonto & ";"
 
         ' Type 2 is a DAO dynaset, which cmdOk_Click needs in order to call Edit and Update.
-        rsAmostra = gdbTrab.OpenRecordset(strsSQL, 2)
+        rsAmostra = gdbTrab.OpenRecordset(strsSQL, DAO.RecordsetTypeEnum.dbOpenDynaset)
 
 
         ' If no sample matches, the controls keep their designer defaults.
@@ -109,7 +109,7 @@ Public Class frmChangeCoord
 
         strsSQL = "Select * From Amostragens Where " & "Index_Amostra = " & IndexPonto & ";"
 
-        rsAmostra = gdbTrab.OpenRecordset(strsSQL, 2)
+        rsAmostra = gdbTrab.OpenRecordset(strsSQL, DAO.RecordsetTypeEnum.dbOpenDynaset)
 
         If Not rsAmostra.EOF Then
             rsAmostra.Edit()

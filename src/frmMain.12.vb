@@ -161,7 +161,7 @@ Partial Public Class frmMain
                              ";"
             ' Type 2 opens a dynaset. MoveLast runs only when a row exists, so an empty table
             ' counts as 0.
-            rs = gdbTrab.OpenRecordset(strSQL, 2)
+            rs = gdbTrab.OpenRecordset(strSQL, DAO.RecordsetTypeEnum.dbOpenDynaset)
             If rs.EOF = False Then
                 rs.MoveLast(0)
                 TotalAmostragens = rs.RecordCount
@@ -171,7 +171,7 @@ Partial Public Class frmMain
             strSQL = "SELECT * FROM " & "Aquisicoes" & " " & _
                              ";"
 
-            rs2 = gdbTrab.OpenRecordset(strSQL, 2)
+            rs2 = gdbTrab.OpenRecordset(strSQL, DAO.RecordsetTypeEnum.dbOpenDynaset)
             If rs2.EOF = False Then
                 rs2.MoveLast(0)
                 TotalAmostragens += rs2.RecordCount
@@ -306,7 +306,7 @@ Partial Public Class frmMain
         Dim II As Integer
         Dim Z As Integer
 
-        rs = gdbTrab.OpenRecordset("Amostragens", 2)
+        rs = gdbTrab.OpenRecordset("Amostragens", DAO.RecordsetTypeEnum.dbOpenDynaset)
         ' DAO RecordCount covers all rows only after MoveLast. On an empty table MoveLast
         ' raises an error, which ends the worker and arrives in RunWorkerCompleted as e.Error.
         rs.MoveLast(0)
@@ -404,7 +404,7 @@ Partial Public Class frmMain
         daCalc.Connection = cnCalc
         cnCalc.Open()
 
-        rs = gdbTrab.OpenRecordset("Amostragens", 2)
+        rs = gdbTrab.OpenRecordset("Amostragens", DAO.RecordsetTypeEnum.dbOpenDynaset)
 
         Do While rs.EOF = False
 
@@ -533,7 +533,7 @@ Partial Public Class frmMain
         If e.ProgressPercentage = 0 Then
             Dim rs As DAO.Recordset
 
-            rs = gdbTrab.OpenRecordset("Amostragens", 2)
+            rs = gdbTrab.OpenRecordset("Amostragens", DAO.RecordsetTypeEnum.dbOpenDynaset)
 
             rs.MoveLast(0)
             intCalcToDo = rs.RecordCount

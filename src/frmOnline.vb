@@ -1312,7 +1312,7 @@ Erro_local:
                                             ' reading goes into Aquisicoes. Both tables are linked
                                             ' by Index_Amostra from bytes 3 and 4, high byte
                                             ' first, so 0 and 12 give 12.
-                                            lRsetAmost = gdbTrab.OpenRecordset("Amostragens", 2)
+                                            lRsetAmost = gdbTrab.OpenRecordset("Amostragens", DAO.RecordsetTypeEnum.dbOpenDynaset)
                                             lblnOk = True
                                             lRsetAmost.AddNew()
 
@@ -1534,7 +1534,7 @@ Erro_local:
 
                                             Dim lintPos As Integer = 55
 
-                                            lRsetAqc = gdbTrab.OpenRecordset("Aquisicoes", 2)
+                                            lRsetAqc = gdbTrab.OpenRecordset("Aquisicoes", DAO.RecordsetTypeEnum.dbOpenDynaset)
 
                                             ' The reading count comes from one byte, so there are
                                             ' at most 255 readings, ending at byte 54 + 2*255 =
