@@ -127,7 +127,7 @@ Partial Public Class frmMain
 
         ' *** Deletando a amostragem selecionada
         cmdTemp.CommandText = "DELETE * FROM Amostragens Where Index_Amostra = " & pintIndex & ";"
-        int_RecordChanged = CShort(cmdTemp.ExecuteNonQuery())
+        int_RecordChanged = cmdTemp.ExecuteNonQuery()
 
         ' Exactly one sample row must go. Zero or several rows stop here with the error, and no
         ' acquisition is touched.
@@ -135,21 +135,21 @@ Partial Public Class frmMain
 
             ' *** Deletando as aquisicoes
             cmdTemp.CommandText = "DELETE * FROM Aquisicoes Where Index_Amostra = " & pintIndex & ";"
-            int_RecordChanged = CShort(cmdTemp.ExecuteNonQuery())
+            int_RecordChanged = cmdTemp.ExecuteNonQuery()
 
             ' A sample without acquisitions also goes on, so its successors are renumbered.
             If int_RecordChanged >= 0 Then
 
                 ' *** Atualiza o indice das amostragens maiores que a deletada
                 cmdTemp.CommandText = "UPDATE Amostragens SET Index_Amostra = Index_Amostra - 1 WHERE Index_Amostra >= " & pintIndex & ";"
-                int_RecordChanged = CShort(cmdTemp.ExecuteNonQuery())
+                int_RecordChanged = cmdTemp.ExecuteNonQuery()
 
 
                 If int_RecordChanged > 0 Then
 
                     ' *** Atualiza o indice das aquisicoes maiores que a deletada
                     cmdTemp.CommandText = "UPDATE Aquisicoes SET Index_Amostra = Index_Amostra - 1 WHERE Index_Amostra >= " & pintIndex & ";"
-                    int_RecordChanged = CInt(cmdTemp.ExecuteNonQuery())
+                    int_RecordChanged = cmdTemp.ExecuteNonQuery()
 
                     If int_RecordChanged >= 0 Then
 
