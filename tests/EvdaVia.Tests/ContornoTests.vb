@@ -1,5 +1,5 @@
 ''' <summary>
-''' Contour view and IC 3D: the grid worker (frmMain.10), frmGraficoIC_3D and the areas per IC
+''' Contour view and IC 3D: the grid worker (frmMain.GradeIC), frmGraficoIC_3D and the areas per IC
 ''' range (frmTotalAreasRanges), run from the toolbar as the program runs them.
 ''' </summary>
 Public Class ContornoTests
@@ -13,7 +13,7 @@ Public Class ContornoTests
                                                       {500030, 7490040, 2.2}}
 
     ' IC of the 3 x 3 grid (PosY outer, PosX inner; 50 m steps from 500000, 7490000) by the method of
-    ' frmMain.10, worked by hand: the 4 nearest samples, IC = sum(IC * D) / sum(D). At the first
+    ' frmMain.GradeIC, worked by hand: the 4 nearest samples, IC = sum(IC * D) / sum(D). At the first
     ' point: 0.5 at D 0, 2.2 at 50, 1.5 and 2.5 at 101.98 give (0 + 110 + 152.97 + 254.95) / 253.96.
     Private Shared ReadOnly mGrade As Double() = {2.039376, 2.173024, 1.918428, 2.436536, 2.420533, 2.413574, 2.041928, 2.204735, 2.189324}
 
