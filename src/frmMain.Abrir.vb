@@ -242,14 +242,14 @@ Partial Public Class frmMain
         Dim pbolMainUnitTestModified As Boolean = False
         Dim pintFieldListCounter As Integer
         Dim pintSimMudRealized As Integer
-        ' This array and pblnFieldExists hold entries 0 to 13. Both loops below also count to 13,
+        ' This array and pblnFieldMissing hold entries 0 to 13. Both loops below also count to 13,
         ' so adding an entry means changing all four places.
         Dim plstTabFieldList(13) As flstTabFieldList
         Dim pdbCurrentFileHist As DAO.Database
         Dim pstrFileOpened As String = ""
         Dim pintLetraMsg As Integer = 0
         Dim pbolExit As Boolean = False
-        Dim pblnFieldExists(13) As Boolean
+        Dim pblnFieldMissing(13) As Boolean
         Dim pblnNeededUpdateDB As Boolean = False
         Dim pblnRetCalcRpMax_Kg As Boolean
         Dim pblnRetCalcRp_Kg As Boolean
@@ -377,13 +377,11 @@ Partial Public Class frmMain
         ' All existence checks run in this first pass against the unchanged file. The second pass
         ' only acts on this snapshot.
         For pintFieldListCounter = 0 To 13
-            pblnFieldExists(pintFieldListCounter) = False
+            pblnFieldMissing(pintFieldListCounter) = False
             Select Case plstTabFieldList(pintFieldListCounter).TypeOfChange
                 Case fenmChangesTypes.chgAddNewTable
-                    ' Despite the name, True in pblnFieldExists means the table or field is
-                    ' missing and has to be added.
-                    pblnFieldExists(pintFieldListCounter) = Not (Mod_FunBool_TabelaExiste(pdbCurrentFileHist, plstTabFieldList(pintFieldListCounter).TabName))
-                    If pblnFieldExists(pintFieldListCounter) = False And StrComp(plstTabFieldList(pintFieldListCounter).TabName, "Information", vbTextCompare) = 0 Then
+                    pblnFieldMissing(pintFieldListCounter) = Not (Mod_FunBool_TabelaExiste(pdbCurrentFileHist, plstTabFieldList(pintFieldListCounter).TabName))
+                    If pblnFieldMissing(pintFieldListCounter) = False And StrComp(plstTabFieldList(pintFieldListCounter).TabName, "Information", vbTextCompare) = 0 Then
                         Dim pdbRsCheckCfg As DAO.Recordset
                         pdbRsCheckCfg = pdbCurrentFileHist.OpenRecordset("Information", DAO.RecordsetTypeEnum.dbOpenDynaset)
                         If pdbRsCheckCfg.EOF = False Then
@@ -408,7 +406,7 @@ Partial Public Class frmMain
                     End If
 
                 Case fenmChangesTypes.chgAddNewField
-                    pblnFieldExists(pintFieldListCounter) = Not (MOD_FunBool_CampoExistente(pdbCurrentFileHist, plstTabFieldList(pintFieldListCounter).TabName, plstTabFieldList(pintFieldListCounter).FieldName))
+                    pblnFieldMissing(pintFieldListCounter) = Not (MOD_FunBool_CampoExistente(pdbCurrentFileHist, plstTabFieldList(pintFieldListCounter).TabName, plstTabFieldList(pintFieldListCounter).FieldName))
                 Case Else
                     MsgBox(GetStrings(369 + gintLanguage), MsgBoxStyle.OkOnly Or MsgBoxStyle.Critical)
                     GoTo error_FunBln_CorrigeArquivoAberto
@@ -431,7 +429,7 @@ Partial Public Class frmMain
         pstrFilePath = Mid(pstrFileName, 1, Len(pstrFileName) - Len(pstrFileName2))
 
         For pintFieldListCounter = 0 To 13
-            If pblnFieldExists(pintFieldListCounter) = True Then
+            If pblnFieldMissing(pintFieldListCounter) = True Then
 
                 Dim pstrbackUpDir As String = ""
 
