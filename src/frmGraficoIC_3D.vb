@@ -51,12 +51,12 @@ Public Class frmGraficoIC_3D
         pHeader.Cache = True
 
         Chartcontrol.Refresh()
-        ' Despite the variable name, this is the PrimaryY (value) axis. The easting and northing
-        ' titles set in Load are not re-translated here.
-        Dim ScaleConfXAxis As NStandardScaleConfigurator = Chartcontrol.Charts(0).Axis(StandardAxis.PrimaryY).ScaleConfigurator
-        ScaleConfXAxis.Title.Text = GetStrings(515 + gintLanguage)
-        ScaleConfXAxis.Title.TextStyle.FontStyle = New NFontStyle("Palatino Linotype", 10, FontStyle.Bold Or FontStyle.Italic)
-        ScaleConfXAxis.Title.TextStyle.FillStyle = New NColorFillStyle(Color.Indigo)
+        ' The PrimaryY (value) axis. The easting and northing titles set in Load are not
+        ' re-translated here.
+        Dim ScaleConfValueAxis As NStandardScaleConfigurator = Chartcontrol.Charts(0).Axis(StandardAxis.PrimaryY).ScaleConfigurator
+        ScaleConfValueAxis.Title.Text = GetStrings(515 + gintLanguage)
+        ScaleConfValueAxis.Title.TextStyle.FontStyle = New NFontStyle("Palatino Linotype", 10, FontStyle.Bold Or FontStyle.Italic)
+        ScaleConfValueAxis.Title.TextStyle.FillStyle = New NColorFillStyle(Color.Indigo)
         Chartcontrol.Refresh()
 
     End Sub
@@ -333,10 +333,10 @@ Public Class frmGraficoIC_3D
 
     End Sub
     ''' <summary>
-    ''' Despite its name, this handler is wired to fillModeCombo. Indexes 0 to 2 follow the combo
-    ''' items None, Uniform and Zone. Smooth shading is only offered while some fill is drawn.
+    ''' Indexes 0 to 2 follow the fillModeCombo items None, Uniform and Zone. Smooth shading is
+    ''' only offered while some fill is drawn.
     ''' </summary>
-    Private Sub frameColorModeCombo_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fillModeCombo.SelectedIndexChanged
+    Private Sub fillModeCombo_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fillModeCombo.SelectedIndexChanged
         'Extrai do Chartcontrol o Chart e Series desejado para mudar as suas propriedades
         On Error GoTo CaptVB_ErrMessage
         Dim chart As NChart = Chartcontrol.Charts(0)
@@ -419,7 +419,7 @@ CaptVB_ErrMessage:
     ''' Only indexes 1 and 2 change the frame colour: 1 ("Uniform") sets Uniform and 2 ("Zone") sets
     ''' Zone. Any other index, such as 0 ("None"), matches no case, so FrameColorMode stays as it was.
     ''' </summary>
-    Private Sub ComboBox2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles frameColorModeCombo.SelectedIndexChanged
+    Private Sub frameColorModeCombo_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles frameColorModeCombo.SelectedIndexChanged
         'Extrai do Chartcontrol o Chart e Series desejado para mudar as suas propriedades
         On Error GoTo CaptVB_ErrMessage
         Dim chart As NChart = Chartcontrol.Charts(0)

@@ -27,7 +27,7 @@ Partial Public Class frmMain
         Dim dbCoord, rsCoord, rsAmostragens, rsMaxMin As DAO.Recordset
 
         Dim ICTotal, renderX, renderY As Double
-        Dim strCmd, strICCampo, strCampoIndex As String
+        Dim strCmd, strCampoEasting, strCampoNorthing As String
         Dim UTM_Easting_Min, UTM_Northing_Min, UTM_Easting_Max, UTM_Northing_Max As Double
         Dim strLongNumStringAux, UTM_Northing_MinString, Orientacao_UTM_X_String, Orientacao_UTM_Y_String, strLongNumMin, strLatNumMin As String
         Dim dblLongNumMin, dblLatNumMin, dblLongNumMax, dblLatNumMax, Xc_Aux, Yc_Aux, UTM_Easting_Min_Aux, UTM_Northing_Min_Aux, ResultadoLongMax, ResultadoLatMax As Double
@@ -262,19 +262,18 @@ Partial Public Class frmMain
         rsCoord.Close()
         rsAmostragens = Mod_Geral.gdbTrab.OpenRecordset("Amostragens", DAO.RecordsetTypeEnum.dbOpenDynaset)
         rsCoord = Mod_Geral.gdbTrab.OpenRecordset("Coord_Final", DAO.RecordsetTypeEnum.dbOpenDynaset)
-        strICCampo = ""
-        strCampoIndex = ""
+        strCampoEasting = ""
+        strCampoNorthing = ""
 
-        ' Despite their names, these hold the easting and northing columns. Every distance and
-        ' sort order below uses UTM values, not Longitude_Num or Latitude_Num.
-        strICCampo = "UTM_Easting"
-        strCampoIndex = "UTM_Northing"
+        ' Every distance and sort order below uses UTM values, not Longitude_Num or Latitude_Num.
+        strCampoEasting = "UTM_Easting"
+        strCampoNorthing = "UTM_Northing"
         ' Index keeps counting past the last grid point, so it stays unique across grid and
         ' sample rows. The Original flag tells the two apart.
         Do While Not rsAmostragens.EOF
             rsCoord.AddNew()
-            rsCoord.Fields(strICCampo).Value = rsAmostragens.Fields(strICCampo).Value
-            rsCoord.Fields(strCampoIndex).Value = rsAmostragens.Fields(strCampoIndex).Value
+            rsCoord.Fields(strCampoEasting).Value = rsAmostragens.Fields(strCampoEasting).Value
+            rsCoord.Fields(strCampoNorthing).Value = rsAmostragens.Fields(strCampoNorthing).Value
             rsCoord.Fields("IC").Value = rsAmostragens.Fields("RP_Calc").Value
             rsCoord.Fields("Original").Value = True
             rsCoord.Fields("Index").Value = NumArquivo_Aux
@@ -308,12 +307,12 @@ Partial Public Class frmMain
         yCMD.Connection = conn
         conn.Open()
         ' Jet stores True as -1.
-        yCMD.CommandText = "SELECT * FROM Coord_FAux Where Original = -1 ORDER BY " & strCampoIndex & " ASC, " & strICCampo & " ASC;"
+        yCMD.CommandText = "SELECT * FROM Coord_FAux Where Original = -1 ORDER BY " & strCampoNorthing & " ASC, " & strCampoEasting & " ASC;"
         Dim dt2 As New DataTable
         dbAux.SelectCommand = yCMD
         dbAux.Fill(dt2)
 
-        yCMD.CommandText = "SELECT * FROM Coord_Final Where Original = 0 ORDER BY " & strCampoIndex & " ASC, " & strICCampo & " ASC;"
+        yCMD.CommandText = "SELECT * FROM Coord_Final Where Original = 0 ORDER BY " & strCampoNorthing & " ASC, " & strCampoEasting & " ASC;"
         Dim Dt As New DataTable
         da.SelectCommand = yCMD
         da.Fill(Dt)
@@ -333,19 +332,19 @@ Partial Public Class frmMain
             ' 50 grid with 200 samples gives 500000 of each. The reported value is a running
             ' count, not a percentage.
             For Each OrigRow As DataRow In Dt.Rows
-                renderR_X = OrigRow.Item(strICCampo)
-                renderR_Y = OrigRow.Item(strCampoIndex)
+                renderR_X = OrigRow.Item(strCampoEasting)
+                renderR_Y = OrigRow.Item(strCampoNorthing)
 
                 For Each linha As DataRow In dt2.Rows
                     rowPnt = ds_Calc_Aux.Tables(0).NewRow()
-                    rowPnt.Item(strICCampo) = renderR_X
-                    rowPnt.Item(strCampoIndex) = renderR_Y
-                    rowPnt.Item("X_Orig") = linha.Item(strICCampo)
-                    rowPnt.Item("Y_Orig") = linha.Item(strCampoIndex)
+                    rowPnt.Item(strCampoEasting) = renderR_X
+                    rowPnt.Item(strCampoNorthing) = renderR_Y
+                    rowPnt.Item("X_Orig") = linha.Item(strCampoEasting)
+                    rowPnt.Item("Y_Orig") = linha.Item(strCampoNorthing)
                     rowPnt.Item("IC_Orig") = linha.Item("IC")
                     rowPnt.Item("Index") = OrigRow.Item("Index")
                     'Calcula a distancia D = raiz((X0-RX)^2 +(Y0-RY)^2)
-                    D = Math.Sqrt((((linha.Item(strICCampo)) - (renderR_X)) ^ 2) + (((linha.Item(strCampoIndex)) - (renderR_Y)) ^ 2))
+                    D = Math.Sqrt((((linha.Item(strCampoEasting)) - (renderR_X)) ^ 2) + (((linha.Item(strCampoNorthing)) - (renderR_Y)) ^ 2))
                     rowPnt.Item("D") = D
                     ds_Calc_Aux.Tables(0).Rows.Add(rowPnt)
                     ' A cancel here returns before any IC has been written.
@@ -380,7 +379,7 @@ Partial Public Class frmMain
 
             rsCalcIsoPV_pos = New OleDb.OleDbCommand()
             rsCalcIsoPV_pos.Connection = conn
-            rsCalcIsoPV_pos.CommandText = "SELECT * FROM Coord_Final Where Original = 0 ORDER BY " & strCampoIndex & " ASC, " & strICCampo & " ASC;"
+            rsCalcIsoPV_pos.CommandText = "SELECT * FROM Coord_Final Where Original = 0 ORDER BY " & strCampoNorthing & " ASC, " & strCampoEasting & " ASC;"
             rsCoordSelec = rsCalcIsoPV_pos.ExecuteReader
 
             Do While rsCoordSelec.Read()
