@@ -218,8 +218,6 @@ Public Class frmStatistic
             ' Multiplying by -1 again shows the depths as positive, as in "10 a 50 mm".
             lblIntervalo.Text = "Intervalo: " & -1 * ProfundAjusteIni & " a " & -1 * ProfundAjusteFim & " mm"
 
-        Catch ex As Exception
-            Throw
         Finally
             myConnAcess.Close()
         End Try
