@@ -61,21 +61,25 @@ Public Class frmGraficoAquisicao
 
 
         If CmdEditar.Enabled = False Then 'significa que está EditON
-            Dim Rst As MsgBoxResult
-            Rst = MsgBox("O formulário está em modo EDIÇÃO, Clique em 'SIM' para validar as alterações ou clique em 'NÃO'para descartar as alterações.", MsgBoxStyle.YesNo Or MsgBoxStyle.Question)
-
-            If Rst = MsgBoxResult.Yes Then
-                cmdAtualizar_Click(sender, New System.EventArgs)
-                If fblnIsNotOKClose = True Then
-                    e.Cancel = True
-                    Exit Sub
-                End If
-            Else
-                cmdCancel_Click(sender, New System.EventArgs)
+            If Not FunBln_GravaOuDescartaEdicao(sender, "O formulário está em modo EDIÇÃO, Clique em 'SIM' para validar as alterações ou clique em 'NÃO'para descartar as alterações.") Then
+                e.Cancel = True
             End If
         End If
 
     End Sub
+
+    ''' <summary>
+    ''' Asks pstrPergunta as a Yes/No question: Yes saves the edited readings, No drops them.
+    ''' Returns False when the save is rejected, which leaves the form in edit mode.
+    ''' </summary>
+    Private Function FunBln_GravaOuDescartaEdicao(ByVal sender As Object, ByVal pstrPergunta As String) As Boolean
+        If MsgBox(pstrPergunta, MsgBoxStyle.YesNo Or MsgBoxStyle.Question) = MsgBoxResult.Yes Then
+            cmdAtualizar_Click(sender, New System.EventArgs)
+            Return Not fblnIsNotOKClose
+        End If
+        cmdCancel_Click(sender, New System.EventArgs)
+        Return True
+    End Function
 
 
     Public Sub New()
@@ -1165,17 +1169,7 @@ L0:
 
         ' A disabled CmdEditar is how this form marks edit mode.
         If CmdEditar.Enabled = False Then 'significa que está EditON
-            Dim Rst As MsgBoxResult
-            Rst = MsgBox(GetStrings(427 + gintLanguage), MsgBoxStyle.YesNo Or MsgBoxStyle.Question)
-            If Rst = MsgBoxResult.Yes Then
-                cmdAtualizar_Click(sender, New System.EventArgs)
-                ' A rejected save leaves the form in edit mode.
-                If fblnIsNotOKClose = True Then
-                    Exit Sub
-                End If
-            Else
-                cmdCancel_Click(sender, New System.EventArgs)
-            End If
+            FunBln_GravaOuDescartaEdicao(sender, GetStrings(427 + gintLanguage))
         End If
 
     End Sub
@@ -1199,16 +1193,8 @@ L0:
         ' An editable grid marks edit mode here: CmdEditar also reads disabled while a dialog
         ' disables the form, when only code can change the sample.
         If dgAquisicao.ReadOnly = False AndAlso cmbNumPonto.SelectedIndex >= 0 AndAlso cmbNumPonto.SelectedIndex <> fstrucEditPrm.iIndex Then 'significa que está EditON
-            Dim Rst As MsgBoxResult
-            Rst = MsgBox(GetStrings(427 + gintLanguage), MsgBoxStyle.YesNo Or MsgBoxStyle.Question)
-            If Rst = MsgBoxResult.Yes Then
-                cmdAtualizar_Click(sender, New System.EventArgs)
-                If fblnIsNotOKClose = True Then
-                    Exit Sub
-                End If
-            Else
-                cmdCancel_Click(sender, New System.EventArgs)
-            End If
+            ' A rejected save stays in edit mode on the edited sample.
+            If Not FunBln_GravaOuDescartaEdicao(sender, GetStrings(427 + gintLanguage)) Then Exit Sub
         End If
 
         Tmp_IndexPonto = CInt(cmbNumPonto.SelectedItem)
