@@ -837,9 +837,9 @@ Partial Class frmMain
         '
         'OleUpdate
         '
-        Me.OleUpdate.CommandText = "UPDATE    Aquisicoes" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "SET              Index_Amostra =, Index_Registro =, Profun" & _
-            "didade =, RP_N =, RP_Pa ="
+        Me.OleUpdate.CommandText = "UPDATE `Aquisicoes` SET `Index_Amostra` = ?, `Index_Registro` = ?, `Profundidade` = ?, `RP_N` = ?, `RP_Pa` = ? WHERE (`Index_Amostra` = ?) AND (`Index_Registro` = ?)"
         Me.OleUpdate.Connection = Me.OleDbConnection1
+        Me.OleUpdate.Parameters.AddRange(New System.Data.OleDb.OleDbParameter() {New System.Data.OleDb.OleDbParameter("Index_Amostra", System.Data.OleDb.OleDbType.[Integer], 0, "Index_Amostra"), New System.Data.OleDb.OleDbParameter("Index_Registro", System.Data.OleDb.OleDbType.[Integer], 0, "Index_Registro"), New System.Data.OleDb.OleDbParameter("Profundidade", System.Data.OleDb.OleDbType.[Integer], 0, "Profundidade"), New System.Data.OleDb.OleDbParameter("RP_N", System.Data.OleDb.OleDbType.Numeric, 0, System.Data.ParameterDirection.Input, False, CType(18, Byte), CType(3, Byte), "RP_N", System.Data.DataRowVersion.Current, Nothing), New System.Data.OleDb.OleDbParameter("RP_Pa", System.Data.OleDb.OleDbType.Numeric, 0, System.Data.ParameterDirection.Input, False, CType(18, Byte), CType(3, Byte), "RP_Pa", System.Data.DataRowVersion.Current, Nothing), New System.Data.OleDb.OleDbParameter("Original_Index_Amostra", System.Data.OleDb.OleDbType.[Integer], 0, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "Index_Amostra", System.Data.DataRowVersion.Original, Nothing), New System.Data.OleDb.OleDbParameter("Original_Index_Registro", System.Data.OleDb.OleDbType.[Integer], 0, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "Index_Registro", System.Data.DataRowVersion.Original, Nothing)})
         '
         'DsTrabalho1
         '
