@@ -147,7 +147,8 @@ Public Class frmChangeCoord
                     Catch ex As Exception
                         MsgBox("Erro! Favor verificar se os valores das coordenadas estão corretas. ", MsgBoxStyle.Critical)
 
-
+                        rsAmostra.Close()
+                        Exit Sub
                     End Try
                 Case frmPreference.TipoCoordenada.UTM
 
@@ -179,7 +180,8 @@ Public Class frmChangeCoord
                         rsAmostra.Fields("UTM_Zone").Value = pos.Zone
                     Catch ex As Exception
                         MsgBox("Erro! Favor verificar se os valores das coordenadas estão corretas. ", MsgBoxStyle.Critical)
-
+                        rsAmostra.Close()
+                        Exit Sub
                     End Try
 
             End Select
