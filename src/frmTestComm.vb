@@ -164,6 +164,7 @@ Friend Class frmTestComm
 		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
 		If KeyAscii = 13 Then
             cmdSend_Click(cmdSend, New System.EventArgs())
+			KeyAscii = 0
 		End If
 		eventArgs.KeyChar = Chr(KeyAscii)
 		If KeyAscii = 0 Then
