@@ -719,6 +719,7 @@ Sub_Err0:
         If Err.Number = 5 Then
             Thread.Sleep(500)
             If Len(gstrNumPortaCom) <> 0 Then
+                On Error GoTo -1
                 On Error GoTo Sub_Err1
                 With SerialPort
                     If .IsOpen Then .Close()
