@@ -273,16 +273,16 @@ Public Class frmGraficoIC_3D
                 If gStrDefPolingono IsNot Nothing Then
                     Dim CoordPolig() As CoordPoligono
                     ''18-03-2017 : Fazer a verificação se CoordUTM ou DMS
-                    If gStructPreferencia.TipoCoordenadas = 1 Then      'UTM
-                        ' With the UTM preference, the polygon's UTM vertices are copied into
-                        ' XCoord/YCoord. Otherwise the stored array is used as it is.
+                    If gStructPreferencia.TipoCoordenadas = 1 Then      'DMS
+                        ' With the degrees preference, the polygon's UTM vertices are copied into
+                        ' XCoord/YCoord. With UTM its vertices are UTM already and used as they are.
                         ReDim CoordPolig(0 To gStrDefPolingono.Length - 1)
                         ' iPol is a Short, so this loop handles at most 32,767 vertices.
                         For iPol = 0 To gStrDefPolingono.Length - 1
                             CoordPolig(iPol).YCoord = gStrDefPolingono(iPol).YCoordUTM
                             CoordPolig(iPol).XCoord = gStrDefPolingono(iPol).XCoordUTM
                         Next
-                    Else                                               'DMS
+                    Else                                               'UTM
                         CoordPolig = gStrDefPolingono
                     End If
 
