@@ -231,6 +231,13 @@ Public Class GraficoTests
                     ' The mean over the depth window grows by the raise of the one reading in it.
                     Dim n = CInt(Valor("SELECT COUNT(*) FROM Aquisicoes WHERE Index_Amostra = 1 AND Profundidade <> 0"))
                     Assert.Equal(CDbl(rpAntes) + (2.5 - 1.279) / n, CDbl(Valor("SELECT RP_Calc FROM Amostragens WHERE Index_Amostra = 1")), 3)
+                    ' The main window's readings adapter saves an edited reading by its sample and register.
+                    Dim tabela = Principal().DsTrabalho1.Aquisicoes
+                    Principal().daAquisicao.Fill(tabela)
+                    tabela.Rows(1)("RP_Pa") = 3.25
+                    Assert.Equal(1, Principal().daAquisicao.Update(tabela))
+                    Assert.Equal(3.25, CDbl(Valor("SELECT RP_Pa FROM Aquisicoes WHERE Index_Amostra = " & tabela.Rows(1)("Index_Amostra") & " AND Index_Registro = " & tabela.Rows(1)("Index_Registro"))))
+                    Assert.Equal(1, CInt(Valor("SELECT COUNT(*) FROM Aquisicoes WHERE RP_Pa = 3.25")))
                 End Sub)
         Assert.Empty(Mensagens)
     End Sub
@@ -461,6 +468,14 @@ Public Class GraficoTests
                                 Assert.Equal(23D, d.nUDZone.Value)
                                 Assert.Equal(CDbl(Valor("SELECT UTM_Northing FROM Amostragens WHERE Index_Amostra = 1")), CDbl(d.nUDNorthing.Value), 0)
                                 norte = d.nUDNorthing.Value + 111
+                                ' Values the conversion can't take: the message, and the dialog stays open.
+                                Dim leste = d.nUDEasting.Value
+                                d.nUDEasting.Value = 0
+                                d.nUDNorthing.Value = 0
+                                d.cmdOk.PerformClick()
+                                Assert.True(d.Visible)
+                                Assert.Single(Mensagens)
+                                d.nUDEasting.Value = leste
                                 d.nUDNorthing.Value = norte
                                 d.cmdOk.PerformClick()
                             Catch ex As Exception

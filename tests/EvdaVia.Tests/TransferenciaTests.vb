@@ -212,6 +212,15 @@ Public Class TransferenciaTests
         Assert.StartsWith("01  11  0B  DE  01  00  07  02  01  4F  C1  03  00  03  ", strResposta)
         Assert.Equal(16 * 4 + 2, strResposta.Length)
         Assert.Empty(Mensagens)
+        ' Enter in the command box sends the command and puts no line break in it.
+        Executa(Sub()
+                    Dim caixa As TextBox = EvdaVia.My.MyProject.Forms.frmTestComm.txtSend
+                    EvdaVia.My.MyProject.Forms.frmTestComm.txtRec.Text = ""
+                    Dim tecla = Message.Create(caixa.Handle, &H102, New IntPtr(13), IntPtr.Zero)
+                    GetType(TextBox).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(caixa, {tecla})
+                    Assert.Equal("01 11 ", caixa.Text)
+                    Assert.Equal(strResposta, EvdaVia.My.MyProject.Forms.frmTestComm.txtRec.Text)
+                End Sub)
         ' A token outside 00-FF ("FFFF": Val gives -1) is refused before anything is sent.
         Assert.Equal("", TestaComunicacao("01 FFFF"))
         Assert.Equal({Texto(185)}, Mensagens)
