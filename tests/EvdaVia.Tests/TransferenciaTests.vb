@@ -214,12 +214,12 @@ Public Class TransferenciaTests
         Assert.Empty(Mensagens)
         ' Enter in the command box sends the command and puts no line break in it.
         Executa(Sub()
-                    Dim caixa As TextBox = EvdaVia.My.MyProject.Forms.frmTestComm.txtSend
-                    EvdaVia.My.MyProject.Forms.frmTestComm.txtRec.Text = ""
-                    Dim tecla = Message.Create(caixa.Handle, &H102, New IntPtr(13), IntPtr.Zero)
-                    GetType(TextBox).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(caixa, {tecla})
-                    Assert.Equal("01 11 ", caixa.Text)
-                    Assert.Equal(strResposta, EvdaVia.My.MyProject.Forms.frmTestComm.txtRec.Text)
+                    Dim frm As frmTestComm = EvdaVia.My.MyProject.Forms.frmTestComm
+                    frm.txtRec.Text = ""
+                    Dim tecla = Message.Create(frm.txtSend.Handle, &H102, New IntPtr(13), IntPtr.Zero)
+                    GetType(TextBox).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm.txtSend, {tecla})
+                    Assert.Equal("01 11 ", frm.txtSend.Text)
+                    Assert.Equal(strResposta, frm.txtRec.Text)
                 End Sub)
         ' A token outside 00-FF ("FFFF": Val gives -1) is refused before anything is sent.
         Assert.Equal("", TestaComunicacao("01 FFFF"))
